@@ -1,0 +1,796 @@
+Imports System.IO
+Imports System.Text
+Imports PES2012CameraSettings
+
+Namespace PES2012CameraSettings
+Partial Public Class CameraSettings
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Only copies the editor values into the text boxes of the selected camera. The executable is
+    ''' unchanged until the save menu item writes those boxes out.
+    ''' </summary>
+    Private Sub ButtonAccept_Click(sender As Object, e As EventArgs) Handles ButtonAccept.Click
+    
+    ' The combo text must match one of these strings exactly. If it matches none, no box changes,
+    ' but the message below is still shown.
+    If ComboBoxCamera.Text = "Camera Type: Wide" Then
+                       TextBoxNormalWideHeight.Text = NumericUpDownHeight.Text
+                       TextBoxNormalwideNear.Text = NumericUpDownNearSide.Text
+                       TextBoxNormalWideFar.Text = NumericUpDownFarSide.Text
+                       TextBoxAngleWide.Text = NumericUpDownCameraAngel.Text
+                       TextBoxModulatorWide.Text = NumericUpDownCameraModulator.Text
+        
+         End If
+        
+         If ComboBoxCamera.Text = "Camera Type: Blimp" Then
+                        TextBoxNormalBlimpHeight.Text = NumericUpDownHeight.Text
+                        TextBoxNormalBlimpNear.Text = NumericUpDownNearSide.Text
+                        TextBoxNormalBlimpFar.Text = NumericUpDownFarSide.Text
+                        TextBoxAngleBlimp.Text = NumericUpDownCameraAngel.Text
+                        TextBoxModulatorBlimp.Text = NumericUpDownCameraModulator.Text
+        
+            End If
+        
+        
+         If ComboBoxCamera.Text = "Camera Type: Pitch Side" Then
+                        
+                        
+                        TextBoxPitchHeight.Text = NumericUpDownHeight.Text
+                        TextBoxPitchNear.Text = NumericUpDownNearSide.Text
+                        TextBoxPitchFar.Text = NumericUpDownFarSide.Text
+                        TextBoxAnglePitch.Text = NumericUpDownCameraAngel.Text
+                         TextBoxModulatorPitch.Text = NumericUpDownCameraModulator.Text
+        
+       
+         End If
+         If ComboBoxCamera.Text = "Camera Type: Vertical Wide" Then
+        
+                      
+                        
+                        TextBoxVertWideHeight.Text = NumericUpDownHeight.Text
+                        TextBoxVertWideNear.Text = NumericUpDownNearSide.Text
+                        TextBoxVertWideFar.Text = NumericUpDownFarSide.Text
+                        TextBoxAngleVertiWide.Text = NumericUpDownCameraAngel.Text
+                         TextBoxModulatorVertiWide.Text = NumericUpDownCameraModulator.Text
+      
+         End If
+         If ComboBoxCamera.Text = "Camera Type: Player" Then
+ 
+                        
+                        TextBoxPlayHeight.Text = NumericUpDownHeight.Text
+                        TextBoxPlayNear.Text = NumericUpDownNearSide.Text
+                        TextBoxPlayFar.Text = NumericUpDownFarSide.Text
+                        TextBoxAnglePlayer.Text = NumericUpDownCameraAngel.Text
+                          TextBoxModulatorPlayer.Text = NumericUpDownCameraModulator.Text
+      
+         End If
+        
+        If ComboBoxCamera.Text = "Camera Type: Live Broadcasting" Then
+            
+                        
+                        TextBoxLiveBroadHeight.Text = NumericUpDownHeight.Text
+                        TextBoxLiveBroadNear.Text = NumericUpDownNearSide.Text
+                        TextBoxLiveBroadFar.Text = NumericUpDownFarSide.Text
+                        TextBoxAngleLiveBroad.Text = NumericUpDownCameraAngel.Text
+                         TextBoxModulatorLiveBroad.Text = NumericUpDownCameraModulator.Text
+        
+          End If
+    
+        If ComboBoxCamera.Text = "Camera Type: Mid Range" Then
+        
+           
+                        
+                        TextBoxMidRangeHeight.Text = NumericUpDownHeight.Text
+                        TextBoxMidRangeNear.Text = NumericUpDownNearSide.Text
+                        TextBoxMidRangeFar.Text = NumericUpDownFarSide.Text
+                        TextBoxAngleMidRange.Text = NumericUpDownCameraAngel.Text
+                         TextBoxModulatorMidRange.Text = NumericUpDownCameraModulator.Text
+       
+        End If
+   
+        If ComboBoxCamera.Text = "Camera Type: Long" Then
+            
+            
+                        
+                        TextBoxLongHeight.Text = NumericUpDownHeight.Text
+                        TextBoxLongNear.Text = NumericUpDownNearSide.Text
+                        TextBoxLongFar.Text = NumericUpDownFarSide.Text
+                        TextBoxAnglelLong.Text = NumericUpDownCameraAngel.Text
+                           TextBoxModulatorLong.Text = NumericUpDownCameraModulator.Text
+        
+        
+        End If
+        
+          ' Reminds the user that Accept only stages the change and saving is still required.
+          MessageBox.Show("Camera Settings changed..." & ControlChars.Lf & "Do not forget to save your EXE to apply the change !", "Done...", MessageBoxButtons.OK)
+    End Sub
+   
+    
+    Private Sub BackupPES2012exeToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BackupPES2012exeToolStripMenuItem.Click
+        
+        Dim originalFile As String = TextBoxPfad.Text
+        ' The backup sits next to the original with ".bak" appended, for example game.exe becomes
+        ' game.exe.bak.
+        Dim backupFile As String = originalFile & ".bak"
+        ' The True argument overwrites an existing backup, so only the most recent copy is kept.
+        My.Computer.FileSystem.CopyFile(originalFile, backupFile, True)
+         ' The message always names pes2012.exe.bak, whatever file name was actually chosen.
+         MessageBox.Show("PES2012.exe Backup generarted ( pes2012.exe.bak )" & ControlChars.Lf & "You find the Backup in the Game Folder" & ControlChars.Lf & "Restore: rename pes2012.exe.bak to pes2012.exe", "Done...", MessageBoxButtons.OK)
+   
+    End Sub
+
+    Private Sub TextBoxReplayShot_TextChanged(sender As Object, e As EventArgs) Handles TextBoxReplayShot.TextChanged
+     
+        ' The text is converted to a number for this comparison, so "23" and "23.0" both count as
+        ' a match. Non-numeric text cannot be converted. If the box was checked, any other number,
+        ' for example 40, clears it, and the CheckedChanged handler then replaces the text with
+        ' 34.
+        If TextBoxReplayShot.Text = 23 Then
+            
+        CheckBoxReplayShot.Checked = True
+        Else
+            
+            CheckBoxReplayShot.Checked = False
+    
+        End If
+        
+     
+    End Sub
+
+    Private Sub CheckBoxReplayShot_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxReplayShot.CheckedChanged
+        
+        ' Both directions are linked: checking the box sets the text to 23, and clearing it sets
+        ' the text to 34. The TextChanged handler then sets Checked again, but a CheckBox only
+        ' raises CheckedChanged when the value actually changes, so the exchange stops after one
+        ' round.
+        If CheckBoxReplayShot.Checked = True Then
+            TextBoxReplayShot.Text = 23
+        Else 
+            TextBoxReplayShot.Text = 34
+       
+        End If
+
+    End Sub
+
+
+    Private Sub CheckBoxReplayGoal_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxReplayGoal.CheckedChanged
+     
+        If CheckBoxReplayGoal.Checked = True Then
+            TextBoxReplayGoal.Text = 79
+        Else 
+            TextBoxReplayGoal.Text = 90
+       
+        End If
+        
+     
+        End Sub
+
+    Private Sub CheckBoxReplayFoul_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxReplayFoul.CheckedChanged
+ 
+        If CheckBoxReplayFoul.Checked = True Then
+            TextBoxReplayFoul.Text = 51
+        Else 
+            TextBoxReplayFoul.Text = 62
+       
+        End If
+        
+          
+    End Sub
+
+    Private Sub CheckBoxReplayOffside_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxReplayOffside.CheckedChanged
+  
+        If CheckBoxReplayOffside.Checked = True Then
+            TextBoxReplayOffside.Text = 60
+        Else 
+            TextBoxReplayOffside.Text = 71
+       
+        End If
+                
+    End Sub
+
+    Private Sub TextBoxReplayGoal_TextChanged(sender As Object, e As EventArgs) Handles TextBoxReplayGoal.TextChanged
+        
+        ' Same pairing as the shot replay: 79 checks the box, and any other number clears it,
+        ' which turns the text into 90 if the box had been checked.
+        If TextBoxReplayGoal.Text = 79 Then
+            
+        CheckBoxReplayGoal.Checked = True
+        Else
+            
+            CheckBoxReplayGoal.Checked = False
+    
+        End If
+    End Sub
+
+    Private Sub TextBoxReplayFoul_TextChanged(sender As Object, e As EventArgs) Handles TextBoxReplayFoul.TextChanged
+     
+        ' 51 checks the box; any other number clears it, which turns the text into 62 if the box
+        ' had been checked.
+        If TextBoxReplayFoul.Text = 51 Then
+            
+        CheckBoxReplayFoul.Checked = True
+        Else
+            
+            CheckBoxReplayFoul.Checked = False
+    
+        End If
+    End Sub
+
+    Private Sub TextBoxReplayOffside_TextChanged(sender As Object, e As EventArgs) Handles TextBoxReplayOffside.TextChanged
+      
+        ' 60 checks the box; any other number clears it, which turns the text into 71 if the box
+        ' had been checked.
+        If TextBoxReplayOffside.Text = 60 Then
+            
+        CheckBoxReplayOffside.Checked = True
+        Else
+            
+            CheckBoxReplayOffside.Checked = False
+    
+        End If
+        
+    End Sub
+
+    Private Sub TextBoxReplayDuring_TextChanged(sender As Object, e As EventArgs) Handles TextBoxBlurEffect.TextChanged
+        
+        ' The text is compared as a number, so only the exact value 55084047 checks the box.
+        If TextBoxBlurEffect.Text = 55084047 Then
+            
+        CheckBoxBlurEffect.Checked = True
+        Else
+            
+            CheckBoxBlurEffect.Checked = False
+    
+        End If
+        
+    End Sub
+
+    Private Sub CheckBoxBlurEffect_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxBlurEffect.CheckedChanged
+      
+        ' Checking the box puts 55084047 in the text box, and clearing it puts 158329674605801
+        ' there. Both values are written as their decimal text.
+        If CheckBoxBlurEffect.Checked = True Then
+            TextBoxBlurEffect.Text = 55084047
+            TrackBar1.Enabled = False
+        Else 
+            TextBoxBlurEffect.Text = 158329674605801
+            TrackBar1.Enabled = False
+       
+        End If
+     
+    End Sub
+
+    Private Sub SaveEXECrackedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveEXECrackedToolStripMenuItem.Click
+    
+        ' FileMode.Open requires the file at TextBoxPfad to exist already. Each write below puts
+        ' one byte at a fixed absolute offset, so the file keeps its length and only those bytes
+        ' change.
+        Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+ 
+        Dim A1 As Byte
+        Dim A2 As Byte
+        Dim A3 As Byte
+        Dim A4 As Byte
+        Dim A6 As Byte
+        Dim A7 As Byte
+        Dim A8 As Byte
+        Dim A9 As Byte
+        Dim A16 As Byte
+        Dim A17 As Byte
+        Dim A19 As Byte
+        Dim A20 As Byte
+        Dim A21 As Byte
+    
+    
+        Dim B1 As Byte
+        Dim B2 As Byte
+        Dim B3 As Byte
+        Dim B4 As Byte
+        Dim B6 As Byte
+        Dim B7 As Byte
+        Dim B8 As Byte
+        Dim B9 As Byte
+        Dim B16 As Byte
+        Dim B17 As Byte
+        Dim B19 As Byte
+        Dim B20 As Byte
+        Dim B21 As Byte
+        
+        
+        ' Each camera block starts 76 bytes after the previous one: Long at 17890314, Wide at
+        ' 17890390, Pitch Side at 17890466, Blimp at 17890542. Vertical Wide, Live Broadcasting
+        ' and Mid Range are 152 apart. Within a block, height is at the start, near at +8 and far
+        ' at +13.
+        leserStream.BaseStream.Position = 17890390
+        ' Assigning text to a Byte converts it, so every value box must hold a number from 0 to
+        ' 255. Anything else throws partway through, after earlier bytes may already be written.
+        Dim P1 As Byte = TextBoxNormalWideHeight.Text
+        leserStream.Write(P1)
+     
+        leserStream.BaseStream.Position = 17890398
+          
+        Dim P2 As Byte = TextBoxNormalwideNear.Text
+        leserStream.Write(P2)
+     
+        leserStream.BaseStream.Position = 17890403
+        
+        Dim P3 As Byte = TextBoxNormalWideFar.Text
+        leserStream.Write(P3)
+        
+          
+        leserStream.BaseStream.Position = 17890542
+      
+        B1 = TextBoxNormalBlimpHeight.Text
+        leserStream.Write(B1)
+     
+        leserStream.BaseStream.Position = 17890550
+          
+        B2 = TextBoxNormalBlimpNear.Text
+        leserStream.Write(B2)
+     
+        leserStream.BaseStream.Position = 17890555
+          
+        B3 = TextBoxNormalBlimpFar.Text
+        leserStream.Write(B3)
+      
+        
+        leserStream.BaseStream.Position = 17890466
+  
+        A16 = TextBoxPitchHeight.Text
+        leserStream.Write(A16)
+     
+        leserStream.BaseStream.Position = 17890474
+          
+        A17 = TextBoxPitchNear.Text
+        leserStream.Write(A17)
+     
+        leserStream.BaseStream.Position = 17890479
+          
+        A19 = TextBoxPitchFar.Text
+        leserStream.Write(A19)
+      
+        
+        leserStream.BaseStream.Position = 17890694
+ 
+        A20 = TextBoxVertWideHeight.Text
+        leserStream.Write(A20)
+     
+        leserStream.BaseStream.Position = 17890702
+          
+        A21 = TextBoxVertWideNear.Text
+        leserStream.Write(A21)
+     
+        leserStream.BaseStream.Position = 17890707
+          
+        Dim P21 As Byte = TextBoxVertWideFar.Text
+        leserStream.Write(P21)
+        
+     
+        leserStream.BaseStream.Position = 17890846
+     
+        B16 = TextBoxLiveBroadHeight.Text
+        leserStream.Write(B16)
+     
+        leserStream.BaseStream.Position = 17890854
+          
+        B17 = TextBoxLiveBroadNear.Text
+        leserStream.Write(B17)
+     
+        leserStream.BaseStream.Position = 17890859
+          
+        B19 = TextBoxLiveBroadFar.Text
+        leserStream.Write(B19)
+         
+       
+        leserStream.BaseStream.Position = 17890998
+      
+        B20 = TextBoxMidRangeHeight.Text
+        leserStream.Write(B20)
+     
+        leserStream.BaseStream.Position = 17891006
+          
+        B21 = TextBoxMidRangeNear.Text
+        leserStream.Write(B21)
+     
+        leserStream.BaseStream.Position = 17891011
+          
+        Dim P22 As Byte = TextBoxMidRangeFar.Text
+        leserStream.Write(P22)
+       
+    
+        leserStream.BaseStream.Position = 17890314
+   
+        A1 = TextBoxLongHeight.Text
+        leserStream.Write(A1)
+     
+        leserStream.BaseStream.Position = 17890322
+          
+        A2 = TextBoxLongNear.Text
+        leserStream.Write(A2)
+     
+        leserStream.BaseStream.Position = 17890327
+          
+        A3 = TextBoxLongFar.Text
+        leserStream.Write(A3)
+      
+        ' Angles are written at +24 of each block, for example Wide 17890390 + 24 = 17890414.
+        ' Blimp, Pitch Side and Long get a second copy at +25; Wide gets its second copy at +26.
+        leserStream.BaseStream.Position = 17890414
+        
+        A4 = TextBoxAngleWide.Text
+        leserStream.Write(A4)
+    
+        leserStream.BaseStream.Position = 17890566
+       
+        B4 = TextBoxAngleBlimp.Text
+        leserStream.Write(B4)
+    
+        leserStream.BaseStream.Position = 17890490
+       
+        A6 = TextBoxAnglePitch.Text
+        leserStream.Write(A6)
+        
+        leserStream.BaseStream.Position = 17890338
+     
+        A7 = TextBoxAnglelLong.Text
+        leserStream.Write(A7)
+        
+        leserStream.BaseStream.Position = 17505274
+     
+        A8 = TextBoxAngleVertiWide.Text
+        leserStream.Write(A8)
+        
+        leserStream.BaseStream.Position = 17505274
+     
+        A9 = TextBoxAnglePlayer.Text
+        leserStream.Write(A9)
+        
+        leserStream.BaseStream.Position = 17505274
+     
+        B6 = TextBoxAngleLiveBroad.Text
+        leserStream.Write(B6)
+        
+        leserStream.BaseStream.Position = 17505274
+     
+        B7 = TextBoxAngleMidRange.Text
+        leserStream.Write(B7)
+        
+        leserStream.BaseStream.Position = 17890416
+  
+        B8 = TextBoxAngleWide.Text
+        leserStream.Write(B8)
+    
+        leserStream.BaseStream.Position = 17890567
+       
+        B9 = TextBoxAngleBlimp.Text
+        leserStream.Write(B9)
+    
+        leserStream.BaseStream.Position = 17890491
+       
+        A16 = TextBoxAnglePitch.Text
+        leserStream.Write(A16)
+        
+        leserStream.BaseStream.Position = 17890339
+     
+        A17 = TextBoxAnglelLong.Text
+        leserStream.Write(A17)
+        
+        leserStream.BaseStream.Position = 17505274
+     
+        A19 = TextBoxAngleVertiWide.Text
+        leserStream.Write(A19)
+        
+        leserStream.BaseStream.Position = 17505274
+     
+        A20 = TextBoxAnglePlayer.Text
+        leserStream.Write(A20)
+        
+        leserStream.BaseStream.Position = 17505274
+     
+        A21 = TextBoxAngleLiveBroad.Text
+        leserStream.Write(A21)
+        
+        leserStream.BaseStream.Position = 17505274
+     
+        Dim P35 As Byte = TextBoxAngleMidRange.Text
+        leserStream.Write(P35)
+           
+        ' Closing of stream
+        leserStream.Close()
+        
+        MessageBox.Show("Settings saved...", "Done...", MessageBoxButtons.OK)
+        End Sub
+
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        
+        Dim openDialog As New OpenFileDialog
+        openDialog.Filter = "Bin-File (*.exe)|*.exe"
+        ' Pre-fills the name field with the filter pattern so only .exe files are offered at
+        ' first.
+        openDialog.FileName = "*.exe"
+        openDialog.Title = "Datei Öffnen"
+        
+        If openDialog.ShowDialog = DialogResult.OK Then
+        
+            ' OpenFile opens the chosen file read-only; the bytes are only listed here, not
+            ' modified.
+            Dim brIn As New BinaryReader(openDialog.OpenFile, System.Text.Encoding.Default)
+        
+            ' Reads 76 consecutive bytes, 0 through 75, which is the same size as one camera block
+            ' in the save routine. They are appended to the list without clearing it, so opening a
+            ' second file adds 76 more items.
+            For i As Integer = 0 To 75
+            
+                ' Position = 17418391 + i, so the last byte read is 17418391 + 75 = 17418466.
+                brIn.BaseStream.Position = 17418391 + i * 1
+        
+                ListBoxCameras.Items.Add(brIn.ReadByte())
+                
+            Next
+        
+       End If
+   
+   
+    End Sub
+
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
+   
+        ' False means the file is replaced on every export, not appended to. Each list item
+        ' becomes one line.
+        Using sw As StreamWriter = New StreamWriter("c:\Datei.txt", False)
+            For i As Integer = 0 To ListBoxCameras.Items.Count - 1
+                
+                sw.WriteLine(ListBoxCameras.Items(i).ToString())
+            
+            Next
+        
+            sw.Close()
+        End Using
+        
+        
+    End Sub
+
+    Private Sub RestorePES2012CameraToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RestorePES2012CameraToolStripMenuItem.Click
+    
+        ' Every checked version box is handled independently. Checking several boxes writes the
+        ' same list at each of their base offsets, each through its own stream.
+        If CheckBoxEXE100org.Checked Then
+        
+            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+  
+                ' Selecting item i makes SelectedIndex and Text refer to that item when the list
+                ' allows a single selection. The inner loop then runs exactly once, with k = i.
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                     
+                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+
+                    ' Item k goes to base + k. For example, item 5 lands at 17893226 + 5 =
+                    ' 17893231, so the list is written as one contiguous run of bytes.
+                    leserStream.BaseStream.Position = 17893226 + k * 1
+                ' Each list item's text becomes one byte and must be a whole number in 0 to 255.
+                Dim H2 As Byte = ListBoxPES12OriginalCameras.Text
+                leserStream.Write(H2)
+             
+                   
+                Next
+      
+            Next
+            leserStream.Close()
+        End If
+        
+ 
+             
+         If CheckBoxEXE110org.Checked Then
+        
+            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+  
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                     
+                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+
+                    leserStream.BaseStream.Position = 17958834 + k * 1
+                Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
+                leserStream.Write(H1)
+             
+                   
+                Next
+      
+            Next
+            leserStream.Close()
+        End If
+        
+         If CheckBoxEXE120org.Checked Then
+        
+            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+  
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                     
+                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+
+                    leserStream.BaseStream.Position = 17966562 + k * 1
+                Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
+                leserStream.Write(H1)
+             
+                   
+                Next
+      
+            Next
+            leserStream.Close()
+        End If
+        
+         If CheckBoxEXE130org.Checked Then
+        
+            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+  
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                     
+                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+
+                    leserStream.BaseStream.Position = 17978322 + k * 1
+                Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
+                leserStream.Write(H1)
+             
+                   
+                Next
+      
+            Next
+            leserStream.Close()
+        End If
+        
+         If CheckBoxEXE160org.Checked Then
+        
+            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+  
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                     
+                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+
+                    leserStream.BaseStream.Position = 17972162 + k * 1
+                Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
+                leserStream.Write(H1)
+             
+                   
+                Next
+      
+            Next
+            leserStream.Close()
+        End If
+          
+        If CheckBoxEXE100cracked.Checked Then
+        
+            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+  
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                     
+                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+
+                    leserStream.BaseStream.Position = 17890154 + k * 1
+                Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
+                leserStream.Write(P1)
+              
+                   
+                Next
+      
+            Next
+            leserStream.Close()
+        End If
+        
+        If CheckBoxEXE110cracked.Checked Then
+        
+            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+  
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                     
+                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+
+                    leserStream.BaseStream.Position = 17955762 + k * 1
+                Dim P21 As Byte = ListBoxPES12OriginalCameras.Text
+                leserStream.Write(P21)
+              
+                   
+                Next
+      
+            Next
+            leserStream.Close()
+        End If
+        
+        If CheckBoxEXE120cracked.Checked Then
+        
+            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+  
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                     
+                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+
+                    leserStream.BaseStream.Position = 17963490 + k * 1
+                Dim P17 As Byte = ListBoxPES12OriginalCameras.Text
+                leserStream.Write(P17)
+              
+                   
+                Next
+      
+            Next
+            leserStream.Close()
+        End If
+        
+        If CheckBoxEXE130cracked.Checked Then
+        
+            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+  
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                     
+                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+
+                    leserStream.BaseStream.Position = 17975250 + k * 1
+                Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
+                leserStream.Write(P1)
+              
+                   
+                Next
+      
+            Next
+            leserStream.Close()
+        End If
+        
+        If CheckBoxEXE160cracked.Checked Then
+        
+            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+  
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                     
+                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+
+                    leserStream.BaseStream.Position = 17969090 + k * 1
+                Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
+                leserStream.Write(P1)
+              
+                   
+                Next
+      
+            Next
+            leserStream.Close()
+        End If
+        
+        MessageBox.Show("PES 2012 Cameras restored...", "Done...", MessageBoxButtons.OK)
+    End Sub
+
+    ''' <summary>
+    ''' Mirrors an edited Wide angle into the shared editor only while Wide is the selected camera,
+    ''' so another camera's editor value is not overwritten.
+    ''' </summary>
+    Private Sub TextBoxAngleClose_TextChanged(sender As Object, e As EventArgs) Handles TextBoxAngleWide.TextChanged
+        
+       If ComboBoxCamera.Text = "Camera Type: Wide" Then
+        
+           
+           NumericUpDownCameraAngel.Text = TextBoxAngleWide.Text 
+        
+         End If
+    End Sub
+
+    ''' <summary>
+    ''' Same as the Wide angle handler, applied to Blimp.
+    ''' </summary>
+    Private Sub TextBoxAngleMedium_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxAngleBlimp.TextChanged
+    
+        If ComboBoxCamera.Text = "Camera Type: Blimp" Then
+        
+           
+           NumericUpDownCameraAngel.Text = TextBoxAngleBlimp.Text 
+        
+         End If
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,548 @@
+Imports System.IO
+Imports System.IO.BinaryReader
+Namespace PES2012CameraSettings
+Partial Public Class CameraSettings
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' The Handles clause, not the method name, decides the trigger, so this runs for
+    ''' TextBoxAnglePitch. It copies into the shared control only when the combo text matches this
+    ''' string exactly.
+    ''' </summary>
+    Private Sub TextBoxAngleLong_TextChanged(sender As Object, e As EventArgs) Handles TextBoxAnglePitch.TextChanged
+        If ComboBoxCamera.Text = "Camera Type: Pitch Side" Then
+            Dim c As String = TextBoxAnglePitch.Text
+            Me.NumericUpDownCameraAngel.Text = c
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Runs for TextBoxModulatorWide and copies only while the Wide camera type is shown.
+    ''' </summary>
+    Private Sub TextBoxModulatorClose_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorWide.TextChanged
+        If ComboBoxCamera.Text = "Camera Type: Wide" Then
+            Dim c As String = TextBoxModulatorWide.Text
+            Me.NumericUpDownCameraModulator.Text = c
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs for TextBoxModulatorBlimp and copies only while the Blimp camera type is shown.
+    ''' </summary>
+    Private Sub TextBoxModulatorMedium_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorBlimp.TextChanged
+        If ComboBoxCamera.Text = "Camera Type: Blimp" Then
+            Dim c As String = TextBoxModulatorBlimp.Text
+            Me.NumericUpDownCameraModulator.Text = c
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs for TextBoxModulatorPitch. Pitch Side feeds both the shared angle and modulator
+    ''' controls through two separate handlers.
+    ''' </summary>
+    Private Sub TextBoxModulatorLong_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorPitch.TextChanged
+        If ComboBoxCamera.Text = "Camera Type: Pitch Side" Then
+            Dim c As String = TextBoxModulatorPitch.Text
+            Me.NumericUpDownCameraModulator.Text = c
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes single bytes in place at fixed offsets into the file named in TextBoxPfad. The file's
+    ''' length is not changed for offsets inside it. Each camera block keeps height at base, near at
+    ''' +8, far at +13, angle at +24 and modulator at +25. For example, Wide is 17959070, 17959078,
+    ''' 17959083, 17959094 and 17959095.
+    ''' </summary>
+    Private Sub ToolStripSave101Org_Click(sender As Object, e As EventArgs) Handles ToolStripSave101Org.Click
+        ' FileMode.Open throws if the path is empty or the file does not exist, and no byte is
+        ' written then.
+        Dim bW = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+        bW.BaseStream.Position = 17959070
+        ' Implicit String to Byte conversion. The text must be a whole number 0 to 255, otherwise
+        ' it throws and none of the later fields are written.
+        Dim writebyte As Byte = TextBoxNormalWideHeight.Text
+        bW.Write(writebyte)
+        bW.BaseStream.Position = 17959078
+        Dim writebyte2 As Byte = TextBoxNormalwideNear.Text
+        bW.Write(writebyte2)
+        bW.BaseStream.Position = 17959083
+        Dim writebyte3 As Byte = TextBoxNormalWideFar.Text
+        bW.Write(writebyte3)
+
+        bW.BaseStream.Position = 17959222
+        Dim writebyte10 As Byte = TextBoxNormalBlimpHeight.Text
+        bW.Write(writebyte10)
+        bW.BaseStream.Position = 17959230
+        Dim writebyte11 As Byte = TextBoxNormalBlimpNear.Text
+        bW.Write(writebyte11)
+        bW.BaseStream.Position = 17959235
+        Dim writebyte12 As Byte = TextBoxNormalBlimpFar.Text
+        bW.Write(writebyte12)
+
+        ' Camera blocks are 76 bytes apart: MidRange 17958918, Long 17958994, Wide 17959070, Pitch
+        ' 17959146, Blimp 17959222.
+        bW.BaseStream.Position = 17959146
+        Dim writebyte23 As Byte = TextBoxPitchHeight.Text
+        bW.Write(writebyte23)
+        bW.BaseStream.Position = 17959154
+        Dim writebyte24 As Byte = TextBoxPitchNear.Text
+        bW.Write(writebyte24)
+        bW.BaseStream.Position = 17959159
+        Dim writebyte25 As Byte = TextBoxPitchFar.Text
+        bW.Write(writebyte25)
+
+        bW.BaseStream.Position = 17959830
+        Dim writebyte30 As Byte = TextBoxVertWideHeight.Text
+        bW.Write(writebyte30)
+        bW.BaseStream.Position = 17959838
+        Dim writebyte31 As Byte = TextBoxVertWideNear.Text
+        bW.Write(writebyte31)
+        bW.BaseStream.Position = 17959843
+        Dim writebyte32 As Byte = TextBoxVertWideFar.Text
+        bW.Write(writebyte32)
+
+        bW.BaseStream.Position = 17959906
+        Dim writebyte35 As Byte = TextBoxPlayHeight.Text
+        bW.Write(writebyte35)
+        bW.BaseStream.Position = 17959914
+        Dim writebyte36 As Byte = TextBoxPlayNear.Text
+        bW.Write(writebyte36)
+        bW.BaseStream.Position = 17959919
+        Dim writebyte37 As Byte = TextBoxPlayFar.Text
+        bW.Write(writebyte37)
+
+        bW.BaseStream.Position = 17959450
+        Dim writebyte18 As Byte = TextBoxLiveBroadHeight.Text
+        bW.Write(writebyte18)
+        bW.BaseStream.Position = 17959458
+        Dim writebyte19 As Byte = TextBoxLiveBroadNear.Text
+        bW.Write(writebyte19)
+        bW.BaseStream.Position = 17959463
+        Dim writebyte20 As Byte = TextBoxLiveBroadFar.Text
+        bW.Write(writebyte20)
+
+        bW.BaseStream.Position = 17958918
+        Dim writebyte13 As Byte = TextBoxMidRangeHeight.Text
+        bW.Write(writebyte13)
+        bW.BaseStream.Position = 17958926
+        Dim writebyte14 As Byte = TextBoxMidRangeNear.Text
+        bW.Write(writebyte14)
+        bW.BaseStream.Position = 17958931
+        Dim writebyte15 As Byte = TextBoxMidRangeFar.Text
+        bW.Write(writebyte15)
+
+        bW.BaseStream.Position = 17958994
+        Dim writebyte9 As Byte = TextBoxLongHeight.Text
+        bW.Write(writebyte9)
+        bW.BaseStream.Position = 17959002
+        Dim writebyte8 As Byte = TextBoxLongNear.Text
+        bW.Write(writebyte8)
+        bW.BaseStream.Position = 17959007
+        Dim writebyte7 As Byte = TextBoxLongFar.Text
+        bW.Write(writebyte7)
+
+        ' Angle and modulator are adjacent bytes at base + 24 and base + 25, so moving a block
+        ' means moving both.
+        bW.BaseStream.Position = 17959170
+        Dim writebyte26 As Byte = TextBoxAnglePitch.Text
+        bW.Write(writebyte26)
+        bW.BaseStream.Position = 17959094
+        Dim writebyte27 As Byte = TextBoxAngleWide.Text
+        bW.Write(writebyte27)
+        bW.BaseStream.Position = 17959018
+        Dim writebyte28 As Byte = TextBoxAnglelLong.Text
+        bW.Write(writebyte28)
+        bW.BaseStream.Position = 17958942
+        Dim writebyte29 As Byte = TextBoxAngleMidRange.Text
+        bW.Write(writebyte29)
+
+        bW.BaseStream.Position = 17959474
+        Dim writebyte21 As Byte = TextBoxAngleLiveBroad.Text
+        bW.Write(writebyte21)
+        bW.BaseStream.Position = 17959246
+        Dim writebyte13A As Byte = TextBoxAngleBlimp.Text
+        bW.Write(writebyte13A)
+
+        bW.BaseStream.Position = 17959854
+        Dim writebyte33 As Byte = TextBoxAngleVertiWide.Text
+        bW.Write(writebyte33)
+        bW.BaseStream.Position = 17959930
+        Dim writebyte34 As Byte = TextBoxAnglePlayer.Text
+        bW.Write(writebyte34)
+
+        bW.BaseStream.Position = 17959171
+        Dim writebyte3h As Byte = TextBoxModulatorPitch.Text
+        bW.Write(writebyte3h)
+        bW.BaseStream.Position = 17959095
+        Dim writebyte4h As Byte = TextBoxModulatorWide.Text
+        bW.Write(writebyte4h)
+        bW.BaseStream.Position = 17959019
+        Dim writebyte5h As Byte = TextBoxModulatorLong.Text
+        bW.Write(writebyte5h)
+        bW.BaseStream.Position = 17958943
+        Dim writebyte6h As Byte = TextBoxModulatorMidRange.Text
+        bW.Write(writebyte6h)
+
+        bW.BaseStream.Position = 17959475
+        Dim writebyte1h As Byte = TextBoxModulatorLiveBroad.Text
+        bW.Write(writebyte1h)
+        bW.BaseStream.Position = 17959247
+        Dim writebyte13i As Byte = TextBoxModulatorBlimp.Text
+        bW.Write(writebyte13i)
+
+        bW.BaseStream.Position = 17959855
+        Dim writebyte3i As Byte = TextBoxModulatorVertiWide.Text
+        bW.Write(writebyte3i)
+        bW.BaseStream.Position = 17959931
+        Dim writebyte3y As Byte = TextBoxModulatorPlayer.Text
+        bW.Write(writebyte3y)
+
+        ' The replay values are single independent bytes well away from the camera table.
+        bW.BaseStream.Position = 4988543
+        Dim replbytex As Byte = TextBoxReplayShot.Text
+        bW.Write(replbytex)
+        bW.BaseStream.Position = 4988487
+        Dim replbytey As Byte = TextBoxReplayGoal.Text
+        bW.Write(replbytey)
+        bW.BaseStream.Position = 4988515
+        Dim replbytez As Byte = TextBoxReplayFoul.Text
+        bW.Write(replbytez)
+        bW.BaseStream.Position = 4649325
+
+        Dim replbytei As Byte = TextBoxReplayOffside.Text
+        bW.Write(replbytei)
+
+        ' Reached only if every conversion and write succeeded, so the message confirms a full
+        ' save.
+        bW.Close()
+        MessageBox.Show("Settings saved...", "Done...", MessageBoxButtons.OK)
+    End Sub
+    ''' <summary>
+    ''' Reads the first offset layout, one byte per field, into the text boxes. It then writes the
+    ''' camera list bytes back into the same file.
+    ''' </summary>
+    Private Sub ToolStripOpen100Original_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripOpen100Original.Click
+        Dim ofd As New OpenFileDialog()
+        ofd.Filter = "Bin-File (pes2012.exe)|*.exe"
+        ofd.FileName = "pes2012.exe"
+        ofd.Title = "Datei " & ChrW(214) & "ffnen"
+
+        Dim res As Boolean = ofd.ShowDialog() = DialogResult.OK
+
+        If (res) Then
+            Dim fname As String = ofd.FileName
+            TextBoxPfad.Text = fname
+            ' The encoding only affects character and string reads. ReadByte and ReadInt32 ignore
+            ' it.
+            Dim Brr As BinaryReader = New BinaryReader(ofd.OpenFile(), System.Text.Encoding.Default)
+
+            ' Same block shape as the save handler: base, +8, +13, +24, +25. Blocks here are also
+            ' 76 bytes apart, e.g. 17893386 to 17893462.
+            Brr.BaseStream.Position = 17893462   '1. Value Object = Normal / Vision{normal, runner} / (Wide Normal) 
+            ' The byte is shown as decimal text 0 to 255. ReadByte throws EndOfStreamException
+            ' when the offset lies past the end of the chosen file.
+            TextBoxNormalWideHeight.Text = Brr.ReadByte()  'Normalwide height*
+            Brr.BaseStream.Position = 17893470
+            TextBoxNormalwideNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893475
+            TextBoxNormalWideFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17893614   '(Wide Blimp, Overhead (4th View))runner?, blimp?
+            TextBoxNormalBlimpHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893622
+            TextBoxNormalBlimpNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893627
+            TextBoxNormalBlimpFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17893538  '(Player View, Side Fly) Vision?, runner ?, side fly ?
+            TextBoxPitchHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893546
+            TextBoxPitchNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893551
+            TextBoxPitchFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17894222   '(Wide FIFA Style)
+            TextBoxVertWideHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17894230
+            TextBoxVertWideNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17894235
+            TextBoxVertWideFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17894298   '(Player view (Free))
+            TextBoxPlayHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17894306
+            TextBoxPlayNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17894311
+            TextBoxPlayFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17893842   '(Pitch side Bird House)
+            TextBoxLiveBroadHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893850
+            TextBoxLiveBroadNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893855
+            TextBoxLiveBroadFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17893310    '(Overhead)
+            TextBoxMidRangeHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893318
+            TextBoxMidRangeNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893323
+            TextBoxMidRangeFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17893386   'Cross Bar?, near net Girl view?, player synchro?
+            TextBoxLongHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893394
+            TextBoxLongNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893399
+            TextBoxLongFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17893562 'camera angle and modulator
+            TextBoxAnglePitch.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893486
+            TextBoxAngleWide.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893410
+            TextBoxAnglelLong.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893334
+            TextBoxAngleMidRange.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17893866
+            TextBoxAngleLiveBroad.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893638
+            TextBoxAngleBlimp.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17894246
+            TextBoxAngleVertiWide.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17894322
+            TextBoxAnglePlayer.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17893563
+            TextBoxModulatorPitch.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893487
+            TextBoxModulatorWide.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893411
+            TextBoxModulatorLong.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893335
+            TextBoxModulatorMidRange.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17893867
+            TextBoxModulatorLiveBroad.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17893639
+            TextBoxModulatorBlimp.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17894247
+            TextBoxModulatorVertiWide.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17894323
+            TextBoxModulatorPlayer.Text = Brr.ReadByte()
+
+            ' Each replay offset here is 6816 lower than in the other layout, e.g. 4981727 against
+            ' 4988543.
+            Brr.BaseStream.Position = 4981727 'replayshot 4981671 goal 4981699'foul
+            TextBoxReplayShot.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 4981671
+            TextBoxReplayGoal.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 4981699
+            TextBoxReplayFoul.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 4982205
+            TextBoxReplayOffside.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 15656811
+            ' ReadInt32 reads four bytes little-endian and is the only multi-byte field. The save
+            ' handler writes nothing back for it.
+            TextBoxBlurEffect.Text = Brr.ReadInt32()
+
+            ' Closed here so the block below can reopen the same path for writing.
+            Brr.Close()
+        End If
+
+        ' These lines run whatever the dialog returned.
+        CheckBoxEXE100org.Checked = True
+        OpenEXEOriginalToolStripMenuItem.Enabled = False
+        OpenEXECrackedToolStripMenuItem.Enabled = False
+        SaveEXEOriginalToolStripMenuItem.Enabled = True
+        ToolStripSave101Org.Enabled = False
+        GroupBoxCameraTye.Enabled = True
+        GroupBoxReplay.Enabled = True
+        NumericUpDownCameraAngel.Enabled = True
+        RestorePES2012CameraToolStripMenuItem.Enabled = True
+        BackupPES2012exeToolStripMenuItem.Enabled = True
+
+
+        ' The checkbox was set just above, so this block always runs.
+        If CheckBoxEXE100org.Checked = True Then
+            Dim bW = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i = 0 To (ListBoxPES12OriginalCameras.Items.Count - 1)
+                ' With single selection this makes SelectedIndex equal i. The inner loop then runs
+                ' exactly once with j = i, and ListBox.Text is that item's text.
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                For j = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    ' Item i lands at base + i, e.g. item 3 at 17893229. Each item's text must
+                    ' convert to a whole number 0 to 255.
+                    bW.BaseStream.Position = 17893226 + j * 1
+                    Dim writebyte1 As Byte = ListBoxPES12OriginalCameras.Text
+                    bW.Write(writebyte1)
+                Next
+            Next
+            bW.Close()
+        End If
+        lblLoadGame.Text = "pes2012 EXE loaded ..."
+    End Sub
+
+    ''' <summary>
+    ''' Reads the second offset layout. Every camera offset is the first layout's offset minus 3072,
+    ''' e.g. 17893462 becomes 17890390. The replay and blur offsets are plus 6816 instead, e.g.
+    ''' 4981727 becomes 4988543 and 15656811 becomes 15663627.
+    ''' </summary>
+    Private Sub ToolStripOpen100Cracked_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripOpen100Cracked.Click
+        Dim ofd As New OpenFileDialog()
+        ofd.Filter = "Bin-File (pes2012.exe)|*.exe"
+        ofd.FileName = "pes2012.exe"
+        ofd.Title = "Datei " & ChrW(214) & "ffnen"
+
+        Dim res As Boolean = ofd.ShowDialog() = DialogResult.OK
+
+        If (res) Then
+            Dim fname As String = ofd.FileName
+            TextBoxPfad.Text = fname
+            Dim Brr As BinaryReader = New BinaryReader(ofd.OpenFile(), System.Text.Encoding.Default)
+
+            Brr.BaseStream.Position = 17890390    '1. Value Object = Normal / Vision{normal, runner} / (Wide Normal)
+            TextBoxNormalWideHeight.Text = Brr.ReadByte()  'Normalwide height*
+            Brr.BaseStream.Position = 17890398
+            TextBoxNormalwideNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890403
+            TextBoxNormalWideFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17890542   '(Wide Blimp, Overhead (4th View))runner?, blimp?
+            TextBoxNormalBlimpHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890550
+            TextBoxNormalBlimpNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890555
+            TextBoxNormalBlimpFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17890466  '(Player View, Side Fly) Vision?, runner ?, side fly ?
+            TextBoxPitchHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890474
+            TextBoxPitchNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890479
+            TextBoxPitchFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17891150   '(Wide FIFA Style)
+            TextBoxVertWideHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17891158
+            TextBoxVertWideNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17891163
+            TextBoxVertWideFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17891226
+            TextBoxPlayHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17891234
+            TextBoxPlayNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17891239
+            TextBoxPlayFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17890770
+            TextBoxLiveBroadHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890778
+            TextBoxLiveBroadNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890783
+            TextBoxLiveBroadFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17890238
+            TextBoxMidRangeHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890246
+            TextBoxMidRangeNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890251
+            TextBoxMidRangeFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17890314
+            TextBoxLongHeight.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890322
+            TextBoxLongNear.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890327
+            TextBoxLongFar.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17890490 'camera angle and modulator
+            TextBoxAnglePitch.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890414
+            TextBoxAngleWide.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890338
+            TextBoxAnglelLong.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890262
+            TextBoxAngleMidRange.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17890794
+            TextBoxAngleLiveBroad.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890566
+            TextBoxAngleBlimp.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17891174
+            TextBoxAngleVertiWide.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17891250
+            TextBoxAnglePlayer.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17890491
+            TextBoxModulatorPitch.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890415
+            TextBoxModulatorWide.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890339
+            TextBoxModulatorLong.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890263
+            TextBoxModulatorMidRange.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17890795
+            TextBoxModulatorLiveBroad.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17890567
+            TextBoxModulatorBlimp.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 17891175
+            TextBoxModulatorVertiWide.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 17891251
+            TextBoxModulatorPlayer.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 4988543
+            TextBoxReplayShot.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 4988487
+            TextBoxReplayGoal.Text = Brr.ReadByte()
+            Brr.BaseStream.Position = 4988515
+            TextBoxReplayFoul.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 4989021
+            TextBoxReplayOffside.Text = Brr.ReadByte()
+
+            Brr.BaseStream.Position = 15663627
+            TextBoxBlurEffect.Text = Brr.ReadInt32()
+
+            Brr.Close()
+        End If
+
+        CheckBoxEXE100cracked.Checked = True
+        OpenEXEOriginalToolStripMenuItem.Enabled = False
+        OpenEXECrackedToolStripMenuItem.Enabled = False
+        SaveEXECrackedToolStripMenuItem.Enabled = True
+        ToolStripSave101Cracked.Enabled = False
+        GroupBoxCameraTye.Enabled = True
+        NumericUpDownCameraAngel.Enabled = True
+        RestorePES2012CameraToolStripMenuItem.Enabled = True
+        BackupPES2012exeToolStripMenuItem.Enabled = True
+
+        If CheckBoxEXE100cracked.Checked = True Then
+            Dim bW = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            For i = 0 To (ListBoxPES12OriginalCameras.Items.Count - 1)
+                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                For j = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    ' 17890154 is 17893226 minus 3072, the same shift as the camera fields in this
+                    ' layout.
+                    bW.BaseStream.Position = 17890154 + j * 1
+                    Dim writebyte1 As Byte = ListBoxPES12OriginalCameras.Text
+                    bW.Write(writebyte1)
+                Next
+            Next
+            bW.Close()
+        End If
+        lblLoadGame.Text = "pes2012 cracked EXE loaded ..."
+    End Sub
+
+End Class
+End Namespace
