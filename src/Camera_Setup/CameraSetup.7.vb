@@ -9,7 +9,7 @@ Partial Public Class CameraSetup
     ''' On .NET Framework, Process.Start with a URL goes through the shell, so the default handler
     ''' for the link opens it.
     ''' </summary>
-    Private Sub DaldezanetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DaldezanetToolStripMenuItem.Click
+    Private Sub DaldezanetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PescornernetToolStripMenuItem.Click
         Dim PC As Process
         PC = Process.Start("http://www.camera-community.example")
     End Sub
