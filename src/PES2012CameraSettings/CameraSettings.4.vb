@@ -261,7 +261,7 @@ Partial Public Class CameraSettings
      
     End Sub
 
-    Private Sub SaveEXECrackedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveEXECrackedToolStripMenuItem.Click
+    Private Sub SaveEXECrackedToolStripMenuItem_Click(sender As Object, e As EventArgs)
     
         ' FileMode.Open requires the file at TextBoxPfad to exist already. Each write below puts
         ' one byte at a fixed absolute offset, so the file keeps its length and only those bytes
