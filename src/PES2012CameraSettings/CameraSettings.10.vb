@@ -625,9 +625,7 @@ Partial Public Class CameraSettings
         RestorePES2012CameraToolStripMenuItem.Enabled = True
         BackupPES2012exeToolStripMenuItem.Enabled = True
 
-        ' CheckBoxEXE130cracked is a different box from the one checked above, and nothing in this
-        ' handler sets it. This block runs only if it was already checked.
-        If CheckBoxEXE130cracked.Checked = True Then
+        If CheckBoxEXE160cracked.Checked = True Then
 
             ' The file is reopened for read and write with no sharing. The reader above is already
             ' closed by this point.
@@ -643,8 +641,8 @@ Partial Public Class CameraSettings
                 ' that index.
                 For x = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                    Const AddresHC = 17975250
-                    ' One byte per item, for example item 3 goes to 17975250 + 3 = 17975253.
+                    Const AddresHC = 17969090
+                    ' One byte per item, for example item 3 goes to 17969090 + 3 = 17969093.
                     binaryWriterHandleEXE130.BaseStream.Position = AddresHC + (x * 1)
 
                     ' ListBox.Text is the selected item's text. It must be a whole number from 0

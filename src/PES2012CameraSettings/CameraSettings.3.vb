@@ -620,9 +620,9 @@ Partial Public Class CameraSettings
             NumericUpDownHeight.Text = TextBoxVertWideHeight.Text
             NumericUpDownNearSide.Text = TextBoxVertWideNear.Text
             NumericUpDownFarSide.Text = TextBoxVertWideFar.Text
-            'PES2012 Camera Angle normal wide
-            NumericUpDownCameraAngel.Text = TextBoxAngleWide.Text
-            NumericUpDownCameraModulator.Text = TextBoxModulatorWide.Text
+            'PES2012 Camera Angle vertical wide
+            NumericUpDownCameraAngel.Text = TextBoxAngleVertiWide.Text
+            NumericUpDownCameraModulator.Text = TextBoxModulatorVertiWide.Text
         End If
         'PES2012 Camera types e.g. Player etc
         If ComboBoxCamera.Text = "Camera Type: Player" Then

@@ -605,7 +605,7 @@ Partial Public Class CameraSettings
         BackupPES2012exeToolStripMenuItem.Enabled = True
 
 
-        If CheckBoxEXE110cracked.Checked = True Then
+        If CheckBoxEXE120cracked.Checked = True Then
             Dim byteindex As Integer
             Dim bywert As Byte
             Dim adendex As Integer

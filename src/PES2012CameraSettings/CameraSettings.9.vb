@@ -581,10 +581,7 @@ Partial Public Class CameraSettings
         RestorePES2012CameraToolStripMenuItem.Enabled = True
         BackupPES2012exeToolStripMenuItem.Enabled = True
 
-        ' The write block depends on CheckBoxEXE130org, not on CheckBoxEXE160org, which is the
-        ' checkbox this handler ticks. It therefore runs only if CheckBoxEXE130org was checked by
-        ' some other means.
-        If (CheckBoxEXE130org.Checked) Then
+        If (CheckBoxEXE160org.Checked) Then
 
             Dim binary_Writer As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
 
