@@ -113,7 +113,7 @@ Partial Public Class CameraSetup
     ''' Startup state: a default camera type is shown, and the camera, penalty, kick-off cinematics
     ''' and import controls start locked.
     ''' </summary>
-    Private Sub CameraSetup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CameraSetup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The combo box still shows this text after it is disabled below.
         ComboBoxCameraType.Text = "Normal Close"
