@@ -26,14 +26,14 @@ Partial Public Class CameraSetup
 
                 ' Each value is one unsigned byte. The implicit Byte to String conversion puts 0
                 ' to 255 into the text box as decimal text.
-                br.BaseStream.Position = 16437802UI
+                br.BaseStream.Position = 16439842UI
                 TextBoxNormalCloseHeight.Text = br.ReadByte()
                 br.BaseStream.Position = 16439850UI
                 TextBoxNormalCloseNear.Text = br.ReadByte()
                 br.BaseStream.Position = 16439855UI
                 TextBoxNormalCloseFar.Text = br.ReadByte()
 
-                ' From here on, each camera has its Height, then Near 8 bytes later and Far 13
+                ' Each camera has its Height, then Near 8 bytes later and Far 13
                 ' bytes later, as in 16439878, 16439886, 16439891. The next camera starts 36 bytes
                 ' on, at 16439914.
                 br.BaseStream.Position = 16439878UI

@@ -17,8 +17,8 @@ Partial Public Class CameraSetup
             ' written below change. Every other byte of the executable stays as it was.
             EXENON10 = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
 
-            '16437802 --> NormalClose
-            EXENON10.BaseStream.Position = 16437802
+            '16439842 --> NormalClose
+            EXENON10.BaseStream.Position = 16439842
             ' CByte accepts 0 to 255. Empty or non-numeric text throws, and so does anything out
             ' of range. A throw ends the handler, and bytes written before it stay in the file.
             ' Decimal text is rounded half to even, so "12.5" writes 12 and "13.5" writes 14.
@@ -37,7 +37,7 @@ Partial Public Class CameraSetup
 
             '16439878 --> NormalMedium
             EXENON10.BaseStream.Position = 16439878
-            ' From this camera on, each view here takes Height, Height + 8 for Near and Near + 5
+            ' Each view here takes Height, Height + 8 for Near and Near + 5
             ' for Far. Example: 16439878, 16439886, 16439891.
             Dim NormalMediumHeightArray As Byte = CByte(TextBoxNormalMediumHeight.Text)
             EXENON10.Write(NormalMediumHeightArray)
@@ -425,8 +425,8 @@ Partial Public Class CameraSetup
             Dim PlayerFarArray As Byte = CByte(TextBoxPlayerFar.Text)
             EXENON11.Write(PlayerFarArray)
 
-            ' These dummy targets are again Near + 1 for Vertical Wide (16437626 + 1) and Player
-            ' (16437662 + 1).
+            ' These dummy targets are again Near + 1 for Vertical Wide (16437626 + 1), Normal Close
+            ' (16437194 + 1) and Player (16437662 + 1).
             If ComboBoxCameraType.Text = "Vertical Wide" Then
                 '16437627 --> Vertical Wide
                 EXENON11.BaseStream.Position = 16437627
@@ -435,8 +435,8 @@ Partial Public Class CameraSetup
             End If
 
             If ComboBoxCameraType.Text = "Normal Close" Then
-                '16441291 --> Normal Close 
-                EXENON11.BaseStream.Position = 16441291
+                '16437195 --> Normal Close 
+                EXENON11.BaseStream.Position = 16437195
                 Dim CameraDummy_16439851ArrayNC As Byte = CByte(TextBoxDummy.Text)
                 EXENON11.Write(CameraDummy_16439851ArrayNC)
             End If
@@ -603,8 +603,8 @@ Partial Public Class CameraSetup
                 ' FileMode.Open again leaves all bytes untouched except those written below.
                 EXENON11 = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
 
-                '16437802 --> NormalClose
-                EXENON11.BaseStream.Position = 16437802
+                '16439842 --> NormalClose
+                EXENON11.BaseStream.Position = 16439842
                 ' This block uses the same camera offsets as the first manual block, not those of
                 ' the block just above.
                 Dim NormalCloseHeghtArray As Byte = CByte(TextBoxNormalCloseHeight.Text)

@@ -92,9 +92,7 @@ Partial Public Class CameraSetup
             Dim TV2High As Byte = CByte(TextBoxTV2Height.Text)
             Writer.Write(TV2High)
 
-            ' Here the Vertical Wide height and Near are 216 bytes apart (16438018 to 16438234),
-            ' not the 8 bytes of the other blocks.
-            Writer.BaseStream.Position = 16438018 ' Vertical Wide
+            Writer.BaseStream.Position = 16438226 ' Vertical Wide
             Dim VWideHeight As Byte = CByte(TextBoxVWideHeight.Text)
             Writer.Write(VWideHeight)
 
@@ -277,8 +275,7 @@ Partial Public Class CameraSetup
             Dim Writer As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open)) ' pes2011.exe in Writer laden
 
             ' Each camera offset in this branch is the first branch's offset plus 2464, e.g.
-            ' 16437794 + 2464 = 16440258. The Vertical Wide height is the one that differs by
-            ' another amount (16440690 against 16438018).
+            ' 16437794 + 2464 = 16440258.
             Writer.BaseStream.Position = 16440258 ' Normalclose
             Dim NormalCloseHeight As Byte = CByte(TextBoxNormalCloseHeight.Text)
             Writer.Write(NormalCloseHeight)
@@ -578,7 +575,7 @@ Partial Public Class CameraSetup
                 Dim TV2_Height As Byte = CByte(TextBoxTV2Height.Text)
                 Writer.Write(TV2_Height)
 
-                Writer.BaseStream.Position = 16438018 ' Vertical Wide
+                Writer.BaseStream.Position = 16438226 ' Vertical Wide
                 Dim VW_Height As Byte = CByte(TextBoxVWideHeight.Text)
                 Writer.Write(VW_Height)
 

@@ -208,10 +208,9 @@ Partial Public Class CameraSetup
             Next
             w_normalClosePow1.Close()
             Dim r_normalClosePow1 As New BinaryReader(File.Open(TextBoxPfad.Text, FileMode.Open))
-            ' The read offsets in this block are not derived from the write base 16441272. From
-            ' Near onward they equal the first block's offsets plus 2048: 16437802 + 2048 =
-            ' 16439850.
-            r_normalClosePow1.BaseStream.Position = 16437802
+            ' The read offsets in this block are not derived from the write base 16441272. They
+            ' equal the first block's offsets plus 2048: 16437794 + 2048 = 16439842.
+            r_normalClosePow1.BaseStream.Position = 16439842
             TextBoxNormalCloseHeight.Text = r_normalClosePow1.ReadByte
             r_normalClosePow1.BaseStream.Position = 16439850
             TextBoxNormalCloseNear.Text = r_normalClosePow1.ReadByte

@@ -9,7 +9,7 @@ Partial Public Class cinematicpreview
     Private Sub cinematicpreview_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The picture is read from the program's startup folder each time this form loads.
-        PictureBox1.ImageLocation = Application.StartupPath & ".\data\pic\aerialcam.jpg"
+        PictureBox1.ImageLocation = Application.StartupPath & "/data/pic/aerialcam.jpg"
     End Sub
 End Class
 End Namespace

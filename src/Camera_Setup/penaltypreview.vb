@@ -6,7 +6,7 @@ Public Class penaltypreview
     ''' </summary>
     Private Sub penaltypreview_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' picture of penalty camera view
-        PictureBox1.ImageLocation = Application.StartupPath + ".\data\pic\penalty.jpg"
+        PictureBox1.ImageLocation = Application.StartupPath + "/data/pic/penalty.jpg"
     End Sub
 
     Private Sub ButtonClosePreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClosePreview.Click
