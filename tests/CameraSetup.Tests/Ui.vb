@@ -46,19 +46,22 @@ Friend Class Ui
     End Sub
 
     Private Sub Answer(sender As Object, e As EventArgs)
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            If f Is Main OrElse Not f.Visible OrElse Not Seen.Add(f) Then Continue For
-            Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            If text IsNot Nothing Then
-                Messages.Add(CStr(text.GetValue(f)))
-                f.Close()
-            ElseIf Answers.Count > 0 Then
-                Answers.Dequeue()(f)
-            Else
-                Messages.Add("unexpected " & f.Text)
-                f.Close()
-            End If
-        Next
+        ' Only the newest window takes input: a dialog that shows a message box from its Load waits
+        ' beneath it.
+        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault()
+        If f Is Nothing OrElse f Is Main OrElse Not f.Visible OrElse Not Seen.Add(f) Then Return
+        Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If text IsNot Nothing Then
+            Messages.Add(CStr(text.GetValue(f)))
+            f.Close()
+        ElseIf Answers.Count > 0 Then
+            ' Answered after this tick, so that a message box the answer opens gets its own tick.
+            Dim answer = Answers.Dequeue()
+            f.BeginInvoke(Sub() answer(f))
+        Else
+            Messages.Add("unexpected " & f.Text)
+            f.Close()
+        End If
     End Sub
 
     ''' <summary>Answers a file dialog with this path.</summary>

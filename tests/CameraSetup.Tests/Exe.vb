@@ -1,0 +1,56 @@
+''' <summary>
+''' A synthetic executable file made at run time: 20 MB of zeros with a known byte at every offset
+''' the program reads (the cameras of the four layouts, the manual penalty and the angle).
+''' </summary>
+Friend Module Exe
+    ''' <summary>Camera offsets from the table base, in the order of Fields: Normal Close to Player.</summary>
+    Friend ReadOnly Rel As Integer() = {10, 18, 23, 46, 54, 59, 82, 90, 95, 118, 126, 131, 190, 198, 203, 222, 442, 450, 455, 478, 486, 491}
+    Friend ReadOnly Base As New Dictionary(Of String, Integer) From {{"DVD 1.0", 16437784}, {"DVD 1.01", 16440248}, {"non DVD 1.0", 16439832}, {"non DVD 1.01", 16437176}}
+    Friend Const PenaltyFar = 18993578, PenaltyNear = 18993633, Angle = 10656073
+
+    Function Known(offset As Integer) As Byte
+        Return CByte(1 + offset Mod 251)
+    End Function
+
+    Function Make() As String
+        Dim bytes(20 * 1024 * 1024 - 1) As Byte
+        For Each o In Base.Values.SelectMany(Function(b) Rel.Select(Function(r) b + r)).Concat({PenaltyFar, PenaltyNear, Angle})
+            bytes(o) = Known(o)
+        Next
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "camerasetup-" & Guid.NewGuid().ToString("N"), "pes2011.exe")
+        Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
+        File.WriteAllBytes(path, bytes)
+        Return path
+    End Function
+
+    ''' <summary>The bytes of the file that differ from the freshly made one, by offset.</summary>
+    Function Changes(path As String) As Dictionary(Of Integer, Byte)
+        Dim now = File.ReadAllBytes(path), made = File.ReadAllBytes(Make())
+        Return Enumerable.Range(0, now.Length).Where(Function(i) now(i) <> made(i)).ToDictionary(Function(i) i, Function(i) now(i))
+    End Function
+
+    Function Fields(m As Camera_Setup.CameraSetup) As String()
+        Return {m.TextBoxNormalCloseHeight, m.TextBoxNormalCloseNear, m.TextBoxNormalCloseFar, m.TextBoxNormalMediumHeight, m.TextBoxNormalMediumNear, m.TextBoxNormalMediumFar,
+                m.TextBoxNormalLongHeight, m.TextBoxNormalLongNear, m.TextBoxNormalLongFar, m.TextBoxWideHeight, m.TextBoxWideNear, m.TextBoxWideFar,
+                m.TextBoxTV1Height, m.TextBoxTV1Near, m.TextBoxTV1Far, m.TextBoxTV2Height, m.TextBoxVWideHeight, m.TextBoxVWideNear, m.TextBoxVWideFar,
+                m.TextBoxPlayerHeight, m.TextBoxPlayerNear, m.TextBoxPlayerFar}.Select(Function(t) t.Text).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Chooses the executable as a user does (the DVD or non-DVD box, then its version), the
+    ''' manual source, and opens a fresh synthetic file; returns its path.
+    ''' </summary>
+    Function Open(u As Ui, layout As String) As String
+        Dim m = u.Main, path = Make(), dvd = layout.StartsWith("DVD")
+        u.Expect(Ui.Tick("CheckBoxEXE1" & If(layout.EndsWith("1.0"), "0", "1") & If(dvd, "", "non")))
+        If dvd Then m.CheckBoxEXE1.Checked = True Else m.CheckBoxEXECrack.Checked = True
+        m.RadioButtonManuell.Checked = True
+        u.Expect(Ui.PickFile(path))
+        If dvd Then m.OpenEXEToolStripMenuItem1.PerformClick() Else m.OpenEXEToolStripMenuItemcracked.PerformClick()
+        Return path
+    End Function
+
+    Sub Save(u As Ui)
+        If u.Main.CheckBoxEXE1.Checked Then u.Main.SaveEXEToolStripMenuItem1.PerformClick() Else u.Main.SaveEXEToolStripMenuItemcracked.PerformClick()
+    End Sub
+End Module

@@ -1,0 +1,257 @@
+Imports Camera_Setup
+
+Public Class JobTests
+    Const Saved = "pes2011.exe saved..."
+
+    Public Shared ReadOnly Layouts As TheoryData(Of String) = New TheoryData(Of String) From {"DVD 1.0", "DVD 1.01", "non DVD 1.0", "non DVD 1.01"}
+
+    <Fact>
+    Public Sub Non_DVD_box_asks_for_the_version_and_the_manual_source_offers_open()
+        Ui.Run(Sub(u)
+                   Dim m = u.Main
+                   u.Expect(Ui.Tick("CheckBoxEXE10non"))
+                   m.CheckBoxEXECrack.Checked = True
+                   Assert.True(m.CheckBoxEXEnon10Load.Checked And m.OpenEXEToolStripMenuItemcracked.Available And Not m.CheckBoxEXE1.Enabled)
+                   Assert.False(m.OpenEXEToolStripMenuItemcracked.Enabled)
+                   m.RadioButtonManuell.Checked = True
+                   Assert.True(m.OpenEXEToolStripMenuItemcracked.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub INI_source_without_the_file_says_so()
+        ' Under the test host, Application.StartupPath is the host's folder, which has no data folder.
+        Ui.Run(Sub(u)
+                   u.Expect(Ui.Tick("CheckBoxEXE10"))
+                   u.Main.CheckBoxEXE1.Checked = True
+                   u.Main.RadioButtonINI.Checked = True
+                   Assert.Equal({"INI File in the data folder does not exist..."}, u.Messages)
+                   Assert.True(u.Main.GroupBoxSelect.Enabled)
+                   Assert.False(u.Main.SaveEXEToolStripMenuItem1.Enabled)
+               End Sub)
+    End Sub
+
+    <Theory, MemberData(NameOf(Layouts))>
+    Public Sub Open_reads_the_cameras_of_the_layout_the_penalty_and_the_angle(layout As String)
+        Ui.Run(Sub(u)
+                   Dim m = u.Main
+                   Open(u, layout)
+                   Assert.Equal(Rel.Select(Function(r) Known(Base(layout) + r).ToString()), Fields(m))
+                   Assert.Equal({Known(PenaltyFar).ToString(), Known(PenaltyNear).ToString(), Known(Angle).ToString()}, {m.TextBoxPenaltyManuallyFar.Text, m.TextBoxPenaltyManuallyNear.Text, m.TextBoxAngel1.Text})
+                   Assert.True(m.ButtonAccept.Enabled And m.GroupBoxPenalty.Enabled And m.GroupBoxKickOffCinematics.Enabled And m.GroupBoxPES2010.Enabled And m.CheckBoxLoadEXE.Checked)
+                   Assert.True(If(layout.StartsWith("DVD"), m.SaveEXEToolStripMenuItem1, m.SaveEXEToolStripMenuItemcracked).Enabled)
+                   Assert.False(m.GroupBoxSelect.Enabled)
+                   Assert.Empty(u.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Each_camera_type_shows_its_values_and_accept_copies_the_edit_back()
+        Ui.Run(Sub(u)
+                   Dim m = u.Main
+                   Open(u, "DVD 1.0")
+                   Dim f = Fields(m)
+                   For i = 0 To 7
+                       m.ComboBoxCameraType.SelectedIndex = i
+                       Dim shown = {m.NumericUpDownHeight.Text, m.NumericUpDownNearSide.Text, m.NumericUpDownFarSide.Text}
+                       Dim k = If(i < 5, 3 * i, If(i = 5, 15, 3 * i - 2))
+                       Assert.Equal(If(i = 5, {f(15), "", ""}, {f(k), f(k + 1), f(k + 2)}), shown)
+                   Next
+                   m.NumericUpDownHeight.Value = 1 : m.NumericUpDownNearSide.Value = 2 : m.NumericUpDownFarSide.Value = 3
+                   m.RadioButtonPenaltyManually.Checked = True
+                   m.NumericUpDownPenaltyManualyHeight.Value = 40 : m.NumericUpDownPenaltyManualyNear.Value = 41
+                   m.NumericUpDownCameraAngel.Value = 42
+                   m.ButtonAccept.PerformClick()
+                   Assert.Equal({"1", "2", "3"}, Fields(m).Skip(19))
+                   Assert.Equal({"40", "41", "42"}, {m.TextBoxPenaltyManuallyNear.Text, m.TextBoxPenaltyManuallyFar.Text, m.TextBoxAngel1.Text})
+                   Assert.Equal({"Camera Settings changed..." & vbLf & "Do not forget to save your EXE to apply the change !"}, u.Messages)
+               End Sub)
+    End Sub
+
+    <Theory, MemberData(NameOf(Layouts))>
+    Public Sub Load_edit_accept_save_changes_exactly_the_edited_bytes(layout As String)
+        ' Normal Close also writes the dummy byte after its near byte: "0" over a zero byte.
+        Ui.Run(Sub(u)
+                   Dim m = u.Main, path = Open(u, layout), b = Base(layout)
+                   m.NumericUpDownHeight.Value = 11 : m.NumericUpDownNearSide.Value = 22 : m.NumericUpDownFarSide.Value = 33
+                   m.ButtonAccept.PerformClick()
+                   Save(u)
+                   Assert.Equal(New Dictionary(Of Integer, Byte) From {{b + 10, 11}, {b + 18, 22}, {b + 23, 33}}, Changes(path))
+                   Assert.Equal(Saved, u.Messages.Last())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Dummy_byte_of_non_DVD_1_01_Normal_Close_follows_its_near_byte()
+        Ui.Run(Sub(u)
+                   Dim path = Open(u, "non DVD 1.01")
+                   u.Main.TextBoxDummy.Text = "7"
+                   Save(u)
+                   Assert.Equal(New Dictionary(Of Integer, Byte) From {{16437195, 7}}, Changes(path))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Save_writes_the_chosen_penalty_preset_or_manual_values()
+        Ui.Run(Sub(u)
+                   Dim m = u.Main, path = Open(u, "non DVD 1.0")
+                   m.TextBoxPenaltyMW1.Text = "300" : m.TextBoxPenaltyMW2.Text = "301" : m.TextBoxPenaltyMW3.Text = "5" : m.TextBoxPenaltyMW4.Text = "6" : m.TextBoxPenaltyMW5.Text = "302"
+                   m.RadioButtonPenaltyModdingway.Checked = True
+                   Save(u)
+                   Assert.Equal(New Dictionary(Of Integer, Byte) From {
+                       {19018216, 44}, {19018217, 1}, {19018004, 45}, {19018005, 1}, {19018277, 5}, {19018281, 6}, {19018284, 46}, {19018285, 1},
+                       {19018376, 44}, {19018377, 1}, {19018420, 45}, {19018421, 1}, {19018437, 5}, {19018441, 6}, {19018444, 46}, {19018445, 1}}, Changes(path))
+               End Sub)
+        Ui.Run(Sub(u)
+                   Dim m = u.Main, path = Open(u, "DVD 1.0")
+                   m.RadioButtonPenaltyManually.Checked = True
+                   m.NumericUpDownPenaltyManualyHeight.Value = 40 : m.NumericUpDownPenaltyManualyNear.Value = 41
+                   m.ButtonAccept.PerformClick()
+                   Save(u)
+                   Assert.Equal(New Dictionary(Of Integer, Byte) From {{18993629, 41}, {18993633, 40}, {18993789, 41}, {18993793, 40}}, Changes(path))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Save_writes_the_angle_tables_when_ticked()
+        Ui.Run(Sub(u)
+                   Dim m = u.Main, path = Open(u, "DVD 1.0")
+                   m.ListBoxAngel1.Items.AddRange({"5", "6"})
+                   m.ListBoxAngel2.Items.AddRange({"7", "8", "9"})
+                   m.CheckBoxSetAngel.Checked = True
+                   m.NumericUpDownCameraAngel.Value = 42
+                   m.ButtonAccept.PerformClick()
+                   Save(u)
+                   Assert.Equal(New Dictionary(Of Integer, Byte) From {{10655889, 5}, {10655890, 6}, {10656072, 7}, {Angle, 42}, {10656074, 9}}, Changes(path))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Save_writes_the_chosen_kickoff_list()
+        Ui.Run(Sub(u)
+                   Dim m = u.Main, path = Open(u, "non DVD 1.01")
+                   m.ListBoxMWCinematic.Items.AddRange({"1", "2"})
+                   m.ListBoxDisableKickOffCine.Items.Add("9")
+                   m.RadioButtonIntroModdingway.Checked = True
+                   Save(u)
+                   Assert.Equal(New Dictionary(Of Integer, Byte) From {{19025576, 1}, {19025577, 2}}, Changes(path))
+                   m.RadioButtonDisableCinematics.Checked = True
+                   Save(u)
+                   Assert.Equal(New Dictionary(Of Integer, Byte) From {{19025576, 9}, {19025577, 2}}, Changes(path))
+               End Sub)
+    End Sub
+
+    <Theory, InlineData("DVD 1.0"), InlineData("non DVD 1.0")>
+    Public Sub Save_from_the_INI_source_asks_for_the_executable_and_writes_the_1_0_layout(layout As String)
+        Ui.Run(Sub(u)
+                   Dim m = u.Main, path = Make(), dvd = layout.StartsWith("DVD")
+                   u.Expect(Ui.Tick(If(dvd, "CheckBoxEXE10", "CheckBoxEXE10non")))
+                   If dvd Then m.CheckBoxEXE1.Checked = True Else m.CheckBoxEXECrack.Checked = True
+                   m.RadioButtonINI.Checked = True
+                   ' The test host has no data/Camera.ini beside it (see above): put in what the INI
+                   ' source fills in from it and unlocks.
+                   Dim boxes = {m.TextBoxNormalCloseHeight, m.TextBoxNormalCloseNear, m.TextBoxNormalCloseFar, m.TextBoxNormalMediumHeight, m.TextBoxNormalMediumNear, m.TextBoxNormalMediumFar,
+                                m.TextBoxNormalLongHeight, m.TextBoxNormalLongNear, m.TextBoxNormalLongFar, m.TextBoxWideHeight, m.TextBoxWideNear, m.TextBoxWideFar,
+                                m.TextBoxTV1Height, m.TextBoxTV1Near, m.TextBoxTV1Far, m.TextBoxTV2Height, m.TextBoxVWideHeight, m.TextBoxVWideNear, m.TextBoxVWideFar,
+                                m.TextBoxPlayerHeight, m.TextBoxPlayerNear, m.TextBoxPlayerFar}
+                   For i = 0 To 21 : boxes(i).Text = CStr(100 + i) : Next
+                   m.SaveEXEToolStripMenuItem1.Enabled = True : m.SaveEXEToolStripMenuItemcracked.Enabled = True
+                   u.Expect(Ui.PickFile(path))
+                   Save(u)
+                   Dim b = Base(If(dvd, "DVD 1.0", "non DVD 1.0"))
+                   Dim now = File.ReadAllBytes(path)
+                   Assert.Equal(Enumerable.Range(100, 22).Select(Function(v) CByte(v)), Rel.Select(Function(r) now(b + r)))
+                   Assert.Equal(path, m.TextBoxPfad.Text)
+                   Assert.Equal(Saved, u.Messages.Last())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Restore_needs_a_loaded_EXE_then_puts_the_factory_values_into_the_fields()
+        Ui.Run(Sub(u)
+                   Dim m = u.Main
+                   m.RestoreOriginalSettingsToolStripMenuItem.PerformClick()
+                   Assert.Equal({"please load your EXE..."}, u.Messages)
+                   Open(u, "DVD 1.0")
+                   Dim shown As String() = Nothing
+                   u.Expect(Sub(f)
+                                Dim r = CType(f, restore)
+                                r.ComboBoxCameraTypeRestore.Text = "Vertical Wide"
+                                shown = {r.NumericUpDownHeightRestore.Text, r.NumericUpDownNearSideRestore.Text, r.NumericUpDownFarSideRestore.Text}
+                                r.ButtonAcceptRestore.PerformClick()
+                            End Sub)
+                   m.RestoreOriginalSettingsToolStripMenuItem.PerformClick()
+                   Assert.Equal({"153", "128", "198"}, shown)
+                   Assert.Equal(shown, Fields(m).Skip(16).Take(3))
+                   Assert.Equal("Camera Settings restored..." & vbLf & "Do not forget to save your EXE to apply the change !", u.Messages.Last())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Import_of_the_2010_camera_writes_its_list_at_the_table_base_and_reads_it_back()
+        Ui.Run(Sub(u)
+                   Dim m = u.Main, path = Open(u, "DVD 1.0")
+                   m.ListBoxPES2010Camera.Items.AddRange(Enumerable.Range(0, 492).Select(Function(i) CStr(1 + i Mod 200)).ToArray())
+                   m.CheckBoximportPES10.Checked = True
+                   Assert.Equal(Rel.Select(Function(r) CStr(1 + r Mod 200)), Fields(m))
+                   Assert.All(Changes(path), Sub(c) Assert.Equal(CByte(1 + (c.Key - 16437784) Mod 200), c.Value))
+                   Assert.False(m.CheckBoximportPES10.Enabled)
+                   Assert.Equal("PES 2010 Kamera imported", u.Messages.Last())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Restore_of_the_2011_camera_writes_its_list_at_the_table_base_and_reads_it_back()
+        Ui.Run(Sub(u)
+                   Dim m = u.Main, path = Open(u, "DVD 1.01")
+                   m.ListBoxPES2011Camera.Items.AddRange(Enumerable.Range(0, 492).Select(Function(i) CStr(1 + i Mod 200)).ToArray())
+                   m.RestorePES2011CameraToolStripMenuItem.PerformClick()
+                   Assert.Equal(Rel.Select(Function(r) CStr(1 + r Mod 200)), Fields(m))
+                   Assert.All(Changes(path), Sub(c) Assert.Equal(CByte(1 + (c.Key - 16440248) Mod 200), c.Value))
+                   Assert.Equal("PES 2011 Kamera restored", u.Messages.Last())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Preview_links_open_their_picture_from_the_data_folder_and_close()
+        Ui.Run(Sub(u)
+                   Dim pictures As New List(Of String)
+                   For Each link In {u.Main.LinkLabelPenalty, u.Main.LinkLabelMWCinematics}
+                       u.Expect(Sub(f)
+                                    pictures.Add(CType(f.Controls("PictureBox1"), PictureBox).ImageLocation)
+                                    CType(f.Controls("ButtonClosePreview"), Button).PerformClick()
+                                End Sub)
+                       GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+                   Next
+                   Assert.Equal({Application.StartupPath & "/data/pic/penalty.jpg", Application.StartupPath & "/data/pic/aerialcam.jpg"}, pictures)
+                   Assert.Equal(1, Application.OpenForms.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Button1_writes_the_disable_list_one_item_a_line()
+        Ui.Run(Sub(u)
+                   Open(u, "DVD 1.0")
+                   u.Main.ListBoxDisableKickOffCine.Items.AddRange({"3", "4"})
+                   ' Its file is "Z:\Datei.txt": under MONO_IOMAP=all that is Datei.txt in a folder "Z:" of
+                   ' the current folder.
+                   Dim here = Environment.CurrentDirectory, folder = IO.Path.GetDirectoryName(Make())
+                   Directory.CreateDirectory(IO.Path.Combine(folder, "Z:"))
+                   Environment.CurrentDirectory = folder
+                   Try
+                       u.Main.Button1.PerformClick()
+                   Finally
+                       Environment.CurrentDirectory = here
+                   End Try
+                   Assert.Equal({"3", "4"}, File.ReadAllLines(IO.Path.Combine(folder, "Z:", "Datei.txt")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Close_ends_the_program()
+        Ui.Run(Sub(u)
+                   u.Main.CloseToolStripMenuItem.PerformClick()
+                   Assert.Equal(0, Application.OpenForms.Count)
+               End Sub)
+    End Sub
+End Class
