@@ -50,6 +50,22 @@ Friend Module Exe
         Return path
     End Function
 
+    ''' <summary>
+    ''' Runs body with the shipped data/Camera.ini in Application.StartupPath, where the program
+    ''' looks for it. Under the test host that is the host's folder, not the program's, so the file
+    ''' is put there for the test and removed after it.
+    ''' </summary>
+    Sub WithIni(body As Action)
+        Dim folder = IO.Path.Combine(Application.StartupPath, "data")
+        Directory.CreateDirectory(folder)
+        File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "Camera.ini"), IO.Path.Combine(folder, "Camera.ini"), True)
+        Try
+            body()
+        Finally
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
     Sub Save(u As Ui)
         If u.Main.CheckBoxEXE1.Checked Then u.Main.SaveEXEToolStripMenuItem1.PerformClick() Else u.Main.SaveEXEToolStripMenuItemcracked.PerformClick()
     End Sub

@@ -141,29 +141,36 @@ Public Class JobTests
                End Sub)
     End Sub
 
+    Private Shared ReadOnly Factory As String() = {"186", "208", "197", "230", "4", "197", "4", "46", "197", "100", "95", "197", "11", "116", "197", "95", "153", "128", "198", "193", "21", "198"}
+
+    <Fact>
+    Public Sub INI_source_fills_the_fields_from_data_Camera_ini_and_offers_save()
+        WithIni(Sub() Ui.Run(Sub(u)
+                                 Dim m = u.Main
+                                 u.Expect(Ui.Tick("CheckBoxEXE10"))
+                                 m.CheckBoxEXE1.Checked = True
+                                 m.RadioButtonINI.Checked = True
+                                 Assert.Equal(Factory, Fields(m))
+                                 Assert.True(m.SaveEXEToolStripMenuItem1.Enabled And m.GroupBoxPenalty.Enabled And m.ComboBoxCameraType.Enabled)
+                                 Assert.False(m.GroupBoxSelect.Enabled)
+                                 Assert.Empty(u.Messages)
+                             End Sub))
+    End Sub
+
     <Theory, InlineData("DVD 1.0"), InlineData("non DVD 1.0")>
     Public Sub Save_from_the_INI_source_asks_for_the_executable_and_writes_the_1_0_layout(layout As String)
-        Ui.Run(Sub(u)
-                   Dim m = u.Main, path = Make(), dvd = layout.StartsWith("DVD")
-                   u.Expect(Ui.Tick(If(dvd, "CheckBoxEXE10", "CheckBoxEXE10non")))
-                   If dvd Then m.CheckBoxEXE1.Checked = True Else m.CheckBoxEXECrack.Checked = True
-                   m.RadioButtonINI.Checked = True
-                   ' The test host has no data/Camera.ini beside it (see above): put in what the INI
-                   ' source fills in from it and unlocks.
-                   Dim boxes = {m.TextBoxNormalCloseHeight, m.TextBoxNormalCloseNear, m.TextBoxNormalCloseFar, m.TextBoxNormalMediumHeight, m.TextBoxNormalMediumNear, m.TextBoxNormalMediumFar,
-                                m.TextBoxNormalLongHeight, m.TextBoxNormalLongNear, m.TextBoxNormalLongFar, m.TextBoxWideHeight, m.TextBoxWideNear, m.TextBoxWideFar,
-                                m.TextBoxTV1Height, m.TextBoxTV1Near, m.TextBoxTV1Far, m.TextBoxTV2Height, m.TextBoxVWideHeight, m.TextBoxVWideNear, m.TextBoxVWideFar,
-                                m.TextBoxPlayerHeight, m.TextBoxPlayerNear, m.TextBoxPlayerFar}
-                   For i = 0 To 21 : boxes(i).Text = CStr(100 + i) : Next
-                   m.SaveEXEToolStripMenuItem1.Enabled = True : m.SaveEXEToolStripMenuItemcracked.Enabled = True
-                   u.Expect(Ui.PickFile(path))
-                   Save(u)
-                   Dim b = Base(If(dvd, "DVD 1.0", "non DVD 1.0"))
-                   Dim now = File.ReadAllBytes(path)
-                   Assert.Equal(Enumerable.Range(100, 22).Select(Function(v) CByte(v)), Rel.Select(Function(r) now(b + r)))
-                   Assert.Equal(path, m.TextBoxPfad.Text)
-                   Assert.Equal(Saved, u.Messages.Last())
-               End Sub)
+        WithIni(Sub() Ui.Run(Sub(u)
+                                 Dim m = u.Main, path = Make(), dvd = layout.StartsWith("DVD")
+                                 u.Expect(Ui.Tick(If(dvd, "CheckBoxEXE10", "CheckBoxEXE10non")))
+                                 If dvd Then m.CheckBoxEXE1.Checked = True Else m.CheckBoxEXECrack.Checked = True
+                                 m.RadioButtonINI.Checked = True
+                                 u.Expect(Ui.PickFile(path))
+                                 Save(u)
+                                 Dim now = File.ReadAllBytes(path)
+                                 Assert.Equal(Factory, Rel.Select(Function(r) now(Base(layout) + r).ToString()))
+                                 Assert.Equal(path, m.TextBoxPfad.Text)
+                                 Assert.Equal(Saved, u.Messages.Last())
+                             End Sub))
     End Sub
 
     <Fact>
