@@ -4,6 +4,7 @@ Imports PES2012CameraSettings
 ''' The file jobs of CameraSettings, run through the real form on a synthetic executable file.
 ''' </summary>
 Public Class FileJobsTests
+    Implements IDisposable
 
     ' Each version: its open and save items, the offset W of the Wide camera's height, and for the
     ' original EXEs the replay bytes (shot, goal, foul, offside) its loader reads and its saver writes.
@@ -33,9 +34,17 @@ Public Class FileJobsTests
     ' Height, near, far, angle and modulator sit at these distances inside a camera block.
     Private Shared ReadOnly Fields As Integer() = {0, 8, 13, 24, 25}
 
-    ' A synthetic executable of 20 MB in a new folder; its byte at offset o is o Mod 251.
-    Private Shared Function MakeExe() As String
-        Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    ' The test's own temporary folder. Its files are removed after the test; its folders stay,
+    ' since mono's file dialog opens next in the folder it last opened and warns if it is gone.
+    Private ReadOnly TestFolder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Directory.Exists(TestFolder) Then Array.ForEach(Directory.GetFiles(TestFolder, "*", SearchOption.AllDirectories), AddressOf File.Delete)
+    End Sub
+
+    ' A synthetic executable of 20 MB in a new folder of the test's; its byte at offset o is o Mod 251.
+    Private Function MakeExe() As String
+        Dim folder = Path.Combine(TestFolder, Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
         Dim data(20 * 1024 * 1024 - 1) As Byte
         For i = 0 To data.Length - 1

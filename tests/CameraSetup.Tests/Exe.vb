@@ -12,20 +12,30 @@ Friend Module Exe
         Return CByte(1 + offset Mod 251)
     End Function
 
-    Function Make() As String
+    ''' <summary>
+    ''' The folder of the synthetic files. Ui.Run removes its files after each test; its folders
+    ''' stay, since mono's file dialog opens next in the folder it last opened and warns if it is gone.
+    ''' </summary>
+    Friend ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "camerasetup-" & Guid.NewGuid().ToString("N"))
+
+    Function Made() As Byte()
         Dim bytes(20 * 1024 * 1024 - 1) As Byte
         For Each o In Base.Values.SelectMany(Function(b) Rel.Select(Function(r) b + r)).Concat({PenaltyFar, PenaltyNear, Angle})
             bytes(o) = Known(o)
         Next
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "camerasetup-" & Guid.NewGuid().ToString("N"), "pes2011.exe")
+        Return bytes
+    End Function
+
+    Function Make() As String
+        Dim path = IO.Path.Combine(Folder, Guid.NewGuid().ToString("N"), "pes2011.exe")
         Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
-        File.WriteAllBytes(path, bytes)
+        File.WriteAllBytes(path, Made())
         Return path
     End Function
 
-    ''' <summary>The bytes of the file that differ from the freshly made one, by offset.</summary>
+    ''' <summary>The bytes of the file that differ from a freshly made one, by offset.</summary>
     Function Changes(path As String) As Dictionary(Of Integer, Byte)
-        Dim now = File.ReadAllBytes(path), made = File.ReadAllBytes(Make())
+        Dim now = File.ReadAllBytes(path), made = Exe.Made()
         Return Enumerable.Range(0, now.Length).Where(Function(i) now(i) <> made(i)).ToDictionary(Function(i) i, Function(i) now(i))
     End Function
 

@@ -32,6 +32,7 @@ Friend Class Ui
                                 Finally
                                     timer.Dispose()
                                     u.Main.Dispose()
+                                    If Directory.Exists(Exe.Folder) Then Array.ForEach(Directory.GetFiles(Exe.Folder, "*", SearchOption.AllDirectories), AddressOf File.Delete)
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
