@@ -32,9 +32,7 @@ Partial Public Class CameraSetup
     ''' </summary>
     Private Sub RadioButtonINI_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonINI.CheckedChanged
 
-        ' The check uses a backslash path while the reads use "/data/Camera.ini". Windows accepts
-        ' either separator, so both refer to the same file.
-        If My.Computer.FileSystem.FileExists(Application.StartupPath & "\data\Camera.ini") Then
+        If My.Computer.FileSystem.FileExists(Application.StartupPath & "/data/Camera.ini") Then
             Dim ini = "/data/Camera.ini"
             Dim Wert As New System.Text.StringBuilder(4096)
             Dim Wert2 As New System.Text.StringBuilder(4096)

@@ -193,8 +193,7 @@ Public Class FileJobsTests
         Dim exe = MakeExe()
         Dim folder = Environment.CurrentDirectory
         Environment.CurrentDirectory = Path.GetDirectoryName(exe)
-        ' With MONO_IOMAP=all the Windows path c:\Datei.txt is the file Datei.txt in a folder c: here.
-        Directory.CreateDirectory("c:")
+        ' Under mono a backslash is part of the name: the list lands in a file "c:\Datei.txt" here.
         Try
             Using form As New CameraSettings()
                 form.Show()

@@ -240,17 +240,16 @@ Public Class JobTests
         Ui.Run(Sub(u)
                    Open(u, "DVD 1.0")
                    u.Main.ListBoxDisableKickOffCine.Items.AddRange({"3", "4"})
-                   ' Its file is "Z:\Datei.txt": under MONO_IOMAP=all that is Datei.txt in a folder "Z:" of
+                   ' Under mono a backslash is part of the name: the list lands in a file "Z:\Datei.txt" of
                    ' the current folder.
                    Dim here = Environment.CurrentDirectory, folder = IO.Path.GetDirectoryName(Make())
-                   Directory.CreateDirectory(IO.Path.Combine(folder, "Z:"))
                    Environment.CurrentDirectory = folder
                    Try
                        u.Main.Button1.PerformClick()
                    Finally
                        Environment.CurrentDirectory = here
                    End Try
-                   Assert.Equal({"3", "4"}, File.ReadAllLines(IO.Path.Combine(folder, "Z:", "Datei.txt")))
+                   Assert.Equal({"3", "4"}, File.ReadAllLines(IO.Path.Combine(folder, "Z:\Datei.txt")))
                End Sub)
     End Sub
 
