@@ -250,6 +250,7 @@ Public Class JobTests
                        Environment.CurrentDirectory = here
                    End Try
                    Assert.Equal({"3", "4"}, File.ReadAllLines(IO.Path.Combine(folder, "Z:\Datei.txt")))
+                   File.Delete(IO.Path.Combine(folder, "Z:\Datei.txt"))
                End Sub)
     End Sub
 
