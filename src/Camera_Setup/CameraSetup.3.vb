@@ -23,148 +23,154 @@ Partial Public Class CameraSetup
                 ' has no effect on ReadByte. Every position below must lie inside the file, or
                 ' ReadByte throws EndOfStreamException.
                 Dim br = New BinaryReader(openFileDialog1.OpenFile(), System.Text.Encoding.[Default])
+                Try
 
-                ' Each value is one unsigned byte. The implicit Byte to String conversion puts 0
-                ' to 255 into the text box as decimal text.
-                br.BaseStream.Position = 16439842UI
-                TextBoxNormalCloseHeight.Text = br.ReadByte()
-                br.BaseStream.Position = 16439850UI
-                TextBoxNormalCloseNear.Text = br.ReadByte()
-                br.BaseStream.Position = 16439855UI
-                TextBoxNormalCloseFar.Text = br.ReadByte()
+                    ' Each value is one unsigned byte. The implicit Byte to String conversion puts 0
+                    ' to 255 into the text box as decimal text.
+                    br.BaseStream.Position = 16439842UI
+                    TextBoxNormalCloseHeight.Text = br.ReadByte()
+                    br.BaseStream.Position = 16439850UI
+                    TextBoxNormalCloseNear.Text = br.ReadByte()
+                    br.BaseStream.Position = 16439855UI
+                    TextBoxNormalCloseFar.Text = br.ReadByte()
 
-                ' Each camera has its Height, then Near 8 bytes later and Far 13
-                ' bytes later, as in 16439878, 16439886, 16439891. The next camera starts 36 bytes
-                ' on, at 16439914.
-                br.BaseStream.Position = 16439878UI
-                TextBoxNormalMediumHeight.Text = br.ReadByte()
-                br.BaseStream.Position = 16439886UI
-                TextBoxNormalMediumNear.Text = br.ReadByte()
-                br.BaseStream.Position = 16439891UI
-                TextBoxNormalMediumFar.Text = br.ReadByte()
+                    ' Each camera has its Height, then Near 8 bytes later and Far 13
+                    ' bytes later, as in 16439878, 16439886, 16439891. The next camera starts 36 bytes
+                    ' on, at 16439914.
+                    br.BaseStream.Position = 16439878UI
+                    TextBoxNormalMediumHeight.Text = br.ReadByte()
+                    br.BaseStream.Position = 16439886UI
+                    TextBoxNormalMediumNear.Text = br.ReadByte()
+                    br.BaseStream.Position = 16439891UI
+                    TextBoxNormalMediumFar.Text = br.ReadByte()
 
-                br.BaseStream.Position = 16439914UI
-                TextBoxNormalLongHeight.Text = br.ReadByte()
-                br.BaseStream.Position = 16439922UI
-                TextBoxNormalLongNear.Text = br.ReadByte()
-                br.BaseStream.Position = 16439927UI
-                TextBoxNormalLongFar.Text = br.ReadByte()
+                    br.BaseStream.Position = 16439914UI
+                    TextBoxNormalLongHeight.Text = br.ReadByte()
+                    br.BaseStream.Position = 16439922UI
+                    TextBoxNormalLongNear.Text = br.ReadByte()
+                    br.BaseStream.Position = 16439927UI
+                    TextBoxNormalLongFar.Text = br.ReadByte()
 
-                br.BaseStream.Position = 16439950UI
-                TextBoxWideHeight.Text = br.ReadByte()
-                br.BaseStream.Position = 16439958UI
-                TextBoxWideNear.Text = br.ReadByte()
-                br.BaseStream.Position = 16439963UI
-                TextBoxWideFar.Text = br.ReadByte()
+                    br.BaseStream.Position = 16439950UI
+                    TextBoxWideHeight.Text = br.ReadByte()
+                    br.BaseStream.Position = 16439958UI
+                    TextBoxWideNear.Text = br.ReadByte()
+                    br.BaseStream.Position = 16439963UI
+                    TextBoxWideFar.Text = br.ReadByte()
 
-                ' The broadcasting cameras start 72 bytes after Wide instead of 36 (16439950 + 72
-                ' = 16440022).
-                br.BaseStream.Position = 16440022UI
-                TextBoxTV1Height.Text = br.ReadByte()
-                br.BaseStream.Position = 16440030UI
-                TextBoxTV1Near.Text = br.ReadByte()
-                br.BaseStream.Position = 16440035UI
-                TextBoxTV1Far.Text = br.ReadByte()
+                    ' The broadcasting cameras start 72 bytes after Wide instead of 36 (16439950 + 72
+                    ' = 16440022).
+                    br.BaseStream.Position = 16440022UI
+                    TextBoxTV1Height.Text = br.ReadByte()
+                    br.BaseStream.Position = 16440030UI
+                    TextBoxTV1Near.Text = br.ReadByte()
+                    br.BaseStream.Position = 16440035UI
+                    TextBoxTV1Far.Text = br.ReadByte()
 
-                ' Broadcasting 2 has only a height byte. ComboBoxCameraType_SelectedIndexChanged
-                ' disables Near and Far for it.
-                br.BaseStream.Position = 16440054UI
-                TextBoxTV2Height.Text = br.ReadByte()
+                    ' Broadcasting 2 has only a height byte. ComboBoxCameraType_SelectedIndexChanged
+                    ' disables Near and Far for it.
+                    br.BaseStream.Position = 16440054UI
+                    TextBoxTV2Height.Text = br.ReadByte()
 
-                br.BaseStream.Position = 16440274UI
-                TextBoxVWideHeight.Text = br.ReadByte()
-                br.BaseStream.Position = 16440282UI
-                TextBoxVWideNear.Text = br.ReadByte()
-                br.BaseStream.Position = 16440287UI
-                TextBoxVWideFar.Text = br.ReadByte()
+                    br.BaseStream.Position = 16440274UI
+                    TextBoxVWideHeight.Text = br.ReadByte()
+                    br.BaseStream.Position = 16440282UI
+                    TextBoxVWideNear.Text = br.ReadByte()
+                    br.BaseStream.Position = 16440287UI
+                    TextBoxVWideFar.Text = br.ReadByte()
 
-                br.BaseStream.Position = 16440310UI
-                TextBoxPlayerHeight.Text = br.ReadByte()
-                br.BaseStream.Position = 16440318UI
-                TextBoxPlayerNear.Text = br.ReadByte()
-                br.BaseStream.Position = 16440323UI
-                TextBoxPlayerFar.Text = br.ReadByte()
+                    br.BaseStream.Position = 16440310UI
+                    TextBoxPlayerHeight.Text = br.ReadByte()
+                    br.BaseStream.Position = 16440318UI
+                    TextBoxPlayerNear.Text = br.ReadByte()
+                    br.BaseStream.Position = 16440323UI
+                    TextBoxPlayerFar.Text = br.ReadByte()
 
-                ' The penalty and angle offsets are the same in both layouts. Only the camera
-                ' block moves.
-                br.BaseStream.Position = 18993578UI
-                TextBoxPenaltyManuallyFar.Text = br.ReadByte()
-                br.BaseStream.Position = 18993633UI
-                TextBoxPenaltyManuallyNear.Text = br.ReadByte()
+                    ' The penalty and angle offsets are the same in both layouts, and are those the
+                    ' save writes. Only the camera block moves.
+                    br.BaseStream.Position = 19018277UI
+                    TextBoxPenaltyManuallyFar.Text = br.ReadByte()
+                    br.BaseStream.Position = 19018281UI
+                    TextBoxPenaltyManuallyNear.Text = br.ReadByte()
 
-                br.BaseStream.Position = 10656073UI
-                TextBoxAngel1.Text = br.ReadByte()
+                    br.BaseStream.Position = 10687593UI
+                    TextBoxAngel1.Text = br.ReadByte()
 
-                br.Close()
+                Finally
+                    br.Close()
+                End Try
             End If
             If CheckBoxEXECrack.Checked = True And CheckBoxEXEnon11Load.Checked = True Then
 
                 Dim br11 = New BinaryReader(openFileDialog1.OpenFile(), System.Text.Encoding.[Default])
+                Try
 
-                ' The same pattern holds here: Near at Height + 8, Far at Height + 13, and cameras
-                ' 36 bytes apart. From Normal Medium on, each offset is 2656 lower than in the
-                ' other block (16439878 - 16437222 = 2656).
-                br11.BaseStream.Position = 16437186UI
-                TextBoxNormalCloseHeight.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437194UI
-                TextBoxNormalCloseNear.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437199UI
-                TextBoxNormalCloseFar.Text = br11.ReadByte()
+                    ' The same pattern holds here: Near at Height + 8, Far at Height + 13, and cameras
+                    ' 36 bytes apart. Each offset is 2656 lower than in the other block (16439842 -
+                    ' 16437186 = 2656).
+                    br11.BaseStream.Position = 16437186UI
+                    TextBoxNormalCloseHeight.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437194UI
+                    TextBoxNormalCloseNear.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437199UI
+                    TextBoxNormalCloseFar.Text = br11.ReadByte()
 
-                br11.BaseStream.Position = 16437222UI
-                TextBoxNormalMediumHeight.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437230UI
-                TextBoxNormalMediumNear.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437235UI
-                TextBoxNormalMediumFar.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437222UI
+                    TextBoxNormalMediumHeight.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437230UI
+                    TextBoxNormalMediumNear.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437235UI
+                    TextBoxNormalMediumFar.Text = br11.ReadByte()
 
-                br11.BaseStream.Position = 16437258UI
-                TextBoxNormalLongHeight.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437266UI
-                TextBoxNormalLongNear.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437271UI
-                TextBoxNormalLongFar.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437258UI
+                    TextBoxNormalLongHeight.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437266UI
+                    TextBoxNormalLongNear.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437271UI
+                    TextBoxNormalLongFar.Text = br11.ReadByte()
 
-                br11.BaseStream.Position = 16437294UI
-                TextBoxWideHeight.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437302UI
-                TextBoxWideNear.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437307UI
-                TextBoxWideFar.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437294UI
+                    TextBoxWideHeight.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437302UI
+                    TextBoxWideNear.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437307UI
+                    TextBoxWideFar.Text = br11.ReadByte()
 
-                br11.BaseStream.Position = 16437366UI
-                TextBoxTV1Height.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437374UI
-                TextBoxTV1Near.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437379UI
-                TextBoxTV1Far.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437366UI
+                    TextBoxTV1Height.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437374UI
+                    TextBoxTV1Near.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437379UI
+                    TextBoxTV1Far.Text = br11.ReadByte()
 
-                br11.BaseStream.Position = 16437398UI
-                TextBoxTV2Height.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437398UI
+                    TextBoxTV2Height.Text = br11.ReadByte()
 
-                br11.BaseStream.Position = 16437618UI
-                TextBoxVWideHeight.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437626UI
-                TextBoxVWideNear.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437631UI
-                TextBoxVWideFar.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437618UI
+                    TextBoxVWideHeight.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437626UI
+                    TextBoxVWideNear.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437631UI
+                    TextBoxVWideFar.Text = br11.ReadByte()
 
-                br11.BaseStream.Position = 16437654UI
-                TextBoxPlayerHeight.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437662UI
-                TextBoxPlayerNear.Text = br11.ReadByte()
-                br11.BaseStream.Position = 16437667UI
-                TextBoxPlayerFar.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437654UI
+                    TextBoxPlayerHeight.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437662UI
+                    TextBoxPlayerNear.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 16437667UI
+                    TextBoxPlayerFar.Text = br11.ReadByte()
 
-                br11.BaseStream.Position = 18993578UI
-                TextBoxPenaltyManuallyFar.Text = br11.ReadByte()
-                br11.BaseStream.Position = 18993633UI
-                TextBoxPenaltyManuallyNear.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 19018277UI
+                    TextBoxPenaltyManuallyFar.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 19018281UI
+                    TextBoxPenaltyManuallyNear.Text = br11.ReadByte()
 
-                br11.BaseStream.Position = 10656073UI
-                TextBoxAngel1.Text = br11.ReadByte()
+                    br11.BaseStream.Position = 10687593UI
+                    TextBoxAngel1.Text = br11.ReadByte()
 
-                br11.Close()
+                Finally
+                    br11.Close()
+                End Try
             End If
             ' These lines run for every OK in the dialog, whether or not a block above read
             ' values. GroupBoxSelect is disabled once a file is opened.
@@ -229,8 +235,8 @@ Partial Public Class CameraSetup
             TextBoxPlayerFar.Text = NumericUpDownFarSide.Text
         End If
         ' NumericUpDownPenaltyManualyHeight goes to TextBoxPenaltyManuallyNear, which was read
-        ' from 18993633. NumericUpDownPenaltyManualyNear goes to TextBoxPenaltyManuallyFar, which
-        ' was read from 18993578. This matches how the load step filled them.
+        ' from 18993633 (DVD). NumericUpDownPenaltyManualyNear goes to TextBoxPenaltyManuallyFar,
+        ' which was read from 18993629. This matches how the load step filled them.
         If RadioButtonPenaltyManually.Checked = True Then
             TextBoxPenaltyManuallyNear.Text = NumericUpDownPenaltyManualyHeight.Text
             TextBoxPenaltyManuallyFar.Text = NumericUpDownPenaltyManualyNear.Text
@@ -258,6 +264,9 @@ Partial Public Class CameraSetup
     ''' literals exactly.
     ''' </summary>
     Private Sub ComboBoxCameraType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxCameraType.SelectedIndexChanged
+        ' Near and Far follow the Height spinner again after Broadcasting 2 disabled them.
+        NumericUpDownNearSide.Enabled = NumericUpDownHeight.Enabled
+        NumericUpDownFarSide.Enabled = NumericUpDownHeight.Enabled
         If ComboBoxCameraType.Text = "Normal Close" Then
             NumericUpDownHeight.Text = TextBoxNormalCloseHeight.Text
             NumericUpDownNearSide.Text = TextBoxNormalCloseNear.Text

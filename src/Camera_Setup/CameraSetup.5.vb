@@ -174,7 +174,7 @@ Partial Public Class CameraSetup
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Passing False overwrites any existing file. It receives one line per list item, in list
         ' order.
-        Using sw As New StreamWriter("Z:\Datei.txt", False)
+        Using sw As New StreamWriter("Datei.txt", False)
             For i As Integer = 0 To ListBoxDisableKickOffCine.Items.Count - 1
                 sw.WriteLine(ListBoxDisableKickOffCine.Items.Item(i).ToString)
             Next
@@ -199,20 +199,23 @@ Partial Public Class CameraSetup
             ' FileMode.Open requires the file at TextBoxPfad to exist. It writes in place without
             ' truncating, so only the bytes at the positions below change.
             Dim bw As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i As Integer = 0 To ListBoxOriginalCinematic.Items.Count - 1
-                ' Selecting item i makes ListBoxOriginalCinematic.Text return that item's text,
-                ' which the next lines read. Every item must parse as a whole number from 0 to
-                ' 255, or CByte throws.
-                ListBoxOriginalCinematic.SetSelected(i, True)
-                ' Item i is written to byte offset 19025576 + i, so the list maps onto a run of
-                ' consecutive bytes: item 0 goes to 19025576 and item 3 to 19025579. List order
-                ' must match byte order.
-                bw.BaseStream.Position = (19025576 + ((i) * 1))
-                Dim b As Byte = CByte(ListBoxOriginalCinematic.Text)
-                bw.Write(b)
-            Next
+            Try
+                For i As Integer = 0 To ListBoxOriginalCinematic.Items.Count - 1
+                    ' Selecting item i makes ListBoxOriginalCinematic.Text return that item's text,
+                    ' which the next lines read. Every item must parse as a whole number from 0 to
+                    ' 255, or CByte throws.
+                    ListBoxOriginalCinematic.SetSelected(i, True)
+                    ' Item i is written to byte offset 19025576 + i, so the list maps onto a run of
+                    ' consecutive bytes: item 0 goes to 19025576 and item 3 to 19025579. List order
+                    ' must match byte order.
+                    bw.BaseStream.Position = (19025576 + ((i) * 1))
+                    Dim b As Byte = CByte(ListBoxOriginalCinematic.Text)
+                    bw.Write(b)
+                Next
 
-            bw.Close()
+            Finally
+                bw.Close()
+            End Try
             MessageBox.Show("KickOff Cinematics restored..." & vbLf & "Do not forget to save your EXE to apply the change !", "Done...", MessageBoxButtons.OK)
         Else
             MessageBox.Show("please load the pes2011.exe", "Done...", MessageBoxButtons.OK)
@@ -285,178 +288,184 @@ Partial Public Class CameraSetup
                 ' The encoding does not matter because only ReadByte is used. Closing the reader
                 ' also closes the stream returned by OpenFile.
                 Dim READ20 As New BinaryReader(OpenDialog.OpenFile, System.Text.Encoding.Default)
+                Try
 
-                ' Each camera block stores Near at Height + 8 and Far at Height + 13, for example
-                ' 16437794, 16437802 and 16437807. The Close, Medium, Long and Wide blocks start
-                ' 36 bytes apart: 16437794, 16437830, 16437866 and 16437902.
-                READ20.BaseStream.Position = (16437794) '   Near Close Height
-                ' Every value is a single byte, so the boxes only ever show a decimal number from
-                ' 0 to 255.
-                TextBoxNormalCloseHeight.Text = CStr(READ20.ReadByte)
+                    ' Each camera block stores Near at Height + 8 and Far at Height + 13, for example
+                    ' 16437794, 16437802 and 16437807. The Close, Medium, Long and Wide blocks start
+                    ' 36 bytes apart: 16437794, 16437830, 16437866 and 16437902.
+                    READ20.BaseStream.Position = (16437794) '   Near Close Height
+                    ' Every value is a single byte, so the boxes only ever show a decimal number from
+                    ' 0 to 255.
+                    TextBoxNormalCloseHeight.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437802) '   Near Close Near
-                TextBoxNormalCloseNear.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437802) '   Near Close Near
+                    TextBoxNormalCloseNear.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437807) '   Near Close Far
-                TextBoxNormalCloseFar.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437807) '   Near Close Far
+                    TextBoxNormalCloseFar.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437830) '   Near Medium Height
-                TextBoxNormalMediumHeight.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437830) '   Near Medium Height
+                    TextBoxNormalMediumHeight.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437838) '   Near Medium Near
-                TextBoxNormalMediumNear.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437838) '   Near Medium Near
+                    TextBoxNormalMediumNear.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437843) '   Near Medium Far
-                TextBoxNormalMediumFar.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437843) '   Near Medium Far
+                    TextBoxNormalMediumFar.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437866) '   Near Long Height
-                TextBoxNormalLongHeight.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437866) '   Near Long Height
+                    TextBoxNormalLongHeight.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437874) '   Near Long Near
-                TextBoxNormalLongNear.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437874) '   Near Long Near
+                    TextBoxNormalLongNear.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437879) '   Near Long Far
-                TextBoxNormalLongFar.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437879) '   Near Long Far
+                    TextBoxNormalLongFar.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437902) '   Near Wide Height
-                TextBoxWideHeight.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437902) '   Near Wide Height
+                    TextBoxWideHeight.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437910) '   Near Wide Near
-                TextBoxWideNear.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437910) '   Near Wide Near
+                    TextBoxWideNear.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437915) '   Near Wide Far
-                TextBoxWideFar.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437915) '   Near Wide Far
+                    TextBoxWideFar.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437974) '   Near TV1 Height
-                TextBoxTV1Height.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437974) '   Near TV1 Height
+                    TextBoxTV1Height.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437982) '   Near TV1 Near
-                TextBoxTV1Near.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437982) '   Near TV1 Near
+                    TextBoxTV1Near.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16437987) '   Near TV1 Far
-                TextBoxTV1Far.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16437987) '   Near TV1 Far
+                    TextBoxTV1Far.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16438006) '   Near TV2 Height
-                TextBoxTV2Height.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16438006) '   Near TV2 Height
+                    TextBoxTV2Height.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16438226) '   Near Vertical Height
-                TextBoxVWideHeight.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16438226) '   Near Vertical Height
+                    TextBoxVWideHeight.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16438234) '   Near Vertical Near
-                TextBoxVWideNear.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16438234) '   Near Vertical Near
+                    TextBoxVWideNear.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16438239) '   Near Vertical Far
-                TextBoxVWideFar.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16438239) '   Near Vertical Far
+                    TextBoxVWideFar.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16438262) '   Near Player Height
-                TextBoxPlayerHeight.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16438262) '   Near Player Height
+                    TextBoxPlayerHeight.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16438270) '   Near Player Near
-                TextBoxPlayerNear.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16438270) '   Near Player Near
+                    TextBoxPlayerNear.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (16438275) '   Near Player Far
-                TextBoxPlayerFar.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (16438275) '   Near Player Far
+                    TextBoxPlayerFar.Text = CStr(READ20.ReadByte)
 
 
-                ' The byte at 18993578 goes to TextBoxPenaltyManuallyFar and the byte at 18993633
-                ' goes to TextBoxPenaltyManuallyNear. The manual-penalty handler relies on this
-                ' mapping.
-                READ20.BaseStream.Position = (18993578)
-                TextBoxPenaltyManuallyFar.Text = CStr(READ20.ReadByte)
+                    ' The byte at 18993629 goes to TextBoxPenaltyManuallyFar and the byte at 18993633
+                    ' goes to TextBoxPenaltyManuallyNear. The manual-penalty handler relies on this
+                    ' mapping.
+                    READ20.BaseStream.Position = (18993629)
+                    TextBoxPenaltyManuallyFar.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (18993633)
-                TextBoxPenaltyManuallyNear.Text = CStr(READ20.ReadByte)
+                    READ20.BaseStream.Position = (18993633)
+                    TextBoxPenaltyManuallyNear.Text = CStr(READ20.ReadByte)
 
-                READ20.BaseStream.Position = (10656073)
-                TextBoxAngel1.Text = CStr(READ20.ReadByte)
-                READ20.Close()
+                    READ20.BaseStream.Position = (10656073)
+                    TextBoxAngel1.Text = CStr(READ20.ReadByte)
+                Finally
+                    READ20.Close()
+                End Try
 
             End If
 
             If CheckBoxEXE1.Checked = True And CheckBoxEXE11Load.Checked = True Then
 
                 Dim READ25 As New BinaryReader(OpenDialog.OpenFile, System.Text.Encoding.Default)
+                Try
 
-                ' Each camera offset in this block is the one in the block above plus 2464, for
-                ' example 16437794 + 2464 = 16440258.
-                READ25.BaseStream.Position = (16440258) '   Near Close Height
-                TextBoxNormalCloseHeight.Text = CStr(READ25.ReadByte)
+                    ' Each camera offset in this block is the one in the block above plus 2464, for
+                    ' example 16437794 + 2464 = 16440258.
+                    READ25.BaseStream.Position = (16440258) '   Near Close Height
+                    TextBoxNormalCloseHeight.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440266) '   Near Close Near
-                TextBoxNormalCloseNear.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440266) '   Near Close Near
+                    TextBoxNormalCloseNear.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440271) '   Near Close Far
-                TextBoxNormalCloseFar.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440271) '   Near Close Far
+                    TextBoxNormalCloseFar.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440294) '   Near Medium Height
-                TextBoxNormalMediumHeight.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440294) '   Near Medium Height
+                    TextBoxNormalMediumHeight.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440302) '   Near Medium Near
-                TextBoxNormalMediumNear.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440302) '   Near Medium Near
+                    TextBoxNormalMediumNear.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440307) '   Near Medium Far
-                TextBoxNormalMediumFar.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440307) '   Near Medium Far
+                    TextBoxNormalMediumFar.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440330) '   Near Long Height
-                TextBoxNormalLongHeight.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440330) '   Near Long Height
+                    TextBoxNormalLongHeight.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440338) '   Near Long Near
-                TextBoxNormalLongNear.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440338) '   Near Long Near
+                    TextBoxNormalLongNear.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440343) '   Near Long Far
-                TextBoxNormalLongFar.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440343) '   Near Long Far
+                    TextBoxNormalLongFar.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440366) '   Near Wide Height
-                TextBoxWideHeight.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440366) '   Near Wide Height
+                    TextBoxWideHeight.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440374) '   Near Wide Near
-                TextBoxWideNear.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440374) '   Near Wide Near
+                    TextBoxWideNear.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440379) '   Near Wide Far
-                TextBoxWideFar.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440379) '   Near Wide Far
+                    TextBoxWideFar.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440438) '   Near TV1 Height
-                TextBoxTV1Height.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440438) '   Near TV1 Height
+                    TextBoxTV1Height.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440446) '   Near TV1 Near
-                TextBoxTV1Near.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440446) '   Near TV1 Near
+                    TextBoxTV1Near.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440451) '   Near TV1 Far
-                TextBoxTV1Far.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440451) '   Near TV1 Far
+                    TextBoxTV1Far.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440470) '   Near TV2 Height
-                TextBoxTV2Height.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440470) '   Near TV2 Height
+                    TextBoxTV2Height.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440690) '   Near Vertical Height
-                TextBoxVWideHeight.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440690) '   Near Vertical Height
+                    TextBoxVWideHeight.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440698) '   Near Vertical Near
-                TextBoxVWideNear.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440698) '   Near Vertical Near
+                    TextBoxVWideNear.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440703) '   Near Vertical Far
-                TextBoxVWideFar.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440703) '   Near Vertical Far
+                    TextBoxVWideFar.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440726) '   Near Player Height
-                TextBoxPlayerHeight.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440726) '   Near Player Height
+                    TextBoxPlayerHeight.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440734) '   Near Player Near
-                TextBoxPlayerNear.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440734) '   Near Player Near
+                    TextBoxPlayerNear.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (16440739) '   Near Player Far
-                TextBoxPlayerFar.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (16440739) '   Near Player Far
+                    TextBoxPlayerFar.Text = CStr(READ25.ReadByte)
 
 
-                ' The penalty and angle offsets are the same for both versions. Only the camera
-                ' block offsets differ.
-                READ25.BaseStream.Position = (18993578)
-                TextBoxPenaltyManuallyFar.Text = CStr(READ25.ReadByte)
+                    ' The penalty and angle offsets are the same for both versions. Only the camera
+                    ' block offsets differ.
+                    READ25.BaseStream.Position = (18993629)
+                    TextBoxPenaltyManuallyFar.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (18993633)
-                TextBoxPenaltyManuallyNear.Text = CStr(READ25.ReadByte)
+                    READ25.BaseStream.Position = (18993633)
+                    TextBoxPenaltyManuallyNear.Text = CStr(READ25.ReadByte)
 
-                READ25.BaseStream.Position = (10656073)
-                TextBoxAngel1.Text = CStr(READ25.ReadByte)
-                READ25.Close()
+                    READ25.BaseStream.Position = (10656073)
+                    TextBoxAngel1.Text = CStr(READ25.ReadByte)
+                Finally
+                    READ25.Close()
+                End Try
 
             End If
 

@@ -6,7 +6,13 @@ Friend Module Exe
     ''' <summary>Camera offsets from the table base, in the order of Fields: Normal Close to Player.</summary>
     Friend ReadOnly Rel As Integer() = {10, 18, 23, 46, 54, 59, 82, 90, 95, 118, 126, 131, 190, 198, 203, 222, 442, 450, 455, 478, 486, 491}
     Friend ReadOnly Base As New Dictionary(Of String, Integer) From {{"DVD 1.0", 16437784}, {"DVD 1.01", 16440248}, {"non DVD 1.0", 16439832}, {"non DVD 1.01", 16437176}}
-    Friend Const PenaltyFar = 18993578, PenaltyNear = 18993633, Angle = 10656073
+    ''' <summary>Manual penalty Far and Near, and the angle, where the DVD and the non-DVD saves write them.</summary>
+    Friend ReadOnly DVDPenaltyAngle As Integer() = {18993629, 18993633, 10656073}, NonDVDPenaltyAngle As Integer() = {19018277, 19018281, 10687593}
+    Friend Const Angle = 10656073
+
+    Function PenaltyAngle(layout As String) As Integer()
+        Return If(layout.StartsWith("DVD"), DVDPenaltyAngle, NonDVDPenaltyAngle)
+    End Function
 
     Function Known(offset As Integer) As Byte
         Return CByte(1 + offset Mod 251)
@@ -20,7 +26,7 @@ Friend Module Exe
 
     Function Made() As Byte()
         Dim bytes(20 * 1024 * 1024 - 1) As Byte
-        For Each o In Base.Values.SelectMany(Function(b) Rel.Select(Function(r) b + r)).Concat({PenaltyFar, PenaltyNear, Angle})
+        For Each o In Base.Values.SelectMany(Function(b) Rel.Select(Function(r) b + r)).Concat(DVDPenaltyAngle).Concat(NonDVDPenaltyAngle)
             bytes(o) = Known(o)
         Next
         Return bytes
@@ -51,13 +57,19 @@ Friend Module Exe
     ''' manual source, and opens a fresh synthetic file; returns its path.
     ''' </summary>
     Function Open(u As Ui, layout As String) As String
-        Dim m = u.Main, path = Make(), dvd = layout.StartsWith("DVD")
-        u.Expect(Ui.Tick("CheckBoxEXE1" & If(layout.EndsWith("1.0"), "0", "1") & If(dvd, "", "non")))
-        If dvd Then m.CheckBoxEXE1.Checked = True Else m.CheckBoxEXECrack.Checked = True
+        Dim m = u.Main, path = Make(), dvd = Choose(u, layout)
         m.RadioButtonManuell.Checked = True
         u.Expect(Ui.PickFile(path))
         If dvd Then m.OpenEXEToolStripMenuItem1.PerformClick() Else m.OpenEXEToolStripMenuItemcracked.PerformClick()
         Return path
+    End Function
+
+    ''' <summary>Ticks the DVD or non-DVD box and answers its version dialog; returns whether it is DVD.</summary>
+    Function Choose(u As Ui, layout As String) As Boolean
+        Dim dvd = layout.StartsWith("DVD")
+        u.Expect(Ui.Tick("CheckBoxEXE1" & If(layout.EndsWith("1.0"), "0", "1") & If(dvd, "", "non")))
+        If dvd Then u.Main.CheckBoxEXE1.Checked = True Else u.Main.CheckBoxEXECrack.Checked = True
+        Return dvd
     End Function
 
     ''' <summary>

@@ -37,7 +37,7 @@ Public Class JobTests
                    Dim m = u.Main
                    Open(u, layout)
                    Assert.Equal(Rel.Select(Function(r) Known(Base(layout) + r).ToString()), Fields(m))
-                   Assert.Equal({Known(PenaltyFar).ToString(), Known(PenaltyNear).ToString(), Known(Angle).ToString()}, {m.TextBoxPenaltyManuallyFar.Text, m.TextBoxPenaltyManuallyNear.Text, m.TextBoxAngel1.Text})
+                   Assert.Equal(PenaltyAngle(layout).Select(Function(o) Known(o).ToString()), {m.TextBoxPenaltyManuallyFar.Text, m.TextBoxPenaltyManuallyNear.Text, m.TextBoxAngel1.Text})
                    Assert.True(m.ButtonAccept.Enabled And m.GroupBoxPenalty.Enabled And m.GroupBoxKickOffCinematics.Enabled And m.GroupBoxPES2010.Enabled And m.CheckBoxLoadEXE.Checked)
                    Assert.True(If(layout.StartsWith("DVD"), m.SaveEXEToolStripMenuItem1, m.SaveEXEToolStripMenuItemcracked).Enabled)
                    Assert.False(m.GroupBoxSelect.Enabled)
@@ -56,6 +56,7 @@ Public Class JobTests
                        Dim shown = {m.NumericUpDownHeight.Text, m.NumericUpDownNearSide.Text, m.NumericUpDownFarSide.Text}
                        Dim k = If(i < 5, 3 * i, If(i = 5, 15, 3 * i - 2))
                        Assert.Equal(If(i = 5, {f(15), "", ""}, {f(k), f(k + 1), f(k + 2)}), shown)
+                       Assert.Equal(i <> 5, m.NumericUpDownNearSide.Enabled And m.NumericUpDownFarSide.Enabled)
                    Next
                    m.NumericUpDownHeight.Value = 1 : m.NumericUpDownNearSide.Value = 2 : m.NumericUpDownFarSide.Value = 3
                    m.RadioButtonPenaltyManually.Checked = True
@@ -70,13 +71,16 @@ Public Class JobTests
 
     <Theory, MemberData(NameOf(Layouts))>
     Public Sub Load_edit_accept_save_changes_exactly_the_edited_bytes(layout As String)
-        ' Normal Close also writes the dummy byte after its near byte: "0" over a zero byte.
+        ' Normal Close also writes the dummy byte after its near byte: "0" over a zero byte. The
+        ' manual penalty and the angle, written back unedited, keep their bytes; the penalty's
+        ' second copy, 160 bytes on, gets the same values.
         Ui.Run(Sub(u)
-                   Dim m = u.Main, path = Open(u, layout), b = Base(layout)
+                   Dim m = u.Main, path = Open(u, layout), b = Base(layout), p = PenaltyAngle(layout)
                    m.NumericUpDownHeight.Value = 11 : m.NumericUpDownNearSide.Value = 22 : m.NumericUpDownFarSide.Value = 33
+                   m.RadioButtonPenaltyManually.Checked = True : m.CheckBoxSetAngel.Checked = True
                    m.ButtonAccept.PerformClick()
                    Save(u)
-                   Assert.Equal(New Dictionary(Of Integer, Byte) From {{b + 10, 11}, {b + 18, 22}, {b + 23, 33}}, Changes(path))
+                   Assert.Equal(New Dictionary(Of Integer, Byte) From {{b + 10, 11}, {b + 18, 22}, {b + 23, 33}, {p(0) + 160, Known(p(0))}, {p(1) + 160, Known(p(1))}}, Changes(path))
                    Assert.Equal(Saved, u.Messages.Last())
                End Sub)
     End Sub
@@ -93,15 +97,22 @@ Public Class JobTests
 
     <Fact>
     Public Sub Save_writes_the_chosen_penalty_preset_or_manual_values()
-        Ui.Run(Sub(u)
-                   Dim m = u.Main, path = Open(u, "non DVD 1.0")
-                   m.TextBoxPenaltyMW1.Text = "300" : m.TextBoxPenaltyMW2.Text = "301" : m.TextBoxPenaltyMW3.Text = "5" : m.TextBoxPenaltyMW4.Text = "6" : m.TextBoxPenaltyMW5.Text = "302"
-                   m.RadioButtonPenaltyModdingway.Checked = True
-                   Save(u)
-                   Assert.Equal(New Dictionary(Of Integer, Byte) From {
-                       {19018216, 44}, {19018217, 1}, {19018004, 45}, {19018005, 1}, {19018277, 5}, {19018281, 6}, {19018284, 46}, {19018285, 1},
-                       {19018376, 44}, {19018377, 1}, {19018420, 45}, {19018421, 1}, {19018437, 5}, {19018441, 6}, {19018444, 46}, {19018445, 1}}, Changes(path))
-               End Sub)
+        ' The preset's five values lie at MW1 + 0, 44, 61, 65 and 68, and again 160 bytes on.
+        For Each preset In {("non DVD 1.0", 19018216), ("DVD 1.0", 18993568)}
+            Ui.Run(Sub(u)
+                       Dim m = u.Main, path = Open(u, preset.Item1), w = preset.Item2
+                       m.TextBoxPenaltyMW1.Text = "300" : m.TextBoxPenaltyMW2.Text = "301" : m.TextBoxPenaltyMW3.Text = "5" : m.TextBoxPenaltyMW4.Text = "6" : m.TextBoxPenaltyMW5.Text = "302"
+                       m.RadioButtonPenaltyModdingway.Checked = True
+                       Save(u)
+                       Dim expected As New Dictionary(Of Integer, Byte)
+                       For Each copy In {w, w + 160}
+                           For Each v In {(0, 44), (1, 1), (44, 45), (45, 1), (61, 5), (65, 6), (68, 46), (69, 1)}
+                               expected.Add(copy + v.Item1, CByte(v.Item2))
+                           Next
+                       Next
+                       Assert.Equal(expected, Changes(path))
+                   End Sub)
+        Next
         Ui.Run(Sub(u)
                    Dim m = u.Main, path = Open(u, "DVD 1.0")
                    m.RadioButtonPenaltyManually.Checked = True
@@ -157,12 +168,11 @@ Public Class JobTests
                              End Sub))
     End Sub
 
-    <Theory, InlineData("DVD 1.0"), InlineData("non DVD 1.0")>
-    Public Sub Save_from_the_INI_source_asks_for_the_executable_and_writes_the_1_0_layout(layout As String)
+    <Theory, MemberData(NameOf(Layouts))>
+    Public Sub Save_from_the_INI_source_asks_for_the_executable_and_writes_the_layout_of_the_chosen_version(layout As String)
         WithIni(Sub() Ui.Run(Sub(u)
-                                 Dim m = u.Main, path = Make(), dvd = layout.StartsWith("DVD")
-                                 u.Expect(Ui.Tick(If(dvd, "CheckBoxEXE10", "CheckBoxEXE10non")))
-                                 If dvd Then m.CheckBoxEXE1.Checked = True Else m.CheckBoxEXECrack.Checked = True
+                                 Dim m = u.Main, path = Make()
+                                 Choose(u, layout)
                                  m.RadioButtonINI.Checked = True
                                  u.Expect(Ui.PickFile(path))
                                  Save(u)
@@ -194,27 +204,27 @@ Public Class JobTests
                End Sub)
     End Sub
 
-    <Fact>
-    Public Sub Import_of_the_2010_camera_writes_its_list_at_the_table_base_and_reads_it_back()
+    <Theory, MemberData(NameOf(Layouts))>
+    Public Sub Import_of_the_2010_camera_writes_its_list_at_the_table_base_and_reads_it_back(layout As String)
         Ui.Run(Sub(u)
-                   Dim m = u.Main, path = Open(u, "DVD 1.0")
+                   Dim m = u.Main, path = Open(u, layout)
                    m.ListBoxPES2010Camera.Items.AddRange(Enumerable.Range(0, 492).Select(Function(i) CStr(1 + i Mod 200)).ToArray())
                    m.CheckBoximportPES10.Checked = True
                    Assert.Equal(Rel.Select(Function(r) CStr(1 + r Mod 200)), Fields(m))
-                   Assert.All(Changes(path), Sub(c) Assert.Equal(CByte(1 + (c.Key - 16437784) Mod 200), c.Value))
+                   Assert.All(Changes(path), Sub(c) Assert.Equal(CByte(1 + (c.Key - Base(layout)) Mod 200), c.Value))
                    Assert.False(m.CheckBoximportPES10.Enabled)
                    Assert.Equal("PES 2010 Kamera imported", u.Messages.Last())
                End Sub)
     End Sub
 
-    <Fact>
-    Public Sub Restore_of_the_2011_camera_writes_its_list_at_the_table_base_and_reads_it_back()
+    <Theory, MemberData(NameOf(Layouts))>
+    Public Sub Restore_of_the_2011_camera_writes_its_list_at_the_table_base_and_reads_it_back(layout As String)
         Ui.Run(Sub(u)
-                   Dim m = u.Main, path = Open(u, "DVD 1.01")
+                   Dim m = u.Main, path = Open(u, layout)
                    m.ListBoxPES2011Camera.Items.AddRange(Enumerable.Range(0, 492).Select(Function(i) CStr(1 + i Mod 200)).ToArray())
                    m.RestorePES2011CameraToolStripMenuItem.PerformClick()
                    Assert.Equal(Rel.Select(Function(r) CStr(1 + r Mod 200)), Fields(m))
-                   Assert.All(Changes(path), Sub(c) Assert.Equal(CByte(1 + (c.Key - 16440248) Mod 200), c.Value))
+                   Assert.All(Changes(path), Sub(c) Assert.Equal(CByte(1 + (c.Key - Base(layout)) Mod 200), c.Value))
                    Assert.Equal("PES 2011 Kamera restored", u.Messages.Last())
                End Sub)
     End Sub
@@ -240,8 +250,7 @@ Public Class JobTests
         Ui.Run(Sub(u)
                    Open(u, "DVD 1.0")
                    u.Main.ListBoxDisableKickOffCine.Items.AddRange({"3", "4"})
-                   ' Under mono a backslash is part of the name: the list lands in a file "Z:\Datei.txt" of
-                   ' the current folder.
+                   ' The list lands in Datei.txt of the current folder.
                    Dim here = Environment.CurrentDirectory, folder = IO.Path.GetDirectoryName(Make())
                    Environment.CurrentDirectory = folder
                    Try
@@ -249,8 +258,8 @@ Public Class JobTests
                    Finally
                        Environment.CurrentDirectory = here
                    End Try
-                   Assert.Equal({"3", "4"}, File.ReadAllLines(IO.Path.Combine(folder, "Z:\Datei.txt")))
-                   File.Delete(IO.Path.Combine(folder, "Z:\Datei.txt"))
+                   Assert.Equal({"3", "4"}, File.ReadAllLines(IO.Path.Combine(folder, "Datei.txt")))
+                   File.Delete(IO.Path.Combine(folder, "Datei.txt"))
                End Sub)
     End Sub
 
