@@ -28,203 +28,208 @@ Partial Public Class CameraSettings
             TextBoxPfad.Text = sNameEXE
             'quelle weiter unten http://www.tecchannel.de/development/tutorials/1767366/index.html
             Dim EXE As New System.IO.BinaryReader(LoadEXE.OpenFile, System.Text.Encoding.Default)
+            Try
 
-            'Camera Type Wide
+                'Camera Type Wide
 
-            'NormalWideHeight original
-            EXE.BaseStream.Position = &H112089E
-            ' Each camera block uses fixed distances from its height byte: near is +&H8, far is
-            ' +&HD, angle is +&H18 and modulator is +&H19. For Wide: &H112089E, &H11208A6,
-            ' &H11208AB, &H11208B6, &H11208B7.
-            TextBoxNormalWideHeight.Text = EXE.ReadByte
+                'NormalWideHeight original
+                EXE.BaseStream.Position = &H112089E
+                ' Each camera block uses fixed distances from its height byte: near is +&H8, far is
+                ' +&HD, angle is +&H18 and modulator is +&H19. For Wide: &H112089E, &H11208A6,
+                ' &H11208AB, &H11208B6, &H11208B7.
+                TextBoxNormalWideHeight.Text = EXE.ReadByte
 
-            'NormalwideNear original
-            EXE.BaseStream.Position = &H11208A6
-            ' ReadByte throws if the file ends before this offset, and the remaining text boxes
-            ' then keep their old values.
-            TextBoxNormalwideNear.Text = EXE.ReadByte
+                'NormalwideNear original
+                EXE.BaseStream.Position = &H11208A6
+                ' ReadByte throws if the file ends before this offset, and the remaining text boxes
+                ' then keep their old values.
+                TextBoxNormalwideNear.Text = EXE.ReadByte
 
-            'NormalWideFar original
-            EXE.BaseStream.Position = &H11208AB
-            TextBoxNormalWideFar.Text = EXE.ReadByte
+                'NormalWideFar original
+                EXE.BaseStream.Position = &H11208AB
+                TextBoxNormalWideFar.Text = EXE.ReadByte
 
 
-            'Camra Type Blimp
+                'Camra Type Blimp
 
-            'NormalBlimpHeight original
-            EXE.BaseStream.Position = &H1120936
-            TextBoxNormalBlimpHeight.Text = EXE.ReadByte
+                'NormalBlimpHeight original
+                EXE.BaseStream.Position = &H1120936
+                TextBoxNormalBlimpHeight.Text = EXE.ReadByte
 
-            'NormalBlimpNear original
-            EXE.BaseStream.Position = &H112093E
-            TextBoxNormalBlimpNear.Text = EXE.ReadByte
+                'NormalBlimpNear original
+                EXE.BaseStream.Position = &H112093E
+                TextBoxNormalBlimpNear.Text = EXE.ReadByte
 
-            'NormalBlimpFar original
-            EXE.BaseStream.Position = &H1120943
-            TextBoxNormalBlimpFar.Text = EXE.ReadByte
+                'NormalBlimpFar original
+                EXE.BaseStream.Position = &H1120943
+                TextBoxNormalBlimpFar.Text = EXE.ReadByte
 
-            'CameraTyp Pitch Side
+                'CameraTyp Pitch Side
 
-            'PitchHeight original
-            EXE.BaseStream.Position = &H11208EA
-            TextBoxPitchHeight.Text = EXE.ReadByte
+                'PitchHeight original
+                EXE.BaseStream.Position = &H11208EA
+                TextBoxPitchHeight.Text = EXE.ReadByte
 
-            'PitchNear original
-            EXE.BaseStream.Position = &H11208F2
-            TextBoxPitchNear.Text = EXE.ReadByte
+                'PitchNear original
+                EXE.BaseStream.Position = &H11208F2
+                TextBoxPitchNear.Text = EXE.ReadByte
 
-            'PitchFar original
-            EXE.BaseStream.Position = &H11208F7
-            TextBoxPitchFar.Text = EXE.ReadByte
+                'PitchFar original
+                EXE.BaseStream.Position = &H11208F7
+                TextBoxPitchFar.Text = EXE.ReadByte
 
-            'Camera Type Vertical Wide
-            'VertWideHeight original
-            EXE.BaseStream.Position = &H1120B96
-            TextBoxVertWideHeight.Text = EXE.ReadByte
-            'VertWideNear original
-            EXE.BaseStream.Position = &H1120B9E
-            TextBoxVertWideNear.Text = EXE.ReadByte
+                'Camera Type Vertical Wide
+                'VertWideHeight original
+                EXE.BaseStream.Position = &H1120B96
+                TextBoxVertWideHeight.Text = EXE.ReadByte
+                'VertWideNear original
+                EXE.BaseStream.Position = &H1120B9E
+                TextBoxVertWideNear.Text = EXE.ReadByte
 
-            'VertWideFar original
-            EXE.BaseStream.Position = &H1120BA3
-            TextBoxVertWideFar.Text = EXE.ReadByte
+                'VertWideFar original
+                EXE.BaseStream.Position = &H1120BA3
+                TextBoxVertWideFar.Text = EXE.ReadByte
 
-            'Camera Type Player
-            'PlayHeight original
-            EXE.BaseStream.Position = &H1120BE2
-            TextBoxPlayHeight.Text = EXE.ReadByte
+                'Camera Type Player
+                'PlayHeight original
+                EXE.BaseStream.Position = &H1120BE2
+                TextBoxPlayHeight.Text = EXE.ReadByte
 
-            'PlayNear original
-            EXE.BaseStream.Position = &H1120BEA
-            TextBoxPlayNear.Text = EXE.ReadByte
-            'PlayFar original
-            EXE.BaseStream.Position = &H1120BEF
-            TextBoxPlayFar.Text = EXE.ReadByte
+                'PlayNear original
+                EXE.BaseStream.Position = &H1120BEA
+                TextBoxPlayNear.Text = EXE.ReadByte
+                'PlayFar original
+                EXE.BaseStream.Position = &H1120BEF
+                TextBoxPlayFar.Text = EXE.ReadByte
 
-            'Camera Type Live Broadcasting
-            'LiveBroadHeight original
-            EXE.BaseStream.Position = &H1120A1A
-            TextBoxLiveBroadHeight.Text = EXE.ReadByte
+                'Camera Type Live Broadcasting
+                'LiveBroadHeight original
+                EXE.BaseStream.Position = &H1120A1A
+                TextBoxLiveBroadHeight.Text = EXE.ReadByte
 
-            'LiveBroadNear original
-            EXE.BaseStream.Position = &H1120A22
-            TextBoxLiveBroadNear.Text = EXE.ReadByte
-            'LiveBroadFar original
-            EXE.BaseStream.Position = &H1120A27
-            TextBoxLiveBroadFar.Text = EXE.ReadByte
+                'LiveBroadNear original
+                EXE.BaseStream.Position = &H1120A22
+                TextBoxLiveBroadNear.Text = EXE.ReadByte
+                'LiveBroadFar original
+                EXE.BaseStream.Position = &H1120A27
+                TextBoxLiveBroadFar.Text = EXE.ReadByte
 
-            'Camera Type Mid Range
-            'MidRangeHeight original
-            EXE.BaseStream.Position = &H1120806
-            TextBoxMidRangeHeight.Text = EXE.ReadByte
+                'Camera Type Mid Range
+                'MidRangeHeight original
+                EXE.BaseStream.Position = &H1120806
+                TextBoxMidRangeHeight.Text = EXE.ReadByte
 
-            'MidRangeNear original
-            EXE.BaseStream.Position = &H112080E
-            TextBoxMidRangeNear.Text = EXE.ReadByte
-            'MidRangeFar original
-            EXE.BaseStream.Position = &H1120813
-            TextBoxMidRangeFar.Text = EXE.ReadByte
+                'MidRangeNear original
+                EXE.BaseStream.Position = &H112080E
+                TextBoxMidRangeNear.Text = EXE.ReadByte
+                'MidRangeFar original
+                EXE.BaseStream.Position = &H1120813
+                TextBoxMidRangeFar.Text = EXE.ReadByte
 
-            'Camera Type Long
-            'LongHeight original
-            EXE.BaseStream.Position = &H1120852
-            TextBoxLongHeight.Text = EXE.ReadByte
+                'Camera Type Long
+                'LongHeight original
+                EXE.BaseStream.Position = &H1120852
+                TextBoxLongHeight.Text = EXE.ReadByte
 
-            'LongNear original
-            EXE.BaseStream.Position = &H112085A
-            TextBoxLongNear.Text = EXE.ReadByte
-            'LongFar original
-            EXE.BaseStream.Position = &H112085F
-            TextBoxLongFar.Text = EXE.ReadByte
+                'LongNear original
+                EXE.BaseStream.Position = &H112085A
+                TextBoxLongNear.Text = EXE.ReadByte
+                'LongFar original
+                EXE.BaseStream.Position = &H112085F
+                TextBoxLongFar.Text = EXE.ReadByte
 
-            'Camera angle type pitch
-            ' AnglePitch original
-            EXE.BaseStream.Position = &H1120902
-            TextBoxAnglePitch.Text = EXE.ReadByte
+                'Camera angle type pitch
+                ' AnglePitch original
+                EXE.BaseStream.Position = &H1120902
+                TextBoxAnglePitch.Text = EXE.ReadByte
 
-            'Camera angle type wide
-            ' AngleWide original
-            EXE.BaseStream.Position = &H11208B6
-            TextBoxAngleWide.Text = EXE.ReadByte
-            ' AngleLong original
-            EXE.BaseStream.Position = &H112086A
-            TextBoxAnglelLong.Text = EXE.ReadByte
+                'Camera angle type wide
+                ' AngleWide original
+                EXE.BaseStream.Position = &H11208B6
+                TextBoxAngleWide.Text = EXE.ReadByte
+                ' AngleLong original
+                EXE.BaseStream.Position = &H112086A
+                TextBoxAnglelLong.Text = EXE.ReadByte
 
-            ' AngleMidRange original
-            EXE.BaseStream.Position = &H112081E
-            TextBoxAngleMidRange.Text = EXE.ReadByte
+                ' AngleMidRange original
+                EXE.BaseStream.Position = &H112081E
+                TextBoxAngleMidRange.Text = EXE.ReadByte
 
-            ' AngleLiveBroad original
-            EXE.BaseStream.Position = &H1120A32
-            TextBoxAngleLiveBroad.Text = EXE.ReadByte
+                ' AngleLiveBroad original
+                EXE.BaseStream.Position = &H1120A32
+                TextBoxAngleLiveBroad.Text = EXE.ReadByte
 
-            ' AngleBlimp original
-            EXE.BaseStream.Position = &H112094E
-            TextBoxAngleBlimp.Text = EXE.ReadByte
+                ' AngleBlimp original
+                EXE.BaseStream.Position = &H112094E
+                TextBoxAngleBlimp.Text = EXE.ReadByte
 
-            ' AngleVertiWide original
-            EXE.BaseStream.Position = &H1120BAE
-            TextBoxAngleVertiWide.Text = EXE.ReadByte
+                ' AngleVertiWide original
+                EXE.BaseStream.Position = &H1120BAE
+                TextBoxAngleVertiWide.Text = EXE.ReadByte
 
-            ' AnglePlayer original
-            EXE.BaseStream.Position = &H1120BFA
-            TextBoxAnglePlayer.Text = EXE.ReadByte
-            ' ModulatorPitch original
-            EXE.BaseStream.Position = &H1120903
-            ' The modulator byte always sits directly after the angle byte of the same camera,
-            ' here &H1120902 and &H1120903.
-            TextBoxModulatorPitch.Text = EXE.ReadByte
+                ' AnglePlayer original
+                EXE.BaseStream.Position = &H1120BFA
+                TextBoxAnglePlayer.Text = EXE.ReadByte
+                ' ModulatorPitch original
+                EXE.BaseStream.Position = &H1120903
+                ' The modulator byte always sits directly after the angle byte of the same camera,
+                ' here &H1120902 and &H1120903.
+                TextBoxModulatorPitch.Text = EXE.ReadByte
 
-            ' ModulatorWide  original
-            EXE.BaseStream.Position = &H11208B7
-            TextBoxModulatorWide.Text = EXE.ReadByte
-            ' ModulatorLong original
-            EXE.BaseStream.Position = &H112086B
-            TextBoxModulatorLong.Text = EXE.ReadByte
+                ' ModulatorWide  original
+                EXE.BaseStream.Position = &H11208B7
+                TextBoxModulatorWide.Text = EXE.ReadByte
+                ' ModulatorLong original
+                EXE.BaseStream.Position = &H112086B
+                TextBoxModulatorLong.Text = EXE.ReadByte
 
-            ' ModulatorMidRange original
-            EXE.BaseStream.Position = &H112081F
-            TextBoxModulatorMidRange.Text = EXE.ReadByte
+                ' ModulatorMidRange original
+                EXE.BaseStream.Position = &H112081F
+                TextBoxModulatorMidRange.Text = EXE.ReadByte
 
-            ' ModulatorLiveBroad original
-            EXE.BaseStream.Position = &H1120A33
-            TextBoxModulatorLiveBroad.Text = EXE.ReadByte
+                ' ModulatorLiveBroad original
+                EXE.BaseStream.Position = &H1120A33
+                TextBoxModulatorLiveBroad.Text = EXE.ReadByte
 
-            ' ModulatorBlimp original
-            EXE.BaseStream.Position = &H112094F
-            TextBoxModulatorBlimp.Text = EXE.ReadByte
+                ' ModulatorBlimp original
+                EXE.BaseStream.Position = &H112094F
+                TextBoxModulatorBlimp.Text = EXE.ReadByte
 
-            '  ModulatorVertiWide original
-            EXE.BaseStream.Position = &H1120BAF
-            TextBoxModulatorVertiWide.Text = EXE.ReadByte
+                '  ModulatorVertiWide original
+                EXE.BaseStream.Position = &H1120BAF
+                TextBoxModulatorVertiWide.Text = EXE.ReadByte
 
-            'ModulatorPlayer original
-            EXE.BaseStream.Position = &H1120BFB
-            TextBoxModulatorPlayer.Text = EXE.ReadByte
-            'replay shot Cameras --------------------------------------------------------
-            'shot-cam
-            EXE.BaseStream.Position = &H4C1E7F
-            ' The replay camera offsets are the same in both variants, unlike the camera block.
-            TextBoxReplayShot.Text = EXE.ReadByte
-            'goal-cam
-            EXE.BaseStream.Position = &H4C1E47
-            TextBoxReplayGoal.Text = EXE.ReadByte
-            'flag-cam
-            EXE.BaseStream.Position = &H4C1E63
-            TextBoxReplayFoul.Text = EXE.ReadByte
-            'chance-cam
-            EXE.BaseStream.Position = &H4C205D
-            TextBoxReplayOffside.Text = EXE.ReadByte
+                'ModulatorPlayer original
+                EXE.BaseStream.Position = &H1120BFB
+                TextBoxModulatorPlayer.Text = EXE.ReadByte
+                'replay shot Cameras --------------------------------------------------------
+                'shot-cam
+                EXE.BaseStream.Position = &H4C1E7F
+                ' The replay camera offsets are the same in both variants, unlike the camera block.
+                TextBoxReplayShot.Text = EXE.ReadByte
+                'goal-cam
+                EXE.BaseStream.Position = &H4C1E47
+                TextBoxReplayGoal.Text = EXE.ReadByte
+                'flag-cam
+                EXE.BaseStream.Position = &H4C1E63
+                TextBoxReplayFoul.Text = EXE.ReadByte
+                'chance-cam
+                EXE.BaseStream.Position = &H4C205D
+                TextBoxReplayOffside.Text = EXE.ReadByte
 
-            'DOF Effect 0x00EF020B
-            EXE.BaseStream.Position = &HEF020B
-            ' This is the only multi-byte value: four bytes read as a little-endian signed Int32.
-            ' All the other fields are single bytes shown as 0 to 255.
-            TextBoxBlurEffect.Text = EXE.ReadInt32
+                'DOF Effect 0x00EF020B
+                EXE.BaseStream.Position = &HEF020B
+                ' This is the only multi-byte value: four bytes read as a little-endian signed Int32.
+                ' All the other fields are single bytes shown as 0 to 255.
+                TextBoxBlurEffect.Text = EXE.ReadInt32
 
-            ' Releases the file so that it can be opened again for writing further down.
-            EXE.Close()
+            Finally
+                ' Releases the file so that it can be opened again for writing further down.
+                EXE.Close()
+            End Try
 
+        Else
+            Exit Sub
         End If
 
         ' The write block below runs only while this box is ticked, so ticking it here starts
@@ -251,32 +256,35 @@ Partial Public Class CameraSettings
             ' fails if any other handle on the file is still open, so the reader above must
             ' already be closed.
             Dim EXE As System.IO.BinaryWriter = New System.IO.BinaryWriter(System.IO.File.Open(Me.TextBoxPfad.Text, System.IO.FileMode.Open))
-            Dim index As Integer = 0
-            Dim i As Integer = 0
-            Dim index3 As Byte
+            Try
+                Dim index As Integer = 0
+                Dim i As Integer = 0
+                Dim index3 As Byte
 
-            ' Upper bound of the loop. An empty list gives -1, so the loop body never runs and
-            ' nothing is written.
-            Dim finals As Integer = ListBoxPES12OriginalCameras.Items.Count - 1
+                ' Upper bound of the loop. An empty list gives -1, so the loop body never runs and
+                ' nothing is written.
+                Dim finals As Integer = ListBoxPES12OriginalCameras.Items.Count - 1
 
-            For index = 0 To finals
+                For index = 0 To finals
 
-                ' Selecting the item is what makes SelectedIndex and Text below refer to it. The
-                ' inner loop then runs exactly once, with i equal to index.
-                ListBoxPES12OriginalCameras.SetSelected(index, True)
+                    ' Selecting the item is what makes SelectedIndex and Text below refer to it. The
+                    ' inner loop then runs exactly once, with i equal to index.
+                    ListBoxPES12OriginalCameras.SetSelected(index, True)
 
-                For i = Me.ListBoxPES12OriginalCameras.SelectedIndex To Me.ListBoxPES12OriginalCameras.SelectedIndex
-                    ' One byte per list item, stored one after another. For example, item 3 goes
-                    ' to &H11207B2 + 3 = &H11207B5.
-                    EXE.BaseStream.Position = (&H11207B2 + (i) * 1)
-                    ' Each item's text is converted to a Byte here, so every entry must be a whole
-                    ' number from 0 to 255. Text such as "256" or "abc" throws, and no later items
-                    ' are written.
-                    index3 = Me.ListBoxPES12OriginalCameras.Text
-                    EXE.Write(index3)
+                    For i = Me.ListBoxPES12OriginalCameras.SelectedIndex To Me.ListBoxPES12OriginalCameras.SelectedIndex
+                        ' One byte per list item, stored one after another. For example, item 3 goes
+                        ' to &H11207B2 + 3 = &H11207B5.
+                        EXE.BaseStream.Position = (&H11207B2 + (i) * 1)
+                        ' Each item's text is converted to a Byte here, so every entry must be a whole
+                        ' number from 0 to 255. Text such as "256" or "abc" throws, and no later items
+                        ' are written.
+                        index3 = Me.ListBoxPES12OriginalCameras.Text
+                        EXE.Write(index3)
+                    Next
                 Next
-            Next
-            EXE.Close()
+            Finally
+                EXE.Close()
+            End Try
         End If
         lblLoadGame.Text = "pes2012 EXE loaded ..."
 
@@ -301,190 +309,195 @@ Partial Public Class CameraSettings
             TextBoxPfad.Text = sNameEXE
             'quelle weiter unten http://www.tecchannel.de/development/tutorials/1767366/index.html
             Dim EXE As New System.IO.BinaryReader(LoadEXE.OpenFile, System.Text.Encoding.Default)
+            Try
 
-            'CameraTyp Normal - Visual Settings Camera Tab 4:8 Normal wide
+                'CameraTyp Normal - Visual Settings Camera Tab 4:8 Normal wide
 
-            'NormalWideHeight original
-            EXE.BaseStream.Position = &H111FC9E
-            ' Every camera offset in this variant is &HC00 lower than in the original. For
-            ' example, &H112089E - &HC00 = &H111FC9E.
-            TextBoxNormalWideHeight.Text = EXE.ReadByte
+                'NormalWideHeight original
+                EXE.BaseStream.Position = &H111FC9E
+                ' Every camera offset in this variant is &HC00 lower than in the original. For
+                ' example, &H112089E - &HC00 = &H111FC9E.
+                TextBoxNormalWideHeight.Text = EXE.ReadByte
 
-            'NormalwideNear original
-            EXE.BaseStream.Position = &H111FCA6
-            TextBoxNormalwideNear.Text = EXE.ReadByte
+                'NormalwideNear original
+                EXE.BaseStream.Position = &H111FCA6
+                TextBoxNormalwideNear.Text = EXE.ReadByte
 
-            'NormalWideFar original
-            EXE.BaseStream.Position = &H111FCAB
-            TextBoxNormalWideFar.Text = EXE.ReadByte
-
-
-            'CameraTyp Blimp
-
-            'NormalBlimpHeight original
-            EXE.BaseStream.Position = &H111FD36
-            TextBoxNormalBlimpHeight.Text = EXE.ReadByte
-
-            'NormalBlimpNear original
-            EXE.BaseStream.Position = &H111FD3E
-            TextBoxNormalBlimpNear.Text = EXE.ReadByte
-
-            'NormalBlimpFar original
-            EXE.BaseStream.Position = &H111FD43
-            TextBoxNormalBlimpFar.Text = EXE.ReadByte
-
-            'CameraTyp Pitchlevel Side
-
-            'PitchHeight original
-            EXE.BaseStream.Position = &H111FCEA
-            TextBoxPitchHeight.Text = EXE.ReadByte
-
-            'PitchNear original
-            EXE.BaseStream.Position = &H111FCF2
-            TextBoxPitchNear.Text = EXE.ReadByte
-
-            'PitchFar original
-            EXE.BaseStream.Position = &H111FCF7
-            TextBoxPitchFar.Text = EXE.ReadByte
-
-            'VertWideHeight original
-            EXE.BaseStream.Position = &H111FF96
-            TextBoxVertWideHeight.Text = EXE.ReadByte
-            'VertWideNear original
-            EXE.BaseStream.Position = &H111FF9E
-            TextBoxVertWideNear.Text = EXE.ReadByte
-
-            'VertWideFar original
-            EXE.BaseStream.Position = &H111FFA3
-            TextBoxVertWideFar.Text = EXE.ReadByte
-
-            'PlayHeight original
-            EXE.BaseStream.Position = &H111FFE2
-            TextBoxPlayHeight.Text = EXE.ReadByte
-
-            'PlayNear original
-            EXE.BaseStream.Position = &H111FFEA
-            TextBoxPlayNear.Text = EXE.ReadByte
-            'PlayFar original
-            EXE.BaseStream.Position = &H111FFEF
-            TextBoxPlayFar.Text = EXE.ReadByte
-
-            'LiveBroadHeight original
-            EXE.BaseStream.Position = &H111FE1A
-            TextBoxLiveBroadHeight.Text = EXE.ReadByte
-
-            'LiveBroadNear original
-            EXE.BaseStream.Position = &H111FE22
-            TextBoxLiveBroadNear.Text = EXE.ReadByte
-            'LiveBroadFar original
-            EXE.BaseStream.Position = &H111FE27
-            TextBoxLiveBroadFar.Text = EXE.ReadByte
-
-            'MidRangeHeight original
-            EXE.BaseStream.Position = &H111FC06
-            TextBoxMidRangeHeight.Text = EXE.ReadByte
-
-            'MidRangeNear original
-            EXE.BaseStream.Position = &H111FC0E
-            TextBoxMidRangeNear.Text = EXE.ReadByte
-            'MidRangeFar original
-            EXE.BaseStream.Position = &H111FC13
-            TextBoxMidRangeFar.Text = EXE.ReadByte
-
-            'LongHeight original
-            EXE.BaseStream.Position = &H111FC52
-            TextBoxLongHeight.Text = EXE.ReadByte
-
-            'LongNear original
-            EXE.BaseStream.Position = &H111FC5A
-            TextBoxLongNear.Text = EXE.ReadByte
-            'LongFar original
-            EXE.BaseStream.Position = &H111FC5F
-            TextBoxLongFar.Text = EXE.ReadByte
-
-            ' AnglePitch original
-            EXE.BaseStream.Position = &H111FD02
-            TextBoxAnglePitch.Text = EXE.ReadByte
-            ' AngleWide original
-            EXE.BaseStream.Position = &H111FCB6
-            TextBoxAngleWide.Text = EXE.ReadByte
-            ' AngleLong original
-            EXE.BaseStream.Position = &H111FC6A
-            TextBoxAnglelLong.Text = EXE.ReadByte
-
-            ' AngleMidRange original
-            EXE.BaseStream.Position = &H111FC1E
-            TextBoxAngleMidRange.Text = EXE.ReadByte
-
-            ' AngleLiveBroad original
-            EXE.BaseStream.Position = &H111FE32
-            TextBoxAngleLiveBroad.Text = EXE.ReadByte
-
-            ' AngleBlimp original
-            EXE.BaseStream.Position = &H111FD4E
-            TextBoxAngleBlimp.Text = EXE.ReadByte
-
-            ' AngleVertiWide original
-            EXE.BaseStream.Position = &H111FFAE
-            TextBoxAngleVertiWide.Text = EXE.ReadByte
-
-            ' AnglePlayer original
-            EXE.BaseStream.Position = &H111FFFA
-            TextBoxAnglePlayer.Text = EXE.ReadByte
-            ' ModulatorPitch original
-            EXE.BaseStream.Position = &H111FD03
-            TextBoxModulatorPitch.Text = EXE.ReadByte
-
-            ' ModulatorWide  original
-            EXE.BaseStream.Position = &H111FCB7
-            TextBoxModulatorWide.Text = EXE.ReadByte
-            ' ModulatorLong original
-            EXE.BaseStream.Position = &H111FC6B
-            TextBoxModulatorLong.Text = EXE.ReadByte
-
-            ' ModulatorMidRange original
-            EXE.BaseStream.Position = &H111FC1F
-            TextBoxModulatorMidRange.Text = EXE.ReadByte
-
-            ' ModulatorLiveBroad original
-            EXE.BaseStream.Position = &H111FE33
-            TextBoxModulatorLiveBroad.Text = EXE.ReadByte
-
-            ' ModulatorBlimp original
-            EXE.BaseStream.Position = &H111FD4F
-            TextBoxModulatorBlimp.Text = EXE.ReadByte
-
-            '  ModulatorVertiWide original
-            EXE.BaseStream.Position = &H111FFAF
-            TextBoxModulatorVertiWide.Text = EXE.ReadByte
-
-            'ModulatorPlayer original
-            EXE.BaseStream.Position = &H111FFFB
-            TextBoxModulatorPlayer.Text = EXE.ReadByte
-
-            'replay shot Cameras --------------------------------------------------------
-            'shot-cam
-            EXE.BaseStream.Position = &H4C1E7F
-            TextBoxReplayShot.Text = EXE.ReadByte
-            'goal-cam
-            EXE.BaseStream.Position = &H4C1E47
-            TextBoxReplayGoal.Text = EXE.ReadByte
-            'flag-cam
-            EXE.BaseStream.Position = &H4C1E63
-            TextBoxReplayFoul.Text = EXE.ReadByte
-            'chance-cam
-            EXE.BaseStream.Position = &H4C205D
-            TextBoxReplayOffside.Text = EXE.ReadByte
+                'NormalWideFar original
+                EXE.BaseStream.Position = &H111FCAB
+                TextBoxNormalWideFar.Text = EXE.ReadByte
 
 
-            'DOF Effect 0x00EF020B
-            EXE.BaseStream.Position = &HEF020B
-            ' Four bytes, little-endian, at the same offset as in the original variant.
-            TextBoxBlurEffect.Text = EXE.ReadInt32
+                'CameraTyp Blimp
 
-            ' Closed here so the writer further down can open the file.
-            EXE.Close()
+                'NormalBlimpHeight original
+                EXE.BaseStream.Position = &H111FD36
+                TextBoxNormalBlimpHeight.Text = EXE.ReadByte
 
+                'NormalBlimpNear original
+                EXE.BaseStream.Position = &H111FD3E
+                TextBoxNormalBlimpNear.Text = EXE.ReadByte
+
+                'NormalBlimpFar original
+                EXE.BaseStream.Position = &H111FD43
+                TextBoxNormalBlimpFar.Text = EXE.ReadByte
+
+                'CameraTyp Pitchlevel Side
+
+                'PitchHeight original
+                EXE.BaseStream.Position = &H111FCEA
+                TextBoxPitchHeight.Text = EXE.ReadByte
+
+                'PitchNear original
+                EXE.BaseStream.Position = &H111FCF2
+                TextBoxPitchNear.Text = EXE.ReadByte
+
+                'PitchFar original
+                EXE.BaseStream.Position = &H111FCF7
+                TextBoxPitchFar.Text = EXE.ReadByte
+
+                'VertWideHeight original
+                EXE.BaseStream.Position = &H111FF96
+                TextBoxVertWideHeight.Text = EXE.ReadByte
+                'VertWideNear original
+                EXE.BaseStream.Position = &H111FF9E
+                TextBoxVertWideNear.Text = EXE.ReadByte
+
+                'VertWideFar original
+                EXE.BaseStream.Position = &H111FFA3
+                TextBoxVertWideFar.Text = EXE.ReadByte
+
+                'PlayHeight original
+                EXE.BaseStream.Position = &H111FFE2
+                TextBoxPlayHeight.Text = EXE.ReadByte
+
+                'PlayNear original
+                EXE.BaseStream.Position = &H111FFEA
+                TextBoxPlayNear.Text = EXE.ReadByte
+                'PlayFar original
+                EXE.BaseStream.Position = &H111FFEF
+                TextBoxPlayFar.Text = EXE.ReadByte
+
+                'LiveBroadHeight original
+                EXE.BaseStream.Position = &H111FE1A
+                TextBoxLiveBroadHeight.Text = EXE.ReadByte
+
+                'LiveBroadNear original
+                EXE.BaseStream.Position = &H111FE22
+                TextBoxLiveBroadNear.Text = EXE.ReadByte
+                'LiveBroadFar original
+                EXE.BaseStream.Position = &H111FE27
+                TextBoxLiveBroadFar.Text = EXE.ReadByte
+
+                'MidRangeHeight original
+                EXE.BaseStream.Position = &H111FC06
+                TextBoxMidRangeHeight.Text = EXE.ReadByte
+
+                'MidRangeNear original
+                EXE.BaseStream.Position = &H111FC0E
+                TextBoxMidRangeNear.Text = EXE.ReadByte
+                'MidRangeFar original
+                EXE.BaseStream.Position = &H111FC13
+                TextBoxMidRangeFar.Text = EXE.ReadByte
+
+                'LongHeight original
+                EXE.BaseStream.Position = &H111FC52
+                TextBoxLongHeight.Text = EXE.ReadByte
+
+                'LongNear original
+                EXE.BaseStream.Position = &H111FC5A
+                TextBoxLongNear.Text = EXE.ReadByte
+                'LongFar original
+                EXE.BaseStream.Position = &H111FC5F
+                TextBoxLongFar.Text = EXE.ReadByte
+
+                ' AnglePitch original
+                EXE.BaseStream.Position = &H111FD02
+                TextBoxAnglePitch.Text = EXE.ReadByte
+                ' AngleWide original
+                EXE.BaseStream.Position = &H111FCB6
+                TextBoxAngleWide.Text = EXE.ReadByte
+                ' AngleLong original
+                EXE.BaseStream.Position = &H111FC6A
+                TextBoxAnglelLong.Text = EXE.ReadByte
+
+                ' AngleMidRange original
+                EXE.BaseStream.Position = &H111FC1E
+                TextBoxAngleMidRange.Text = EXE.ReadByte
+
+                ' AngleLiveBroad original
+                EXE.BaseStream.Position = &H111FE32
+                TextBoxAngleLiveBroad.Text = EXE.ReadByte
+
+                ' AngleBlimp original
+                EXE.BaseStream.Position = &H111FD4E
+                TextBoxAngleBlimp.Text = EXE.ReadByte
+
+                ' AngleVertiWide original
+                EXE.BaseStream.Position = &H111FFAE
+                TextBoxAngleVertiWide.Text = EXE.ReadByte
+
+                ' AnglePlayer original
+                EXE.BaseStream.Position = &H111FFFA
+                TextBoxAnglePlayer.Text = EXE.ReadByte
+                ' ModulatorPitch original
+                EXE.BaseStream.Position = &H111FD03
+                TextBoxModulatorPitch.Text = EXE.ReadByte
+
+                ' ModulatorWide  original
+                EXE.BaseStream.Position = &H111FCB7
+                TextBoxModulatorWide.Text = EXE.ReadByte
+                ' ModulatorLong original
+                EXE.BaseStream.Position = &H111FC6B
+                TextBoxModulatorLong.Text = EXE.ReadByte
+
+                ' ModulatorMidRange original
+                EXE.BaseStream.Position = &H111FC1F
+                TextBoxModulatorMidRange.Text = EXE.ReadByte
+
+                ' ModulatorLiveBroad original
+                EXE.BaseStream.Position = &H111FE33
+                TextBoxModulatorLiveBroad.Text = EXE.ReadByte
+
+                ' ModulatorBlimp original
+                EXE.BaseStream.Position = &H111FD4F
+                TextBoxModulatorBlimp.Text = EXE.ReadByte
+
+                '  ModulatorVertiWide original
+                EXE.BaseStream.Position = &H111FFAF
+                TextBoxModulatorVertiWide.Text = EXE.ReadByte
+
+                'ModulatorPlayer original
+                EXE.BaseStream.Position = &H111FFFB
+                TextBoxModulatorPlayer.Text = EXE.ReadByte
+
+                'replay shot Cameras --------------------------------------------------------
+                'shot-cam
+                EXE.BaseStream.Position = &H4C1E7F
+                TextBoxReplayShot.Text = EXE.ReadByte
+                'goal-cam
+                EXE.BaseStream.Position = &H4C1E47
+                TextBoxReplayGoal.Text = EXE.ReadByte
+                'flag-cam
+                EXE.BaseStream.Position = &H4C1E63
+                TextBoxReplayFoul.Text = EXE.ReadByte
+                'chance-cam
+                EXE.BaseStream.Position = &H4C205D
+                TextBoxReplayOffside.Text = EXE.ReadByte
+
+
+                'DOF Effect 0x00EF020B
+                EXE.BaseStream.Position = &HEF020B
+                ' Four bytes, little-endian, at the same offset as in the original variant.
+                TextBoxBlurEffect.Text = EXE.ReadInt32
+
+            Finally
+                ' Closed here so the writer further down can open the file.
+                EXE.Close()
+            End Try
+
+        Else
+            Exit Sub
         End If
         '--------------------------------------------------
 
@@ -506,28 +519,31 @@ Partial Public Class CameraSettings
         If CheckBoxEXE110cracked.Checked = True Then
             ' Opened read/write with no sharing, so the reader above must already be closed.
             Dim EXE As System.IO.BinaryWriter = New System.IO.BinaryWriter(System.IO.File.Open(Me.TextBoxPfad.Text, System.IO.FileMode.Open))
-            Dim index As Integer = 0
-            Dim i As Integer = 0
-            Dim index3 As Byte
+            Try
+                Dim index As Integer = 0
+                Dim i As Integer = 0
+                Dim index3 As Byte
 
-            ' An empty list gives -1 here, and then nothing is written.
-            Dim finals As Integer = ListBoxPES12OriginalCameras.Items.Count - 1
+                ' An empty list gives -1 here, and then nothing is written.
+                Dim finals As Integer = ListBoxPES12OriginalCameras.Items.Count - 1
 
-            For index = 0 To finals
+                For index = 0 To finals
 
-                ListBoxPES12OriginalCameras.SetSelected(index, True)
+                    ListBoxPES12OriginalCameras.SetSelected(index, True)
 
-                For i = Me.ListBoxPES12OriginalCameras.SelectedIndex To Me.ListBoxPES12OriginalCameras.SelectedIndex
-                    ' Same one-byte-per-item write as in the original branch, starting &HC00 bytes
-                    ' lower: &H11207B2 - &HC00 = &H111FBB2.
-                    EXE.BaseStream.Position = (&H111FBB2 + (i) * 1)
-                    ' Each item's text must convert to a Byte (0 to 255), or the conversion throws
-                    ' and the remaining items are not written.
-                    index3 = Me.ListBoxPES12OriginalCameras.Text
-                    EXE.Write(index3)
+                    For i = Me.ListBoxPES12OriginalCameras.SelectedIndex To Me.ListBoxPES12OriginalCameras.SelectedIndex
+                        ' Same one-byte-per-item write as in the original branch, starting &HC00 bytes
+                        ' lower: &H11207B2 - &HC00 = &H111FBB2.
+                        EXE.BaseStream.Position = (&H111FBB2 + (i) * 1)
+                        ' Each item's text must convert to a Byte (0 to 255), or the conversion throws
+                        ' and the remaining items are not written.
+                        index3 = Me.ListBoxPES12OriginalCameras.Text
+                        EXE.Write(index3)
+                    Next
                 Next
-            Next
-            EXE.Close()
+            Finally
+                EXE.Close()
+            End Try
         End If
         lblLoadGame.Text = "pes2012 cracked EXE loaded ..."
 

@@ -122,11 +122,11 @@ Partial Public Class CameraSettings
 
     Private Sub TextBoxReplayShot_TextChanged(sender As Object, e As EventArgs) Handles TextBoxReplayShot.TextChanged
      
-        ' The text is converted to a number for this comparison, so "23" and "23.0" both count as
-        ' a match. Non-numeric text cannot be converted. If the box was checked, any other number,
-        ' for example 40, clears it, and the CheckedChanged handler then replaces the text with
-        ' 34.
-        If TextBoxReplayShot.Text = 23 Then
+        ' Val reads the text as a number for this comparison, so "23" and "23.0" both count as a
+        ' match, and empty or non-numeric text counts as 0. If the box was checked, any other
+        ' number, for example 40, clears it, and the CheckedChanged handler then replaces the text
+        ' with 34.
+        If Val(TextBoxReplayShot.Text) = 23 Then
             
         CheckBoxReplayShot.Checked = True
         Else
@@ -193,7 +193,7 @@ Partial Public Class CameraSettings
         
         ' Same pairing as the shot replay: 79 checks the box, and any other number clears it,
         ' which turns the text into 90 if the box had been checked.
-        If TextBoxReplayGoal.Text = 79 Then
+        If Val(TextBoxReplayGoal.Text) = 79 Then
             
         CheckBoxReplayGoal.Checked = True
         Else
@@ -207,7 +207,7 @@ Partial Public Class CameraSettings
      
         ' 51 checks the box; any other number clears it, which turns the text into 62 if the box
         ' had been checked.
-        If TextBoxReplayFoul.Text = 51 Then
+        If Val(TextBoxReplayFoul.Text) = 51 Then
             
         CheckBoxReplayFoul.Checked = True
         Else
@@ -221,7 +221,7 @@ Partial Public Class CameraSettings
       
         ' 60 checks the box; any other number clears it, which turns the text into 71 if the box
         ' had been checked.
-        If TextBoxReplayOffside.Text = 60 Then
+        If Val(TextBoxReplayOffside.Text) = 60 Then
             
         CheckBoxReplayOffside.Checked = True
         Else
@@ -235,7 +235,7 @@ Partial Public Class CameraSettings
     Private Sub TextBoxReplayDuring_TextChanged(sender As Object, e As EventArgs) Handles TextBoxBlurEffect.TextChanged
         
         ' The text is compared as a number, so only the exact value 55084047 checks the box.
-        If TextBoxBlurEffect.Text = 55084047 Then
+        If Val(TextBoxBlurEffect.Text) = 55084047 Then
             
         CheckBoxBlurEffect.Checked = True
         Else
@@ -267,237 +267,257 @@ Partial Public Class CameraSettings
         ' one byte at a fixed absolute offset, so the file keeps its length and only those bytes
         ' change.
         Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+        Try
  
-        Dim A1 As Byte
-        Dim A2 As Byte
-        Dim A3 As Byte
-        Dim A4 As Byte
-        Dim A6 As Byte
-        Dim A7 As Byte
-        Dim A8 As Byte
-        Dim A9 As Byte
-        Dim A16 As Byte
-        Dim A17 As Byte
-        Dim A19 As Byte
-        Dim A20 As Byte
-        Dim A21 As Byte
+            Dim A1 As Byte
+            Dim A2 As Byte
+            Dim A3 As Byte
+            Dim A4 As Byte
+            Dim A6 As Byte
+            Dim A7 As Byte
+            Dim A8 As Byte
+            Dim A9 As Byte
+            Dim A16 As Byte
+            Dim A17 As Byte
+            Dim A19 As Byte
+            Dim A20 As Byte
+            Dim A21 As Byte
     
     
-        Dim B1 As Byte
-        Dim B2 As Byte
-        Dim B3 As Byte
-        Dim B4 As Byte
-        Dim B6 As Byte
-        Dim B7 As Byte
-        Dim B8 As Byte
-        Dim B9 As Byte
-        Dim B16 As Byte
-        Dim B17 As Byte
-        Dim B19 As Byte
-        Dim B20 As Byte
-        Dim B21 As Byte
+            Dim B1 As Byte
+            Dim B2 As Byte
+            Dim B3 As Byte
+            Dim B4 As Byte
+            Dim B6 As Byte
+            Dim B7 As Byte
+            Dim B8 As Byte
+            Dim B9 As Byte
+            Dim B16 As Byte
+            Dim B17 As Byte
+            Dim B19 As Byte
+            Dim B20 As Byte
+            Dim B21 As Byte
         
         
-        ' Each camera block starts 76 bytes after the previous one: Long at 17890314, Wide at
-        ' 17890390, Pitch Side at 17890466, Blimp at 17890542. Vertical Wide, Live Broadcasting
-        ' and Mid Range are 152 apart. Within a block, height is at the start, near at +8 and far
-        ' at +13.
-        leserStream.BaseStream.Position = 17890390
-        ' Assigning text to a Byte converts it, so every value box must hold a number from 0 to
-        ' 255. Anything else throws partway through, after earlier bytes may already be written.
-        Dim P1 As Byte = TextBoxNormalWideHeight.Text
-        leserStream.Write(P1)
+            ' Each camera block starts 76 bytes after the previous one: Long at 17890314, Wide at
+            ' 17890390, Pitch Side at 17890466, Blimp at 17890542. Mid Range is at 17890238, Live
+            ' Broadcasting at 17890770, Vertical Wide at 17891150 and Player at 17891226, where the
+            ' loader of this layout reads them. Within a block, height is at the start, near at +8
+            ' and far at +13.
+            leserStream.BaseStream.Position = 17890390
+            ' Assigning text to a Byte converts it, so every value box must hold a number from 0 to
+            ' 255. Anything else throws partway through, after earlier bytes may already be written.
+            Dim P1 As Byte = TextBoxNormalWideHeight.Text
+            leserStream.Write(P1)
      
-        leserStream.BaseStream.Position = 17890398
+            leserStream.BaseStream.Position = 17890398
           
-        Dim P2 As Byte = TextBoxNormalwideNear.Text
-        leserStream.Write(P2)
+            Dim P2 As Byte = TextBoxNormalwideNear.Text
+            leserStream.Write(P2)
      
-        leserStream.BaseStream.Position = 17890403
+            leserStream.BaseStream.Position = 17890403
         
-        Dim P3 As Byte = TextBoxNormalWideFar.Text
-        leserStream.Write(P3)
+            Dim P3 As Byte = TextBoxNormalWideFar.Text
+            leserStream.Write(P3)
         
           
-        leserStream.BaseStream.Position = 17890542
+            leserStream.BaseStream.Position = 17890542
       
-        B1 = TextBoxNormalBlimpHeight.Text
-        leserStream.Write(B1)
+            B1 = TextBoxNormalBlimpHeight.Text
+            leserStream.Write(B1)
      
-        leserStream.BaseStream.Position = 17890550
+            leserStream.BaseStream.Position = 17890550
           
-        B2 = TextBoxNormalBlimpNear.Text
-        leserStream.Write(B2)
+            B2 = TextBoxNormalBlimpNear.Text
+            leserStream.Write(B2)
      
-        leserStream.BaseStream.Position = 17890555
+            leserStream.BaseStream.Position = 17890555
           
-        B3 = TextBoxNormalBlimpFar.Text
-        leserStream.Write(B3)
+            B3 = TextBoxNormalBlimpFar.Text
+            leserStream.Write(B3)
       
         
-        leserStream.BaseStream.Position = 17890466
+            leserStream.BaseStream.Position = 17890466
   
-        A16 = TextBoxPitchHeight.Text
-        leserStream.Write(A16)
+            A16 = TextBoxPitchHeight.Text
+            leserStream.Write(A16)
      
-        leserStream.BaseStream.Position = 17890474
+            leserStream.BaseStream.Position = 17890474
           
-        A17 = TextBoxPitchNear.Text
-        leserStream.Write(A17)
+            A17 = TextBoxPitchNear.Text
+            leserStream.Write(A17)
      
-        leserStream.BaseStream.Position = 17890479
+            leserStream.BaseStream.Position = 17890479
           
-        A19 = TextBoxPitchFar.Text
-        leserStream.Write(A19)
+            A19 = TextBoxPitchFar.Text
+            leserStream.Write(A19)
       
         
-        leserStream.BaseStream.Position = 17890694
+            leserStream.BaseStream.Position = 17891150
  
-        A20 = TextBoxVertWideHeight.Text
-        leserStream.Write(A20)
+            A20 = TextBoxVertWideHeight.Text
+            leserStream.Write(A20)
      
-        leserStream.BaseStream.Position = 17890702
+            leserStream.BaseStream.Position = 17891158
           
-        A21 = TextBoxVertWideNear.Text
-        leserStream.Write(A21)
+            A21 = TextBoxVertWideNear.Text
+            leserStream.Write(A21)
      
-        leserStream.BaseStream.Position = 17890707
+            leserStream.BaseStream.Position = 17891163
           
-        Dim P21 As Byte = TextBoxVertWideFar.Text
-        leserStream.Write(P21)
+            Dim P21 As Byte = TextBoxVertWideFar.Text
+            leserStream.Write(P21)
         
      
-        leserStream.BaseStream.Position = 17890846
+            leserStream.BaseStream.Position = 17890770
      
-        B16 = TextBoxLiveBroadHeight.Text
-        leserStream.Write(B16)
+            B16 = TextBoxLiveBroadHeight.Text
+            leserStream.Write(B16)
      
-        leserStream.BaseStream.Position = 17890854
+            leserStream.BaseStream.Position = 17890778
           
-        B17 = TextBoxLiveBroadNear.Text
-        leserStream.Write(B17)
+            B17 = TextBoxLiveBroadNear.Text
+            leserStream.Write(B17)
      
-        leserStream.BaseStream.Position = 17890859
+            leserStream.BaseStream.Position = 17890783
           
-        B19 = TextBoxLiveBroadFar.Text
-        leserStream.Write(B19)
+            B19 = TextBoxLiveBroadFar.Text
+            leserStream.Write(B19)
          
        
-        leserStream.BaseStream.Position = 17890998
+            leserStream.BaseStream.Position = 17890238
       
-        B20 = TextBoxMidRangeHeight.Text
-        leserStream.Write(B20)
+            B20 = TextBoxMidRangeHeight.Text
+            leserStream.Write(B20)
      
-        leserStream.BaseStream.Position = 17891006
+            leserStream.BaseStream.Position = 17890246
           
-        B21 = TextBoxMidRangeNear.Text
-        leserStream.Write(B21)
+            B21 = TextBoxMidRangeNear.Text
+            leserStream.Write(B21)
      
-        leserStream.BaseStream.Position = 17891011
+            leserStream.BaseStream.Position = 17890251
           
-        Dim P22 As Byte = TextBoxMidRangeFar.Text
-        leserStream.Write(P22)
+            Dim P22 As Byte = TextBoxMidRangeFar.Text
+            leserStream.Write(P22)
+
+
+            leserStream.BaseStream.Position = 17891226
+
+            Dim P23 As Byte = TextBoxPlayHeight.Text
+            leserStream.Write(P23)
+
+            leserStream.BaseStream.Position = 17891234
+
+            Dim P24 As Byte = TextBoxPlayNear.Text
+            leserStream.Write(P24)
+
+            leserStream.BaseStream.Position = 17891239
+
+            Dim P25 As Byte = TextBoxPlayFar.Text
+            leserStream.Write(P25)
        
     
-        leserStream.BaseStream.Position = 17890314
+            leserStream.BaseStream.Position = 17890314
    
-        A1 = TextBoxLongHeight.Text
-        leserStream.Write(A1)
+            A1 = TextBoxLongHeight.Text
+            leserStream.Write(A1)
      
-        leserStream.BaseStream.Position = 17890322
+            leserStream.BaseStream.Position = 17890322
           
-        A2 = TextBoxLongNear.Text
-        leserStream.Write(A2)
+            A2 = TextBoxLongNear.Text
+            leserStream.Write(A2)
      
-        leserStream.BaseStream.Position = 17890327
+            leserStream.BaseStream.Position = 17890327
           
-        A3 = TextBoxLongFar.Text
-        leserStream.Write(A3)
+            A3 = TextBoxLongFar.Text
+            leserStream.Write(A3)
       
-        ' Angles are written at +24 of each block, for example Wide 17890390 + 24 = 17890414.
-        ' Blimp, Pitch Side and Long get a second copy at +25; Wide gets its second copy at +26.
-        leserStream.BaseStream.Position = 17890414
+            ' Angles are written at +24 of each block, for example Wide 17890390 + 24 = 17890414.
+            ' Each angle is written twice, both times to that byte.
+            leserStream.BaseStream.Position = 17890414
         
-        A4 = TextBoxAngleWide.Text
-        leserStream.Write(A4)
+            A4 = TextBoxAngleWide.Text
+            leserStream.Write(A4)
     
-        leserStream.BaseStream.Position = 17890566
+            leserStream.BaseStream.Position = 17890566
        
-        B4 = TextBoxAngleBlimp.Text
-        leserStream.Write(B4)
+            B4 = TextBoxAngleBlimp.Text
+            leserStream.Write(B4)
     
-        leserStream.BaseStream.Position = 17890490
+            leserStream.BaseStream.Position = 17890490
        
-        A6 = TextBoxAnglePitch.Text
-        leserStream.Write(A6)
+            A6 = TextBoxAnglePitch.Text
+            leserStream.Write(A6)
         
-        leserStream.BaseStream.Position = 17890338
+            leserStream.BaseStream.Position = 17890338
      
-        A7 = TextBoxAnglelLong.Text
-        leserStream.Write(A7)
+            A7 = TextBoxAnglelLong.Text
+            leserStream.Write(A7)
         
-        leserStream.BaseStream.Position = 17505274
+            leserStream.BaseStream.Position = 17891174
      
-        A8 = TextBoxAngleVertiWide.Text
-        leserStream.Write(A8)
+            A8 = TextBoxAngleVertiWide.Text
+            leserStream.Write(A8)
         
-        leserStream.BaseStream.Position = 17505274
+            leserStream.BaseStream.Position = 17891250
      
-        A9 = TextBoxAnglePlayer.Text
-        leserStream.Write(A9)
+            A9 = TextBoxAnglePlayer.Text
+            leserStream.Write(A9)
         
-        leserStream.BaseStream.Position = 17505274
+            leserStream.BaseStream.Position = 17890794
      
-        B6 = TextBoxAngleLiveBroad.Text
-        leserStream.Write(B6)
+            B6 = TextBoxAngleLiveBroad.Text
+            leserStream.Write(B6)
         
-        leserStream.BaseStream.Position = 17505274
+            leserStream.BaseStream.Position = 17890262
      
-        B7 = TextBoxAngleMidRange.Text
-        leserStream.Write(B7)
+            B7 = TextBoxAngleMidRange.Text
+            leserStream.Write(B7)
         
-        leserStream.BaseStream.Position = 17890416
+            leserStream.BaseStream.Position = 17890414
   
-        B8 = TextBoxAngleWide.Text
-        leserStream.Write(B8)
+            B8 = TextBoxAngleWide.Text
+            leserStream.Write(B8)
     
-        leserStream.BaseStream.Position = 17890567
+            leserStream.BaseStream.Position = 17890566
        
-        B9 = TextBoxAngleBlimp.Text
-        leserStream.Write(B9)
+            B9 = TextBoxAngleBlimp.Text
+            leserStream.Write(B9)
     
-        leserStream.BaseStream.Position = 17890491
+            leserStream.BaseStream.Position = 17890490
        
-        A16 = TextBoxAnglePitch.Text
-        leserStream.Write(A16)
+            A16 = TextBoxAnglePitch.Text
+            leserStream.Write(A16)
         
-        leserStream.BaseStream.Position = 17890339
+            leserStream.BaseStream.Position = 17890338
      
-        A17 = TextBoxAnglelLong.Text
-        leserStream.Write(A17)
+            A17 = TextBoxAnglelLong.Text
+            leserStream.Write(A17)
         
-        leserStream.BaseStream.Position = 17505274
+            leserStream.BaseStream.Position = 17891174
      
-        A19 = TextBoxAngleVertiWide.Text
-        leserStream.Write(A19)
+            A19 = TextBoxAngleVertiWide.Text
+            leserStream.Write(A19)
         
-        leserStream.BaseStream.Position = 17505274
+            leserStream.BaseStream.Position = 17891250
      
-        A20 = TextBoxAnglePlayer.Text
-        leserStream.Write(A20)
+            A20 = TextBoxAnglePlayer.Text
+            leserStream.Write(A20)
         
-        leserStream.BaseStream.Position = 17505274
+            leserStream.BaseStream.Position = 17890794
      
-        A21 = TextBoxAngleLiveBroad.Text
-        leserStream.Write(A21)
+            A21 = TextBoxAngleLiveBroad.Text
+            leserStream.Write(A21)
         
-        leserStream.BaseStream.Position = 17505274
+            leserStream.BaseStream.Position = 17890262
      
-        Dim P35 As Byte = TextBoxAngleMidRange.Text
-        leserStream.Write(P35)
+            Dim P35 As Byte = TextBoxAngleMidRange.Text
+            leserStream.Write(P35)
            
-        ' Closing of stream
-        leserStream.Close()
+        Finally
+            ' Closing of stream
+            leserStream.Close()
+        End Try
         
         MessageBox.Show("Settings saved...", "Done...", MessageBoxButtons.OK)
         End Sub
@@ -516,19 +536,24 @@ Partial Public Class CameraSettings
             ' OpenFile opens the chosen file read-only; the bytes are only listed here, not
             ' modified.
             Dim brIn As New BinaryReader(openDialog.OpenFile, System.Text.Encoding.Default)
-        
-            ' Reads 76 consecutive bytes, 0 through 75, which is the same size as one camera block
-            ' in the save routine. They are appended to the list without clearing it, so opening a
-            ' second file adds 76 more items.
-            For i As Integer = 0 To 75
-            
-                ' Position = 17418391 + i, so the last byte read is 17418391 + 75 = 17418466.
-                brIn.BaseStream.Position = 17418391 + i * 1
-        
-                ListBoxCameras.Items.Add(brIn.ReadByte())
-                
-            Next
-        
+            Try
+
+                ' Reads 76 consecutive bytes, 0 through 75, which is the same size as one camera
+                ' block in the save routine. They are appended to the list without clearing it, so
+                ' opening a second file adds 76 more items.
+                For i As Integer = 0 To 75
+
+                    ' Position = 17418391 + i, so the last byte read is 17418391 + 75 = 17418466.
+                    brIn.BaseStream.Position = 17418391 + i * 1
+
+                    ListBoxCameras.Items.Add(brIn.ReadByte())
+
+                Next
+            Finally
+                ' Closing the reader also closes the stream returned by OpenFile.
+                brIn.Close()
+            End Try
+
        End If
    
    
@@ -558,26 +583,29 @@ Partial Public Class CameraSettings
         If CheckBoxEXE100org.Checked Then
         
             Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+            Try
+                For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
-                ' Selecting item i makes SelectedIndex and Text refer to that item when the list
-                ' allows a single selection. The inner loop then runs exactly once, with k = i.
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    ' Selecting item i makes SelectedIndex and Text refer to that item when the list
+                    ' allows a single selection. The inner loop then runs exactly once, with k = i.
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
                      
-                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                    ' Item k goes to base + k. For example, item 5 lands at 17893226 + 5 =
-                    ' 17893231, so the list is written as one contiguous run of bytes.
-                    leserStream.BaseStream.Position = 17893226 + k * 1
-                ' Each list item's text becomes one byte and must be a whole number in 0 to 255.
-                Dim H2 As Byte = ListBoxPES12OriginalCameras.Text
-                leserStream.Write(H2)
+                        ' Item k goes to base + k. For example, item 5 lands at 17893226 + 5 =
+                        ' 17893231, so the list is written as one contiguous run of bytes.
+                        leserStream.BaseStream.Position = 17893226 + k * 1
+                    ' Each list item's text becomes one byte and must be a whole number in 0 to 255.
+                    Dim H2 As Byte = ListBoxPES12OriginalCameras.Text
+                    leserStream.Write(H2)
              
                    
-                Next
+                    Next
       
-            Next
-            leserStream.Close()
+                Next
+            Finally
+                leserStream.Close()
+            End Try
         End If
         
  
@@ -585,181 +613,208 @@ Partial Public Class CameraSettings
          If CheckBoxEXE110org.Checked Then
         
             Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+            Try
+                For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
                      
-                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                    leserStream.BaseStream.Position = 17958834 + k * 1
-                Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
-                leserStream.Write(H1)
+                        leserStream.BaseStream.Position = 17958834 + k * 1
+                    Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
+                    leserStream.Write(H1)
              
                    
-                Next
+                    Next
       
-            Next
-            leserStream.Close()
+                Next
+            Finally
+                leserStream.Close()
+            End Try
         End If
         
          If CheckBoxEXE120org.Checked Then
         
             Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+            Try
+                For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
                      
-                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                    leserStream.BaseStream.Position = 17966562 + k * 1
-                Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
-                leserStream.Write(H1)
+                        leserStream.BaseStream.Position = 17966562 + k * 1
+                    Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
+                    leserStream.Write(H1)
              
                    
-                Next
+                    Next
       
-            Next
-            leserStream.Close()
+                Next
+            Finally
+                leserStream.Close()
+            End Try
         End If
         
          If CheckBoxEXE130org.Checked Then
         
             Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+            Try
+                For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
                      
-                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                    leserStream.BaseStream.Position = 17978322 + k * 1
-                Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
-                leserStream.Write(H1)
+                        leserStream.BaseStream.Position = 17978322 + k * 1
+                    Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
+                    leserStream.Write(H1)
              
                    
-                Next
+                    Next
       
-            Next
-            leserStream.Close()
+                Next
+            Finally
+                leserStream.Close()
+            End Try
         End If
         
          If CheckBoxEXE160org.Checked Then
         
             Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+            Try
+                For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
                      
-                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                    leserStream.BaseStream.Position = 17972162 + k * 1
-                Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
-                leserStream.Write(H1)
+                        leserStream.BaseStream.Position = 17972162 + k * 1
+                    Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
+                    leserStream.Write(H1)
              
                    
-                Next
+                    Next
       
-            Next
-            leserStream.Close()
+                Next
+            Finally
+                leserStream.Close()
+            End Try
         End If
           
         If CheckBoxEXE100cracked.Checked Then
         
             Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+            Try
+                For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
                      
-                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                    leserStream.BaseStream.Position = 17890154 + k * 1
-                Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
-                leserStream.Write(P1)
+                        leserStream.BaseStream.Position = 17890154 + k * 1
+                    Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
+                    leserStream.Write(P1)
               
                    
-                Next
+                    Next
       
-            Next
-            leserStream.Close()
+                Next
+            Finally
+                leserStream.Close()
+            End Try
         End If
         
         If CheckBoxEXE110cracked.Checked Then
         
             Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+            Try
+                For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
                      
-                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                    leserStream.BaseStream.Position = 17955762 + k * 1
-                Dim P21 As Byte = ListBoxPES12OriginalCameras.Text
-                leserStream.Write(P21)
+                        leserStream.BaseStream.Position = 17955762 + k * 1
+                    Dim P21 As Byte = ListBoxPES12OriginalCameras.Text
+                    leserStream.Write(P21)
               
                    
-                Next
+                    Next
       
-            Next
-            leserStream.Close()
+                Next
+            Finally
+                leserStream.Close()
+            End Try
         End If
         
         If CheckBoxEXE120cracked.Checked Then
         
             Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+            Try
+                For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
                      
-                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                    leserStream.BaseStream.Position = 17963490 + k * 1
-                Dim P17 As Byte = ListBoxPES12OriginalCameras.Text
-                leserStream.Write(P17)
+                        leserStream.BaseStream.Position = 17963490 + k * 1
+                    Dim P17 As Byte = ListBoxPES12OriginalCameras.Text
+                    leserStream.Write(P17)
               
                    
-                Next
+                    Next
       
-            Next
-            leserStream.Close()
+                Next
+            Finally
+                leserStream.Close()
+            End Try
         End If
         
         If CheckBoxEXE130cracked.Checked Then
         
             Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+            Try
+                For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
                      
-                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                    leserStream.BaseStream.Position = 17975250 + k * 1
-                Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
-                leserStream.Write(P1)
+                        leserStream.BaseStream.Position = 17975250 + k * 1
+                    Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
+                    leserStream.Write(P1)
               
                    
-                Next
+                    Next
       
-            Next
-            leserStream.Close()
+                Next
+            Finally
+                leserStream.Close()
+            End Try
         End If
         
         If CheckBoxEXE160cracked.Checked Then
         
             Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
+            Try
+                For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
                      
-                For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                    For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                    leserStream.BaseStream.Position = 17969090 + k * 1
-                Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
-                leserStream.Write(P1)
+                        leserStream.BaseStream.Position = 17969090 + k * 1
+                    Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
+                    leserStream.Write(P1)
               
                    
-                Next
+                    Next
       
-            Next
-            leserStream.Close()
+                Next
+            Finally
+                leserStream.Close()
+            End Try
         End If
         
         MessageBox.Show("PES 2012 Cameras restored...", "Done...", MessageBoxButtons.OK)

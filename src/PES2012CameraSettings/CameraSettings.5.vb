@@ -58,164 +58,167 @@ Partial Public Class CameraSettings
         ' FileMode.Open throws if the path is empty or the file does not exist, and no byte is
         ' written then.
         Dim bW = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-        bW.BaseStream.Position = 17959070
-        ' Implicit String to Byte conversion. The text must be a whole number 0 to 255, otherwise
-        ' it throws and none of the later fields are written.
-        Dim writebyte As Byte = TextBoxNormalWideHeight.Text
-        bW.Write(writebyte)
-        bW.BaseStream.Position = 17959078
-        Dim writebyte2 As Byte = TextBoxNormalwideNear.Text
-        bW.Write(writebyte2)
-        bW.BaseStream.Position = 17959083
-        Dim writebyte3 As Byte = TextBoxNormalWideFar.Text
-        bW.Write(writebyte3)
+        Try
+            bW.BaseStream.Position = 17959070
+            ' Implicit String to Byte conversion. The text must be a whole number 0 to 255, otherwise
+            ' it throws and none of the later fields are written.
+            Dim writebyte As Byte = TextBoxNormalWideHeight.Text
+            bW.Write(writebyte)
+            bW.BaseStream.Position = 17959078
+            Dim writebyte2 As Byte = TextBoxNormalwideNear.Text
+            bW.Write(writebyte2)
+            bW.BaseStream.Position = 17959083
+            Dim writebyte3 As Byte = TextBoxNormalWideFar.Text
+            bW.Write(writebyte3)
 
-        bW.BaseStream.Position = 17959222
-        Dim writebyte10 As Byte = TextBoxNormalBlimpHeight.Text
-        bW.Write(writebyte10)
-        bW.BaseStream.Position = 17959230
-        Dim writebyte11 As Byte = TextBoxNormalBlimpNear.Text
-        bW.Write(writebyte11)
-        bW.BaseStream.Position = 17959235
-        Dim writebyte12 As Byte = TextBoxNormalBlimpFar.Text
-        bW.Write(writebyte12)
+            bW.BaseStream.Position = 17959222
+            Dim writebyte10 As Byte = TextBoxNormalBlimpHeight.Text
+            bW.Write(writebyte10)
+            bW.BaseStream.Position = 17959230
+            Dim writebyte11 As Byte = TextBoxNormalBlimpNear.Text
+            bW.Write(writebyte11)
+            bW.BaseStream.Position = 17959235
+            Dim writebyte12 As Byte = TextBoxNormalBlimpFar.Text
+            bW.Write(writebyte12)
 
-        ' Camera blocks are 76 bytes apart: MidRange 17958918, Long 17958994, Wide 17959070, Pitch
-        ' 17959146, Blimp 17959222.
-        bW.BaseStream.Position = 17959146
-        Dim writebyte23 As Byte = TextBoxPitchHeight.Text
-        bW.Write(writebyte23)
-        bW.BaseStream.Position = 17959154
-        Dim writebyte24 As Byte = TextBoxPitchNear.Text
-        bW.Write(writebyte24)
-        bW.BaseStream.Position = 17959159
-        Dim writebyte25 As Byte = TextBoxPitchFar.Text
-        bW.Write(writebyte25)
+            ' Camera blocks are 76 bytes apart: MidRange 17958918, Long 17958994, Wide 17959070, Pitch
+            ' 17959146, Blimp 17959222.
+            bW.BaseStream.Position = 17959146
+            Dim writebyte23 As Byte = TextBoxPitchHeight.Text
+            bW.Write(writebyte23)
+            bW.BaseStream.Position = 17959154
+            Dim writebyte24 As Byte = TextBoxPitchNear.Text
+            bW.Write(writebyte24)
+            bW.BaseStream.Position = 17959159
+            Dim writebyte25 As Byte = TextBoxPitchFar.Text
+            bW.Write(writebyte25)
 
-        bW.BaseStream.Position = 17959830
-        Dim writebyte30 As Byte = TextBoxVertWideHeight.Text
-        bW.Write(writebyte30)
-        bW.BaseStream.Position = 17959838
-        Dim writebyte31 As Byte = TextBoxVertWideNear.Text
-        bW.Write(writebyte31)
-        bW.BaseStream.Position = 17959843
-        Dim writebyte32 As Byte = TextBoxVertWideFar.Text
-        bW.Write(writebyte32)
+            bW.BaseStream.Position = 17959830
+            Dim writebyte30 As Byte = TextBoxVertWideHeight.Text
+            bW.Write(writebyte30)
+            bW.BaseStream.Position = 17959838
+            Dim writebyte31 As Byte = TextBoxVertWideNear.Text
+            bW.Write(writebyte31)
+            bW.BaseStream.Position = 17959843
+            Dim writebyte32 As Byte = TextBoxVertWideFar.Text
+            bW.Write(writebyte32)
 
-        bW.BaseStream.Position = 17959906
-        Dim writebyte35 As Byte = TextBoxPlayHeight.Text
-        bW.Write(writebyte35)
-        bW.BaseStream.Position = 17959914
-        Dim writebyte36 As Byte = TextBoxPlayNear.Text
-        bW.Write(writebyte36)
-        bW.BaseStream.Position = 17959919
-        Dim writebyte37 As Byte = TextBoxPlayFar.Text
-        bW.Write(writebyte37)
+            bW.BaseStream.Position = 17959906
+            Dim writebyte35 As Byte = TextBoxPlayHeight.Text
+            bW.Write(writebyte35)
+            bW.BaseStream.Position = 17959914
+            Dim writebyte36 As Byte = TextBoxPlayNear.Text
+            bW.Write(writebyte36)
+            bW.BaseStream.Position = 17959919
+            Dim writebyte37 As Byte = TextBoxPlayFar.Text
+            bW.Write(writebyte37)
 
-        bW.BaseStream.Position = 17959450
-        Dim writebyte18 As Byte = TextBoxLiveBroadHeight.Text
-        bW.Write(writebyte18)
-        bW.BaseStream.Position = 17959458
-        Dim writebyte19 As Byte = TextBoxLiveBroadNear.Text
-        bW.Write(writebyte19)
-        bW.BaseStream.Position = 17959463
-        Dim writebyte20 As Byte = TextBoxLiveBroadFar.Text
-        bW.Write(writebyte20)
+            bW.BaseStream.Position = 17959450
+            Dim writebyte18 As Byte = TextBoxLiveBroadHeight.Text
+            bW.Write(writebyte18)
+            bW.BaseStream.Position = 17959458
+            Dim writebyte19 As Byte = TextBoxLiveBroadNear.Text
+            bW.Write(writebyte19)
+            bW.BaseStream.Position = 17959463
+            Dim writebyte20 As Byte = TextBoxLiveBroadFar.Text
+            bW.Write(writebyte20)
 
-        bW.BaseStream.Position = 17958918
-        Dim writebyte13 As Byte = TextBoxMidRangeHeight.Text
-        bW.Write(writebyte13)
-        bW.BaseStream.Position = 17958926
-        Dim writebyte14 As Byte = TextBoxMidRangeNear.Text
-        bW.Write(writebyte14)
-        bW.BaseStream.Position = 17958931
-        Dim writebyte15 As Byte = TextBoxMidRangeFar.Text
-        bW.Write(writebyte15)
+            bW.BaseStream.Position = 17958918
+            Dim writebyte13 As Byte = TextBoxMidRangeHeight.Text
+            bW.Write(writebyte13)
+            bW.BaseStream.Position = 17958926
+            Dim writebyte14 As Byte = TextBoxMidRangeNear.Text
+            bW.Write(writebyte14)
+            bW.BaseStream.Position = 17958931
+            Dim writebyte15 As Byte = TextBoxMidRangeFar.Text
+            bW.Write(writebyte15)
 
-        bW.BaseStream.Position = 17958994
-        Dim writebyte9 As Byte = TextBoxLongHeight.Text
-        bW.Write(writebyte9)
-        bW.BaseStream.Position = 17959002
-        Dim writebyte8 As Byte = TextBoxLongNear.Text
-        bW.Write(writebyte8)
-        bW.BaseStream.Position = 17959007
-        Dim writebyte7 As Byte = TextBoxLongFar.Text
-        bW.Write(writebyte7)
+            bW.BaseStream.Position = 17958994
+            Dim writebyte9 As Byte = TextBoxLongHeight.Text
+            bW.Write(writebyte9)
+            bW.BaseStream.Position = 17959002
+            Dim writebyte8 As Byte = TextBoxLongNear.Text
+            bW.Write(writebyte8)
+            bW.BaseStream.Position = 17959007
+            Dim writebyte7 As Byte = TextBoxLongFar.Text
+            bW.Write(writebyte7)
 
-        ' Angle and modulator are adjacent bytes at base + 24 and base + 25, so moving a block
-        ' means moving both.
-        bW.BaseStream.Position = 17959170
-        Dim writebyte26 As Byte = TextBoxAnglePitch.Text
-        bW.Write(writebyte26)
-        bW.BaseStream.Position = 17959094
-        Dim writebyte27 As Byte = TextBoxAngleWide.Text
-        bW.Write(writebyte27)
-        bW.BaseStream.Position = 17959018
-        Dim writebyte28 As Byte = TextBoxAnglelLong.Text
-        bW.Write(writebyte28)
-        bW.BaseStream.Position = 17958942
-        Dim writebyte29 As Byte = TextBoxAngleMidRange.Text
-        bW.Write(writebyte29)
+            ' Angle and modulator are adjacent bytes at base + 24 and base + 25, so moving a block
+            ' means moving both.
+            bW.BaseStream.Position = 17959170
+            Dim writebyte26 As Byte = TextBoxAnglePitch.Text
+            bW.Write(writebyte26)
+            bW.BaseStream.Position = 17959094
+            Dim writebyte27 As Byte = TextBoxAngleWide.Text
+            bW.Write(writebyte27)
+            bW.BaseStream.Position = 17959018
+            Dim writebyte28 As Byte = TextBoxAnglelLong.Text
+            bW.Write(writebyte28)
+            bW.BaseStream.Position = 17958942
+            Dim writebyte29 As Byte = TextBoxAngleMidRange.Text
+            bW.Write(writebyte29)
 
-        bW.BaseStream.Position = 17959474
-        Dim writebyte21 As Byte = TextBoxAngleLiveBroad.Text
-        bW.Write(writebyte21)
-        bW.BaseStream.Position = 17959246
-        Dim writebyte13A As Byte = TextBoxAngleBlimp.Text
-        bW.Write(writebyte13A)
+            bW.BaseStream.Position = 17959474
+            Dim writebyte21 As Byte = TextBoxAngleLiveBroad.Text
+            bW.Write(writebyte21)
+            bW.BaseStream.Position = 17959246
+            Dim writebyte13A As Byte = TextBoxAngleBlimp.Text
+            bW.Write(writebyte13A)
 
-        bW.BaseStream.Position = 17959854
-        Dim writebyte33 As Byte = TextBoxAngleVertiWide.Text
-        bW.Write(writebyte33)
-        bW.BaseStream.Position = 17959930
-        Dim writebyte34 As Byte = TextBoxAnglePlayer.Text
-        bW.Write(writebyte34)
+            bW.BaseStream.Position = 17959854
+            Dim writebyte33 As Byte = TextBoxAngleVertiWide.Text
+            bW.Write(writebyte33)
+            bW.BaseStream.Position = 17959930
+            Dim writebyte34 As Byte = TextBoxAnglePlayer.Text
+            bW.Write(writebyte34)
 
-        bW.BaseStream.Position = 17959171
-        Dim writebyte3h As Byte = TextBoxModulatorPitch.Text
-        bW.Write(writebyte3h)
-        bW.BaseStream.Position = 17959095
-        Dim writebyte4h As Byte = TextBoxModulatorWide.Text
-        bW.Write(writebyte4h)
-        bW.BaseStream.Position = 17959019
-        Dim writebyte5h As Byte = TextBoxModulatorLong.Text
-        bW.Write(writebyte5h)
-        bW.BaseStream.Position = 17958943
-        Dim writebyte6h As Byte = TextBoxModulatorMidRange.Text
-        bW.Write(writebyte6h)
+            bW.BaseStream.Position = 17959171
+            Dim writebyte3h As Byte = TextBoxModulatorPitch.Text
+            bW.Write(writebyte3h)
+            bW.BaseStream.Position = 17959095
+            Dim writebyte4h As Byte = TextBoxModulatorWide.Text
+            bW.Write(writebyte4h)
+            bW.BaseStream.Position = 17959019
+            Dim writebyte5h As Byte = TextBoxModulatorLong.Text
+            bW.Write(writebyte5h)
+            bW.BaseStream.Position = 17958943
+            Dim writebyte6h As Byte = TextBoxModulatorMidRange.Text
+            bW.Write(writebyte6h)
 
-        bW.BaseStream.Position = 17959475
-        Dim writebyte1h As Byte = TextBoxModulatorLiveBroad.Text
-        bW.Write(writebyte1h)
-        bW.BaseStream.Position = 17959247
-        Dim writebyte13i As Byte = TextBoxModulatorBlimp.Text
-        bW.Write(writebyte13i)
+            bW.BaseStream.Position = 17959475
+            Dim writebyte1h As Byte = TextBoxModulatorLiveBroad.Text
+            bW.Write(writebyte1h)
+            bW.BaseStream.Position = 17959247
+            Dim writebyte13i As Byte = TextBoxModulatorBlimp.Text
+            bW.Write(writebyte13i)
 
-        bW.BaseStream.Position = 17959855
-        Dim writebyte3i As Byte = TextBoxModulatorVertiWide.Text
-        bW.Write(writebyte3i)
-        bW.BaseStream.Position = 17959931
-        Dim writebyte3y As Byte = TextBoxModulatorPlayer.Text
-        bW.Write(writebyte3y)
+            bW.BaseStream.Position = 17959855
+            Dim writebyte3i As Byte = TextBoxModulatorVertiWide.Text
+            bW.Write(writebyte3i)
+            bW.BaseStream.Position = 17959931
+            Dim writebyte3y As Byte = TextBoxModulatorPlayer.Text
+            bW.Write(writebyte3y)
 
-        ' The replay values are single independent bytes well away from the camera table.
-        bW.BaseStream.Position = 4988543
-        Dim replbytex As Byte = TextBoxReplayShot.Text
-        bW.Write(replbytex)
-        bW.BaseStream.Position = 4988487
-        Dim replbytey As Byte = TextBoxReplayGoal.Text
-        bW.Write(replbytey)
-        bW.BaseStream.Position = 4988515
-        Dim replbytez As Byte = TextBoxReplayFoul.Text
-        bW.Write(replbytez)
-        bW.BaseStream.Position = 4649325
+            ' The replay values are single independent bytes well away from the camera table.
+            bW.BaseStream.Position = 4988543
+            Dim replbytex As Byte = TextBoxReplayShot.Text
+            bW.Write(replbytex)
+            bW.BaseStream.Position = 4988487
+            Dim replbytey As Byte = TextBoxReplayGoal.Text
+            bW.Write(replbytey)
+            bW.BaseStream.Position = 4988515
+            Dim replbytez As Byte = TextBoxReplayFoul.Text
+            bW.Write(replbytez)
+            bW.BaseStream.Position = 4989021
 
-        Dim replbytei As Byte = TextBoxReplayOffside.Text
-        bW.Write(replbytei)
+            Dim replbytei As Byte = TextBoxReplayOffside.Text
+            bW.Write(replbytei)
 
-        ' Reached only if every conversion and write succeeded, so the message confirms a full
-        ' save.
-        bW.Close()
+        Finally
+            ' Releases the file, also when a conversion above throws. The message below is reached
+            ' only if every conversion and write succeeded, so it confirms a full save.
+            bW.Close()
+        End Try
         MessageBox.Show("Settings saved...", "Done...", MessageBoxButtons.OK)
     End Sub
     ''' <summary>
@@ -236,127 +239,132 @@ Partial Public Class CameraSettings
             ' The encoding only affects character and string reads. ReadByte and ReadInt32 ignore
             ' it.
             Dim Brr As BinaryReader = New BinaryReader(ofd.OpenFile(), System.Text.Encoding.Default)
+            Try
 
-            ' Same block shape as the save handler: base, +8, +13, +24, +25. Blocks here are also
-            ' 76 bytes apart, e.g. 17893386 to 17893462.
-            Brr.BaseStream.Position = 17893462   '1. Value Object = Normal / Vision{normal, runner} / (Wide Normal) 
-            ' The byte is shown as decimal text 0 to 255. ReadByte throws EndOfStreamException
-            ' when the offset lies past the end of the chosen file.
-            TextBoxNormalWideHeight.Text = Brr.ReadByte()  'Normalwide height*
-            Brr.BaseStream.Position = 17893470
-            TextBoxNormalwideNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893475
-            TextBoxNormalWideFar.Text = Brr.ReadByte()
+                ' Same block shape as the save handler: base, +8, +13, +24, +25. Blocks here are also
+                ' 76 bytes apart, e.g. 17893386 to 17893462.
+                Brr.BaseStream.Position = 17893462   '1. Value Object = Normal / Vision{normal, runner} / (Wide Normal) 
+                ' The byte is shown as decimal text 0 to 255. ReadByte throws EndOfStreamException
+                ' when the offset lies past the end of the chosen file.
+                TextBoxNormalWideHeight.Text = Brr.ReadByte()  'Normalwide height*
+                Brr.BaseStream.Position = 17893470
+                TextBoxNormalwideNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893475
+                TextBoxNormalWideFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17893614   '(Wide Blimp, Overhead (4th View))runner?, blimp?
-            TextBoxNormalBlimpHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893622
-            TextBoxNormalBlimpNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893627
-            TextBoxNormalBlimpFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893614   '(Wide Blimp, Overhead (4th View))runner?, blimp?
+                TextBoxNormalBlimpHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893622
+                TextBoxNormalBlimpNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893627
+                TextBoxNormalBlimpFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17893538  '(Player View, Side Fly) Vision?, runner ?, side fly ?
-            TextBoxPitchHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893546
-            TextBoxPitchNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893551
-            TextBoxPitchFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893538  '(Player View, Side Fly) Vision?, runner ?, side fly ?
+                TextBoxPitchHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893546
+                TextBoxPitchNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893551
+                TextBoxPitchFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17894222   '(Wide FIFA Style)
-            TextBoxVertWideHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17894230
-            TextBoxVertWideNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17894235
-            TextBoxVertWideFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17894222   '(Wide FIFA Style)
+                TextBoxVertWideHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17894230
+                TextBoxVertWideNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17894235
+                TextBoxVertWideFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17894298   '(Player view (Free))
-            TextBoxPlayHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17894306
-            TextBoxPlayNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17894311
-            TextBoxPlayFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17894298   '(Player view (Free))
+                TextBoxPlayHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17894306
+                TextBoxPlayNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17894311
+                TextBoxPlayFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17893842   '(Pitch side Bird House)
-            TextBoxLiveBroadHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893850
-            TextBoxLiveBroadNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893855
-            TextBoxLiveBroadFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893842   '(Pitch side Bird House)
+                TextBoxLiveBroadHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893850
+                TextBoxLiveBroadNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893855
+                TextBoxLiveBroadFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17893310    '(Overhead)
-            TextBoxMidRangeHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893318
-            TextBoxMidRangeNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893323
-            TextBoxMidRangeFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893310    '(Overhead)
+                TextBoxMidRangeHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893318
+                TextBoxMidRangeNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893323
+                TextBoxMidRangeFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17893386   'Cross Bar?, near net Girl view?, player synchro?
-            TextBoxLongHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893394
-            TextBoxLongNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893399
-            TextBoxLongFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893386   'Cross Bar?, near net Girl view?, player synchro?
+                TextBoxLongHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893394
+                TextBoxLongNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893399
+                TextBoxLongFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17893562 'camera angle and modulator
-            TextBoxAnglePitch.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893486
-            TextBoxAngleWide.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893410
-            TextBoxAnglelLong.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893334
-            TextBoxAngleMidRange.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893562 'camera angle and modulator
+                TextBoxAnglePitch.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893486
+                TextBoxAngleWide.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893410
+                TextBoxAnglelLong.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893334
+                TextBoxAngleMidRange.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17893866
-            TextBoxAngleLiveBroad.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893638
-            TextBoxAngleBlimp.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893866
+                TextBoxAngleLiveBroad.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893638
+                TextBoxAngleBlimp.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17894246
-            TextBoxAngleVertiWide.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17894322
-            TextBoxAnglePlayer.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17894246
+                TextBoxAngleVertiWide.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17894322
+                TextBoxAnglePlayer.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17893563
-            TextBoxModulatorPitch.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893487
-            TextBoxModulatorWide.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893411
-            TextBoxModulatorLong.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893335
-            TextBoxModulatorMidRange.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893563
+                TextBoxModulatorPitch.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893487
+                TextBoxModulatorWide.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893411
+                TextBoxModulatorLong.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893335
+                TextBoxModulatorMidRange.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17893867
-            TextBoxModulatorLiveBroad.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17893639
-            TextBoxModulatorBlimp.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893867
+                TextBoxModulatorLiveBroad.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17893639
+                TextBoxModulatorBlimp.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17894247
-            TextBoxModulatorVertiWide.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17894323
-            TextBoxModulatorPlayer.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17894247
+                TextBoxModulatorVertiWide.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17894323
+                TextBoxModulatorPlayer.Text = Brr.ReadByte()
 
-            ' Each replay offset here is 6816 lower than in the other layout, e.g. 4981727 against
-            ' 4988543.
-            Brr.BaseStream.Position = 4981727 'replayshot 4981671 goal 4981699'foul
-            TextBoxReplayShot.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 4981671
-            TextBoxReplayGoal.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 4981699
-            TextBoxReplayFoul.Text = Brr.ReadByte()
+                ' Each replay offset here is 6816 lower than in the other layout, e.g. 4981727 against
+                ' 4988543.
+                Brr.BaseStream.Position = 4981727 'replayshot 4981671 goal 4981699'foul
+                TextBoxReplayShot.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 4981671
+                TextBoxReplayGoal.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 4981699
+                TextBoxReplayFoul.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 4982205
-            TextBoxReplayOffside.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 4982205
+                TextBoxReplayOffside.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 15656811
-            ' ReadInt32 reads four bytes little-endian and is the only multi-byte field. The save
-            ' handler writes nothing back for it.
-            TextBoxBlurEffect.Text = Brr.ReadInt32()
+                Brr.BaseStream.Position = 15656811
+                ' ReadInt32 reads four bytes little-endian and is the only multi-byte field. The save
+                ' handler writes nothing back for it.
+                TextBoxBlurEffect.Text = Brr.ReadInt32()
 
-            ' Closed here so the block below can reopen the same path for writing.
-            Brr.Close()
+            Finally
+                ' Closed here so the block below can reopen the same path for writing.
+                Brr.Close()
+            End Try
+        Else
+            Exit Sub
         End If
 
-        ' These lines run whatever the dialog returned.
+        ' These lines run only once a file was chosen.
         CheckBoxEXE100org.Checked = True
         OpenEXEOriginalToolStripMenuItem.Enabled = False
         OpenEXECrackedToolStripMenuItem.Enabled = False
@@ -372,19 +380,22 @@ Partial Public Class CameraSettings
         ' The checkbox was set just above, so this block always runs.
         If CheckBoxEXE100org.Checked = True Then
             Dim bW = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i = 0 To (ListBoxPES12OriginalCameras.Items.Count - 1)
-                ' With single selection this makes SelectedIndex equal i. The inner loop then runs
-                ' exactly once with j = i, and ListBox.Text is that item's text.
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
-                For j = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
-                    ' Item i lands at base + i, e.g. item 3 at 17893229. Each item's text must
-                    ' convert to a whole number 0 to 255.
-                    bW.BaseStream.Position = 17893226 + j * 1
-                    Dim writebyte1 As Byte = ListBoxPES12OriginalCameras.Text
-                    bW.Write(writebyte1)
+            Try
+                For i = 0 To (ListBoxPES12OriginalCameras.Items.Count - 1)
+                    ' With single selection this makes SelectedIndex equal i. The inner loop then runs
+                    ' exactly once with j = i, and ListBox.Text is that item's text.
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    For j = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                        ' Item i lands at base + i, e.g. item 3 at 17893229. Each item's text must
+                        ' convert to a whole number 0 to 255.
+                        bW.BaseStream.Position = 17893226 + j * 1
+                        Dim writebyte1 As Byte = ListBoxPES12OriginalCameras.Text
+                        bW.Write(writebyte1)
+                    Next
                 Next
-            Next
-            bW.Close()
+            Finally
+                bW.Close()
+            End Try
         End If
         lblLoadGame.Text = "pes2012 EXE loaded ..."
     End Sub
@@ -406,115 +417,120 @@ Partial Public Class CameraSettings
             Dim fname As String = ofd.FileName
             TextBoxPfad.Text = fname
             Dim Brr As BinaryReader = New BinaryReader(ofd.OpenFile(), System.Text.Encoding.Default)
+            Try
 
-            Brr.BaseStream.Position = 17890390    '1. Value Object = Normal / Vision{normal, runner} / (Wide Normal)
-            TextBoxNormalWideHeight.Text = Brr.ReadByte()  'Normalwide height*
-            Brr.BaseStream.Position = 17890398
-            TextBoxNormalwideNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890403
-            TextBoxNormalWideFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890390    '1. Value Object = Normal / Vision{normal, runner} / (Wide Normal)
+                TextBoxNormalWideHeight.Text = Brr.ReadByte()  'Normalwide height*
+                Brr.BaseStream.Position = 17890398
+                TextBoxNormalwideNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890403
+                TextBoxNormalWideFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17890542   '(Wide Blimp, Overhead (4th View))runner?, blimp?
-            TextBoxNormalBlimpHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890550
-            TextBoxNormalBlimpNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890555
-            TextBoxNormalBlimpFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890542   '(Wide Blimp, Overhead (4th View))runner?, blimp?
+                TextBoxNormalBlimpHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890550
+                TextBoxNormalBlimpNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890555
+                TextBoxNormalBlimpFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17890466  '(Player View, Side Fly) Vision?, runner ?, side fly ?
-            TextBoxPitchHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890474
-            TextBoxPitchNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890479
-            TextBoxPitchFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890466  '(Player View, Side Fly) Vision?, runner ?, side fly ?
+                TextBoxPitchHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890474
+                TextBoxPitchNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890479
+                TextBoxPitchFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17891150   '(Wide FIFA Style)
-            TextBoxVertWideHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17891158
-            TextBoxVertWideNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17891163
-            TextBoxVertWideFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17891150   '(Wide FIFA Style)
+                TextBoxVertWideHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17891158
+                TextBoxVertWideNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17891163
+                TextBoxVertWideFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17891226
-            TextBoxPlayHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17891234
-            TextBoxPlayNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17891239
-            TextBoxPlayFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17891226
+                TextBoxPlayHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17891234
+                TextBoxPlayNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17891239
+                TextBoxPlayFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17890770
-            TextBoxLiveBroadHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890778
-            TextBoxLiveBroadNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890783
-            TextBoxLiveBroadFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890770
+                TextBoxLiveBroadHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890778
+                TextBoxLiveBroadNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890783
+                TextBoxLiveBroadFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17890238
-            TextBoxMidRangeHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890246
-            TextBoxMidRangeNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890251
-            TextBoxMidRangeFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890238
+                TextBoxMidRangeHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890246
+                TextBoxMidRangeNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890251
+                TextBoxMidRangeFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17890314
-            TextBoxLongHeight.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890322
-            TextBoxLongNear.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890327
-            TextBoxLongFar.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890314
+                TextBoxLongHeight.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890322
+                TextBoxLongNear.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890327
+                TextBoxLongFar.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17890490 'camera angle and modulator
-            TextBoxAnglePitch.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890414
-            TextBoxAngleWide.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890338
-            TextBoxAnglelLong.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890262
-            TextBoxAngleMidRange.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890490 'camera angle and modulator
+                TextBoxAnglePitch.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890414
+                TextBoxAngleWide.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890338
+                TextBoxAnglelLong.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890262
+                TextBoxAngleMidRange.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17890794
-            TextBoxAngleLiveBroad.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890566
-            TextBoxAngleBlimp.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890794
+                TextBoxAngleLiveBroad.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890566
+                TextBoxAngleBlimp.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17891174
-            TextBoxAngleVertiWide.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17891250
-            TextBoxAnglePlayer.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17891174
+                TextBoxAngleVertiWide.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17891250
+                TextBoxAnglePlayer.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17890491
-            TextBoxModulatorPitch.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890415
-            TextBoxModulatorWide.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890339
-            TextBoxModulatorLong.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890263
-            TextBoxModulatorMidRange.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890491
+                TextBoxModulatorPitch.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890415
+                TextBoxModulatorWide.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890339
+                TextBoxModulatorLong.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890263
+                TextBoxModulatorMidRange.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17890795
-            TextBoxModulatorLiveBroad.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17890567
-            TextBoxModulatorBlimp.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890795
+                TextBoxModulatorLiveBroad.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17890567
+                TextBoxModulatorBlimp.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 17891175
-            TextBoxModulatorVertiWide.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 17891251
-            TextBoxModulatorPlayer.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17891175
+                TextBoxModulatorVertiWide.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 17891251
+                TextBoxModulatorPlayer.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 4988543
-            TextBoxReplayShot.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 4988487
-            TextBoxReplayGoal.Text = Brr.ReadByte()
-            Brr.BaseStream.Position = 4988515
-            TextBoxReplayFoul.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 4988543
+                TextBoxReplayShot.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 4988487
+                TextBoxReplayGoal.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 4988515
+                TextBoxReplayFoul.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 4989021
-            TextBoxReplayOffside.Text = Brr.ReadByte()
+                Brr.BaseStream.Position = 4989021
+                TextBoxReplayOffside.Text = Brr.ReadByte()
 
-            Brr.BaseStream.Position = 15663627
-            TextBoxBlurEffect.Text = Brr.ReadInt32()
+                Brr.BaseStream.Position = 15663627
+                TextBoxBlurEffect.Text = Brr.ReadInt32()
 
-            Brr.Close()
+            Finally
+                Brr.Close()
+            End Try
+        Else
+            Exit Sub
         End If
 
         CheckBoxEXE100cracked.Checked = True
@@ -529,17 +545,20 @@ Partial Public Class CameraSettings
 
         If CheckBoxEXE100cracked.Checked = True Then
             Dim bW = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            For i = 0 To (ListBoxPES12OriginalCameras.Items.Count - 1)
-                ListBoxPES12OriginalCameras.SetSelected(i, True)
-                For j = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
-                    ' 17890154 is 17893226 minus 3072, the same shift as the camera fields in this
-                    ' layout.
-                    bW.BaseStream.Position = 17890154 + j * 1
-                    Dim writebyte1 As Byte = ListBoxPES12OriginalCameras.Text
-                    bW.Write(writebyte1)
+            Try
+                For i = 0 To (ListBoxPES12OriginalCameras.Items.Count - 1)
+                    ListBoxPES12OriginalCameras.SetSelected(i, True)
+                    For j = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
+                        ' 17890154 is 17893226 minus 3072, the same shift as the camera fields in this
+                        ' layout.
+                        bW.BaseStream.Position = 17890154 + j * 1
+                        Dim writebyte1 As Byte = ListBoxPES12OriginalCameras.Text
+                        bW.Write(writebyte1)
+                    Next
                 Next
-            Next
-            bW.Close()
+            Finally
+                bW.Close()
+            End Try
         End If
         lblLoadGame.Text = "pes2012 cracked EXE loaded ..."
     End Sub

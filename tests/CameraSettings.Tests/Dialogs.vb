@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Answers the modal windows that an action opens, from a timer on the test's own thread: a file
-''' dialog gets the next path of the answers and is opened, a message box's text is kept in
+''' dialog gets the next path of the answers and is opened (Nothing cancels it), a message box's text is kept in
 ''' Messages and the box closed, and any other dialog is handed to the next answer, an Action(Of Form).
 ''' </summary>
 Friend Module Dialogs
@@ -20,8 +20,9 @@ Friend Module Dialogs
                                            Messages.Add(dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog))
                                            dialog.Close()
                                        Case "DialogForm"
-                                           dialog.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = queue.Dequeue()
-                                           dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                                           Dim path = queue.Dequeue()
+                                           If path IsNot Nothing Then dialog.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                                           dialog.Controls.OfType(Of Button).First(Function(b) b.Text = If(path Is Nothing, "Cancel", "Open")).PerformClick()
                                        Case Else
                                            CType(queue.Dequeue(), Action(Of Form))(dialog)
                                    End Select

@@ -9,9 +9,9 @@ Public Class FileJobsTests
     ' Each version: its open and save items, the offset W of the Wide camera's height, and for the
     ' original EXEs the replay bytes (shot, goal, foul, offside) its loader reads and its saver writes.
     Private Shared ReadOnly Versions As (Name As String, Open As Func(Of CameraSettings, ToolStripMenuItem), Save As Func(Of CameraSettings, ToolStripMenuItem), W As Integer, ReplayRead As Integer(), ReplayWrite As Integer())() = {
-        ("1.00 original", Function(f) f.ToolStripOpen100Original, Function(f) f.ToolStripSave100Org, 17893462, {4981727, 4981671, 4981699, 4982205}, {4981727, 4981671, 4981699, 4642509}),
+        ("1.00 original", Function(f) f.ToolStripOpen100Original, Function(f) f.ToolStripSave100Org, 17893462, {4981727, 4981671, 4981699, 4982205}, {4981727, 4981671, 4981699, 4982205}),
         ("1.00 cracked", Function(f) f.ToolStripOpen100Cracked, Function(f) f.ToolStripSave100Cracked, 17890390, Nothing, Nothing),
-        ("1.01 original", Function(f) f.ToolStripOpen101Original, Function(f) f.ToolStripSave101Org, 17959070, {4988543, 4988487, 4988515, 4989021}, {4988543, 4988487, 4988515, 4649325}),
+        ("1.01 original", Function(f) f.ToolStripOpen101Original, Function(f) f.ToolStripSave101Org, 17959070, {4988543, 4988487, 4988515, 4989021}, {4988543, 4988487, 4988515, 4989021}),
         ("1.01 cracked", Function(f) f.ToolStripOpen101Cracked, Function(f) f.ToolStripSave101Cracked, 17955998, Nothing, Nothing),
         ("1.02 original", Function(f) f.ToolStripOpen102Original, Function(f) f.ToolStripSave102Org, 17966798, {4996271, 4996215, 4996243, 4996749}, {4996271, 4996215, 4996243, 4996749}),
         ("1.02 cracked", Function(f) f.ToolStripOpen102Cracked, Function(f) f.ToolStripSave102Cracked, 17963726, Nothing, Nothing),
@@ -146,6 +146,49 @@ Public Class FileJobsTests
     End Sub
 
     <Fact>
+    Public Sub CancellingAnOpenItemLeavesTheFormAsItWas()
+        Dim problems As New List(Of String)
+        For Each v In Versions
+            Using form As New CameraSettings()
+                form.Show()
+                Dim state = Function() String.Join(" ", form.OpenEXEOriginalToolStripMenuItem.Enabled, v.Save(form).OwnerItem.Enabled, form.GroupBoxCameraTye.Enabled, form.lblLoadGame.Text)
+                Dim before = state()
+                Try
+                    Dialogs.Answer(Sub() v.Open(form).PerformClick(), New Object() {Nothing})
+                Catch ex As Exception
+                    problems.Add(v.Name & " threw " & ex.GetBaseException().Message)
+                End Try
+                If state() <> before Then problems.Add(v.Name & " changed the form to " & state())
+            End Using
+        Next
+        Assert.Empty(problems)
+    End Sub
+
+    <Fact>
+    Public Sub ASaveThatFailsOnABadValueLeavesTheFileFreeForTheNextSave()
+        Dim problems As New List(Of String)
+        For Each v In Versions
+            Using form = Open(v, MakeExe())
+                form.TextBoxLongFar.Text = ""
+                Try
+                    Dialogs.Answer(Sub() v.Save(form).PerformClick())
+                    problems.Add(v.Name & " saved an empty value")
+                Catch ex As InvalidCastException
+                End Try
+                form.TextBoxLongFar.Text = "5"
+                Dialogs.Messages.Clear()
+                Try
+                    Dialogs.Answer(Sub() v.Save(form).PerformClick())
+                Catch ex As IOException
+                    problems.Add(v.Name & " " & ex.Message)
+                End Try
+                If Dialogs.Messages.LastOrDefault() <> "Settings saved..." Then problems.Add(v.Name & " did not save again")
+            End Using
+        Next
+        Assert.Empty(problems)
+    End Sub
+
+    <Fact>
     Public Sub OriginalSaversWriteTheReplayValuesThatTheCheckBoxesSet()
         Dim v = Versions(4)
         Dim exe = MakeExe()
@@ -154,10 +197,13 @@ Public Class FileJobsTests
             form.CheckBoxReplayGoal.Checked = True
             form.CheckBoxReplayGoal.Checked = False
             form.CheckBoxReplayOffside.Checked = True
+            ' A box cleared to type a new value: empty text is no match.
+            form.TextBoxReplayFoul.Text = ""
+            form.TextBoxReplayFoul.Text = "51"
             Dialogs.Answer(Sub() v.Save(form).PerformClick())
         End Using
         Dim saved = File.ReadAllBytes(exe)
-        Assert.Equal({23, 90, v.ReplayRead(2) Mod 251, 60}, v.ReplayWrite.Select(Function(o) CInt(saved(o))))
+        Assert.Equal({23, 90, 51, 60}, v.ReplayWrite.Select(Function(o) CInt(saved(o))))
     End Sub
 
     <Fact>
