@@ -2,11 +2,12 @@
  * Stand-in for the Windows system library kernel32, which Linux lacks. It holds only
  * GetPrivateProfileString, the one function the CameraSetup program imports
  * (CameraSetup.SourceSelectOpenDVD.vb, "Lesen"), built as libkernel32.so beside the
- * program's exe, where mono finds it for Lib "kernel32". It reads the INI file for real, as Windows does for the calls
- * the program makes: the value of key in [section] of file, compared without regard to case,
- * with blanks around it and one pair of enclosing quotes removed; def when the file, the
- * section or the key is missing; at most size - 1 characters, always ended by a zero. It
- * returns the number of characters copied. Lines beginning with ';' are comments.
+ * program's exe, where mono finds it for Lib "kernel32". It reads the INI file for real, as
+ * Windows does for the calls the program makes: the value of key in [section] of file,
+ * compared without regard to case, with blanks around it and one pair of enclosing quotes
+ * removed; def when the file, the section or the key is missing; at most size - 1
+ * characters, always ended by a zero. It returns the number of characters copied. Lines
+ * beginning with ';' are comments.
  */
 #include <stdio.h>
 #include <string.h>
