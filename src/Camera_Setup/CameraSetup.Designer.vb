@@ -27,8 +27,8 @@ Partial Class CameraSetup
         Me.MenuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenEXEToolStripMenuItemcracked = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveEXEToolStripMenuItemcracked = New System.Windows.Forms.ToolStripMenuItem()
-        Me.OpenEXEToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SaveEXEToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenEXEToolStripMenuItemDVD = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SaveEXEToolStripMenuItemDVD = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.CloseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -47,7 +47,7 @@ Partial Class CameraSetup
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.GroupBoxSelect = New System.Windows.Forms.GroupBox()
-        Me.CheckBoxEXE1 = New System.Windows.Forms.CheckBox()
+        Me.CheckBoxEXEDVD = New System.Windows.Forms.CheckBox()
         Me.CheckBoxEXECrack = New System.Windows.Forms.CheckBox()
         Me.RadioButtonManuell = New System.Windows.Forms.RadioButton()
         Me.RadioButtonINI = New System.Windows.Forms.RadioButton()
@@ -156,7 +156,7 @@ Partial Class CameraSetup
         '
         'MenuToolStripMenuItem
         '
-        Me.MenuToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenEXEToolStripMenuItemcracked, Me.SaveEXEToolStripMenuItemcracked, Me.OpenEXEToolStripMenuItem1, Me.SaveEXEToolStripMenuItem1, Me.ToolStripSeparator1, Me.CloseToolStripMenuItem})
+        Me.MenuToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenEXEToolStripMenuItemcracked, Me.SaveEXEToolStripMenuItemcracked, Me.OpenEXEToolStripMenuItemDVD, Me.SaveEXEToolStripMenuItemDVD, Me.ToolStripSeparator1, Me.CloseToolStripMenuItem})
         Me.MenuToolStripMenuItem.Name = "MenuToolStripMenuItem"
         Me.MenuToolStripMenuItem.Text = "Menu"
         '
@@ -170,15 +170,15 @@ Partial Class CameraSetup
         Me.SaveEXEToolStripMenuItemcracked.Name = "SaveEXEToolStripMenuItemcracked"
         Me.SaveEXEToolStripMenuItemcracked.Text = "Save EXE (non DVD) ..."
         '
-        'OpenEXEToolStripMenuItem1
+        'OpenEXEToolStripMenuItemDVD
         '
-        Me.OpenEXEToolStripMenuItem1.Name = "OpenEXEToolStripMenuItem1"
-        Me.OpenEXEToolStripMenuItem1.Text = "Open EXE (DVD) ..."
+        Me.OpenEXEToolStripMenuItemDVD.Name = "OpenEXEToolStripMenuItemDVD"
+        Me.OpenEXEToolStripMenuItemDVD.Text = "Open EXE (DVD) ..."
         '
-        'SaveEXEToolStripMenuItem1
+        'SaveEXEToolStripMenuItemDVD
         '
-        Me.SaveEXEToolStripMenuItem1.Name = "SaveEXEToolStripMenuItem1"
-        Me.SaveEXEToolStripMenuItem1.Text = "Save EXE (DVD) ..."
+        Me.SaveEXEToolStripMenuItemDVD.Name = "SaveEXEToolStripMenuItemDVD"
+        Me.SaveEXEToolStripMenuItemDVD.Text = "Save EXE (DVD) ..."
         '
         'ToolStripSeparator1
         '
@@ -268,7 +268,7 @@ Partial Class CameraSetup
         '
         'GroupBoxSelect
         '
-        Me.GroupBoxSelect.Controls.Add(Me.CheckBoxEXE1)
+        Me.GroupBoxSelect.Controls.Add(Me.CheckBoxEXEDVD)
         Me.GroupBoxSelect.Controls.Add(Me.CheckBoxEXECrack)
         Me.GroupBoxSelect.Controls.Add(Me.RadioButtonManuell)
         Me.GroupBoxSelect.Controls.Add(Me.RadioButtonINI)
@@ -279,14 +279,14 @@ Partial Class CameraSetup
         Me.GroupBoxSelect.TabStop = False
         Me.GroupBoxSelect.Text = "select your EXE"
         '
-        'CheckBoxEXE1
+        'CheckBoxEXEDVD
         '
-        Me.CheckBoxEXE1.Location = New System.Drawing.Point(10, 20)
-        Me.CheckBoxEXE1.Name = "CheckBoxEXE1"
-        Me.CheckBoxEXE1.Size = New System.Drawing.Size(100, 17)
-        Me.CheckBoxEXE1.TabIndex = 0
-        Me.CheckBoxEXE1.Text = "DVD EXE"
-        Me.CheckBoxEXE1.UseVisualStyleBackColor = True
+        Me.CheckBoxEXEDVD.Location = New System.Drawing.Point(10, 20)
+        Me.CheckBoxEXEDVD.Name = "CheckBoxEXEDVD"
+        Me.CheckBoxEXEDVD.Size = New System.Drawing.Size(100, 17)
+        Me.CheckBoxEXEDVD.TabIndex = 0
+        Me.CheckBoxEXEDVD.Text = "DVD EXE"
+        Me.CheckBoxEXEDVD.UseVisualStyleBackColor = True
         '
         'CheckBoxEXECrack
         '

@@ -9,7 +9,7 @@ Partial Public Class CameraSetup
     ''' On .NET Framework, Process.Start with a URL goes through the shell, so the default handler
     ''' for the link opens it.
     ''' </summary>
-    Private Sub DaldezanetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PescornernetToolStripMenuItem.Click
+    Private Sub PescornernetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PescornernetToolStripMenuItem.Click
         Dim PC As Process
         PC = Process.Start("http://www.camera-community.example")
     End Sub
@@ -25,7 +25,7 @@ Partial Public Class CameraSetup
         CheckBoximportPES10.Enabled = False
         ' And evaluates both sides, which makes no difference here because both are plain Checked
         ' reads. If no pair matches, nothing is written or read.
-        If CheckBoxEXE1.Checked = True And CheckBoxEXE10Load.Checked = True Then
+        If CheckBoxEXEDVD.Checked = True And CheckBoxEXE10Load.Checked = True Then
             ' File.Open with only a FileMode opens the file read-write with no sharing.
             ' FileMode.Open throws FileNotFoundException for a missing path, so no file is ever
             ' created.
@@ -127,7 +127,7 @@ Partial Public Class CameraSetup
                 r_normalClosePow1.Close()
             End Try
         End If
-        If CheckBoxEXE1.Checked = True And CheckBoxEXE11Load.Checked = True Then
+        If CheckBoxEXEDVD.Checked = True And CheckBoxEXE11Load.Checked = True Then
             Dim w_normalClosePow1 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For nclp = 0 To ListBoxPES2010Camera.Items.Count - 1
@@ -369,7 +369,7 @@ Partial Public Class CameraSetup
             End Try
         End If
         ' This message is shown only when a checkbox pair above matched.
-        If (CheckBoxEXE1.Checked And (CheckBoxEXE10Load.Checked Or CheckBoxEXE11Load.Checked)) Or (CheckBoxEXECrack.Checked And (CheckBoxEXEnon10Load.Checked Or CheckBoxEXEnon11Load.Checked)) Then MessageBox.Show("PES 2010 Kamera imported", "Done...", MessageBoxButtons.OK)
+        If (CheckBoxEXEDVD.Checked And (CheckBoxEXE10Load.Checked Or CheckBoxEXE11Load.Checked)) Or (CheckBoxEXECrack.Checked And (CheckBoxEXEnon10Load.Checked Or CheckBoxEXEnon11Load.Checked)) Then MessageBox.Show("PES 2010 Kamera imported", "Done...", MessageBoxButtons.OK)
 
 
     End Sub

@@ -32,9 +32,9 @@ Partial Public Class CameraSetup
     Friend WithEvents NumericUpDownCameraAngel As System.Windows.Forms.NumericUpDown
     Friend WithEvents CheckBoxSetAngel As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxEXECrack As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBoxEXE1 As System.Windows.Forms.CheckBox
-    Friend WithEvents OpenEXEToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SaveEXEToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckBoxEXEDVD As System.Windows.Forms.CheckBox
+    Friend WithEvents OpenEXEToolStripMenuItemDVD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveEXEToolStripMenuItemDVD As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CheckBoxEXE10Load As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxEXE11Load As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBoxPES2010 As System.Windows.Forms.GroupBox
@@ -49,9 +49,9 @@ Partial Public Class CameraSetup
 
     ''' <summary>
     ''' Writes each item's text on its own line, replacing any existing file at sFile, so
-    ''' listBox1_Read can load the list back unchanged.
+    ''' ReadListBox can load the list back unchanged.
     ''' </summary>
-    Private Sub listBox1_Save(ByVal listBox1 As ListBox, ByVal sFile As String)
+    Private Sub SaveListBox(ByVal listBox1 As ListBox, ByVal sFile As String)
         Dim sw1 As New System.IO.StreamWriter(sFile)
 
         Dim i As Short
@@ -67,7 +67,7 @@ Partial Public Class CameraSetup
     ''' <summary>
     ''' Replaces the list box contents with the lines of sFile, in file order.
     ''' </summary>
-    Public Sub listBox1_Read(ByVal listBox1 As ListBox, ByVal sFile As String)
+    Public Sub ReadListBox(ByVal listBox1 As ListBox, ByVal sFile As String)
         Dim sr1 As System.IO.StreamReader
         Dim sLine As String
 
@@ -130,10 +130,10 @@ Partial Public Class CameraSetup
         ' at all.
         SaveEXEToolStripMenuItemcracked.Visible = False
         OpenEXEToolStripMenuItemcracked.Visible = False
-        SaveEXEToolStripMenuItem1.Enabled = False
-        OpenEXEToolStripMenuItem1.Enabled = False
-        SaveEXEToolStripMenuItem1.Visible = False
-        OpenEXEToolStripMenuItem1.Visible = False
+        SaveEXEToolStripMenuItemDVD.Enabled = False
+        OpenEXEToolStripMenuItemDVD.Enabled = False
+        SaveEXEToolStripMenuItemDVD.Visible = False
+        OpenEXEToolStripMenuItemDVD.Visible = False
         GroupBoxPenalty.Enabled = False
         CheckBoxSetAngel.Enabled = False
         RadioButtonINI.Enabled = False

@@ -9,7 +9,7 @@ Partial Public Class CameraSetup
     ''' CheckBoxEXEnon10Load or CheckBoxEXEnon11Load picks the offset set. If both load boxes are
     ''' checked, both blocks run, and the second block's values are the ones left in the text boxes.
     ''' </summary>
-    Private Sub OpenEXEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenEXEToolStripMenuItemcracked.Click
+    Private Sub OpenEXEToolStripMenuItemcracked_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenEXEToolStripMenuItemcracked.Click
         Dim openFileDialog1 As New OpenFileDialog()
         openFileDialog1.Filter = "Bin-File (pes2011.exe)|*.exe"
         openFileDialog1.FileName = "pes2011.exe"

@@ -42,7 +42,7 @@ Partial Public Class CameraSetup
 
         ' Item i of ListBoxPES2011Camera is written to offset base + i, one byte per item. In this
         ' block the base is 16437784.
-        If CheckBoxEXE1.Checked = True And CheckBoxEXE10Load.Checked = True Then
+        If CheckBoxEXEDVD.Checked = True And CheckBoxEXE10Load.Checked = True Then
             ' FileMode.Open throws if the path does not exist or is empty. The file is never
             ' created or truncated; only the listed offsets change.
             bw = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
@@ -164,7 +164,7 @@ Partial Public Class CameraSetup
 
         ' Same steps with write base 16440248. Close height is read at 16440248 + 10 = 16440258,
         ' and the 8/13/36 spacing is kept.
-        If CheckBoxEXE1.Checked = True And CheckBoxEXE11Load.Checked = True Then
+        If CheckBoxEXEDVD.Checked = True And CheckBoxEXE11Load.Checked = True Then
             bw1 = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For i1 = 0 To ListBoxPES2011Camera.Items.Count - 1
@@ -459,7 +459,7 @@ Partial Public Class CameraSetup
         End If
 
         ' This message is shown only when a checkbox pair above matched.
-        If (CheckBoxEXE1.Checked And (CheckBoxEXE10Load.Checked Or CheckBoxEXE11Load.Checked)) Or (CheckBoxEXECrack.Checked And (CheckBoxEXEnon10Load.Checked Or CheckBoxEXEnon11Load.Checked)) Then MessageBox.Show("PES 2011 Kamera restored", "Done...", MessageBoxButtons.OK)
+        If (CheckBoxEXEDVD.Checked And (CheckBoxEXE10Load.Checked Or CheckBoxEXE11Load.Checked)) Or (CheckBoxEXECrack.Checked And (CheckBoxEXEnon10Load.Checked Or CheckBoxEXEnon11Load.Checked)) Then MessageBox.Show("PES 2011 Kamera restored", "Done...", MessageBoxButtons.OK)
     End Sub
 #End Region
 

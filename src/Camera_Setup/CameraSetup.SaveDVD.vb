@@ -13,7 +13,7 @@ Partial Public Class CameraSetup
     ''' is converted just before it is written, so a failing text box stops the handler, and any
     ''' bytes written before it stay in the file.
     ''' </summary>
-    Private Sub SaveEXEToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveEXEToolStripMenuItem1.Click
+    Private Sub SaveEXEToolStripMenuItemDVD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveEXEToolStripMenuItemDVD.Click
         If RadioButtonManuell.Checked And CheckBoxEXE10Load.Checked Then ' EXE Manuell speichern
             ' FileMode.Open needs the file to exist and throws FileNotFoundException otherwise.
             ' The stream is opened read/write with no sharing, so the open fails while another

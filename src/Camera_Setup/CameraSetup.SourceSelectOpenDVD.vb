@@ -22,7 +22,7 @@ Partial Public Class CameraSetup
         ' Only a change to checked enables the open menus. Unchecking leaves them as they were.
         If RadioButtonManuell.Checked = True Then
             OpenEXEToolStripMenuItemcracked.Enabled = True
-            OpenEXEToolStripMenuItem1.Enabled = True
+            OpenEXEToolStripMenuItemDVD.Enabled = True
         End If
     End Sub
 
@@ -118,7 +118,7 @@ Partial Public Class CameraSetup
             GroupBoxSelect.Enabled = False
             ComboBoxCameraType.Enabled = True
             SaveEXEToolStripMenuItemcracked.Enabled = True
-            SaveEXEToolStripMenuItem1.Enabled = True
+            SaveEXEToolStripMenuItemDVD.Enabled = True
             GroupBoxPenalty.Enabled = True
             GroupBoxKickOffCinematics.Enabled = True
             NumericUpDownCameraAngel.Enabled = True
@@ -194,7 +194,7 @@ Partial Public Class CameraSetup
     Private Sub RestoreOriginalKickOffCinematicsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreOriginalKickOffCinematicsToolStripMenuItem.Click
 
         ' CheckBoxLoadEXE is set only after an EXE has been opened through
-        ' OpenEXEToolStripMenuItem1, so TextBoxPfad holds that file's path here.
+        ' OpenEXEToolStripMenuItemDVD, so TextBoxPfad holds that file's path here.
         If CheckBoxLoadEXE.Checked = True Then
             ' FileMode.Open requires the file at TextBoxPfad to exist. It writes in place without
             ' truncating, so only the bytes at the positions below change.
@@ -234,16 +234,16 @@ Partial Public Class CameraSetup
     ''' This runs on any change of CheckedChanged, including unchecking. The dialog is modal, so the
     ''' menu changes below happen only after it closes.
     ''' </summary>
-    Private Sub CheckBoxEXE3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxEXECrack.CheckedChanged
+    Private Sub CheckBoxEXECrack_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxEXECrack.CheckedChanged
         selectEXEnonDVD.ShowDialog()
         OpenEXEToolStripMenuItemcracked.Visible = True
         SaveEXEToolStripMenuItemcracked.Visible = True
-        ' Disabling CheckBoxEXE1 keeps only one menu pair in use: the cracked Open/Save items are
-        ' shown and the "1" items are hidden.
-        CheckBoxEXE1.Enabled = False
+        ' Disabling CheckBoxEXEDVD keeps only one menu pair in use: the cracked Open/Save items are
+        ' shown and the DVD items are hidden.
+        CheckBoxEXEDVD.Enabled = False
 
-        OpenEXEToolStripMenuItem1.Visible = False
-        SaveEXEToolStripMenuItem1.Visible = False
+        OpenEXEToolStripMenuItemDVD.Visible = False
+        SaveEXEToolStripMenuItemDVD.Visible = False
 
         RadioButtonINI.Enabled = True
         RadioButtonManuell.Enabled = True
@@ -251,13 +251,13 @@ Partial Public Class CameraSetup
     End Sub
 
 
-    Private Sub CheckBoxEXE1_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxEXE1.CheckedChanged
+    Private Sub CheckBoxEXEDVD_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxEXEDVD.CheckedChanged
 
-        ' This mirrors the CheckBoxEXECrack handler. The "1" Open/Save items are shown, the
+        ' This mirrors the CheckBoxEXECrack handler. The DVD Open/Save items are shown, the
         ' cracked ones are hidden, and CheckBoxEXECrack is locked.
         selectEXE.ShowDialog()
-        OpenEXEToolStripMenuItem1.Visible = True
-        SaveEXEToolStripMenuItem1.Visible = True
+        OpenEXEToolStripMenuItemDVD.Visible = True
+        SaveEXEToolStripMenuItemDVD.Visible = True
         CheckBoxEXECrack.Enabled = False
 
         OpenEXEToolStripMenuItemcracked.Visible = False
@@ -267,7 +267,7 @@ Partial Public Class CameraSetup
         RadioButtonManuell.Enabled = True
     End Sub
 
-    Private Sub OpenEXEToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenEXEToolStripMenuItem1.Click
+    Private Sub OpenEXEToolStripMenuItemDVD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenEXEToolStripMenuItemDVD.Click
 
         Dim OpenDialog As New OpenFileDialog
         ' The filter accepts any .exe file, not only pes2011.exe. The preset FileName is just the
@@ -283,7 +283,7 @@ Partial Public Class CameraSetup
             ' The two version checks are separate Ifs. If both CheckBoxEXE10Load and
             ' CheckBoxEXE11Load are checked, both blocks run and the second one's values replace
             ' the first one's.
-            If CheckBoxEXE1.Checked = True And CheckBoxEXE10Load.Checked = True Then
+            If CheckBoxEXEDVD.Checked = True And CheckBoxEXE10Load.Checked = True Then
 
                 ' The encoding does not matter because only ReadByte is used. Closing the reader
                 ' also closes the stream returned by OpenFile.
@@ -379,7 +379,7 @@ Partial Public Class CameraSetup
 
             End If
 
-            If CheckBoxEXE1.Checked = True And CheckBoxEXE11Load.Checked = True Then
+            If CheckBoxEXEDVD.Checked = True And CheckBoxEXE11Load.Checked = True Then
 
                 Dim READ25 As New BinaryReader(OpenDialog.OpenFile, System.Text.Encoding.Default)
                 Try
@@ -477,7 +477,7 @@ Partial Public Class CameraSetup
             NumericUpDownCameraAngel.Enabled = True
             ButtonAccept.Enabled = True
             ComboBoxCameraType.Enabled = True
-            SaveEXEToolStripMenuItem1.Enabled = True
+            SaveEXEToolStripMenuItemDVD.Enabled = True
             ' Setting this flag is what lets the restore-cinematics menu item write to the file in
             ' TextBoxPfad.
             CheckBoxLoadEXE.Checked = True

@@ -232,7 +232,7 @@ Partial Public Class CameraSettings
         
     End Sub
 
-    Private Sub TextBoxReplayDuring_TextChanged(sender As Object, e As EventArgs) Handles TextBoxBlurEffect.TextChanged
+    Private Sub TextBoxBlurEffect_TextChanged(sender As Object, e As EventArgs) Handles TextBoxBlurEffect.TextChanged
         
         ' The text is compared as a number, so only the exact value 55084047 checks the box.
         If Val(TextBoxBlurEffect.Text) = 55084047 Then
@@ -824,7 +824,7 @@ Partial Public Class CameraSettings
     ''' Mirrors an edited Wide angle into the shared editor only while Wide is the selected camera,
     ''' so another camera's editor value is not overwritten.
     ''' </summary>
-    Private Sub TextBoxAngleClose_TextChanged(sender As Object, e As EventArgs) Handles TextBoxAngleWide.TextChanged
+    Private Sub TextBoxAngleWide_TextChanged(sender As Object, e As EventArgs) Handles TextBoxAngleWide.TextChanged
         
        If ComboBoxCamera.Text = "Camera Type: Wide" Then
         
@@ -837,7 +837,7 @@ Partial Public Class CameraSettings
     ''' <summary>
     ''' Same as the Wide angle handler, applied to Blimp.
     ''' </summary>
-    Private Sub TextBoxAngleMedium_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxAngleBlimp.TextChanged
+    Private Sub TextBoxAngleBlimp_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxAngleBlimp.TextChanged
     
         If ComboBoxCamera.Text = "Camera Type: Blimp" Then
         

@@ -5,11 +5,10 @@ Partial Public Class CameraSettings
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The Handles clause, not the method name, decides the trigger, so this runs for
-    ''' TextBoxAnglePitch. It copies into the shared control only when the combo text matches this
+    ''' Copies the Pitch Side angle into the shared control only when the combo text matches this
     ''' string exactly.
     ''' </summary>
-    Private Sub TextBoxAngleLong_TextChanged(sender As Object, e As EventArgs) Handles TextBoxAnglePitch.TextChanged
+    Private Sub TextBoxAnglePitch_TextChanged(sender As Object, e As EventArgs) Handles TextBoxAnglePitch.TextChanged
         If ComboBoxCamera.Text = "Camera Type: Pitch Side" Then
             Dim c As String = TextBoxAnglePitch.Text
             Me.NumericUpDownCameraAngel.Text = c
@@ -20,7 +19,7 @@ Partial Public Class CameraSettings
     ''' <summary>
     ''' Runs for TextBoxModulatorWide and copies only while the Wide camera type is shown.
     ''' </summary>
-    Private Sub TextBoxModulatorClose_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorWide.TextChanged
+    Private Sub TextBoxModulatorWide_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorWide.TextChanged
         If ComboBoxCamera.Text = "Camera Type: Wide" Then
             Dim c As String = TextBoxModulatorWide.Text
             Me.NumericUpDownCameraModulator.Text = c
@@ -30,7 +29,7 @@ Partial Public Class CameraSettings
     ''' <summary>
     ''' Runs for TextBoxModulatorBlimp and copies only while the Blimp camera type is shown.
     ''' </summary>
-    Private Sub TextBoxModulatorMedium_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorBlimp.TextChanged
+    Private Sub TextBoxModulatorBlimp_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorBlimp.TextChanged
         If ComboBoxCamera.Text = "Camera Type: Blimp" Then
             Dim c As String = TextBoxModulatorBlimp.Text
             Me.NumericUpDownCameraModulator.Text = c
@@ -41,7 +40,7 @@ Partial Public Class CameraSettings
     ''' Runs for TextBoxModulatorPitch. Pitch Side feeds both the shared angle and modulator
     ''' controls through two separate handlers.
     ''' </summary>
-    Private Sub TextBoxModulatorLong_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorPitch.TextChanged
+    Private Sub TextBoxModulatorPitch_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorPitch.TextChanged
         If ComboBoxCamera.Text = "Camera Type: Pitch Side" Then
             Dim c As String = TextBoxModulatorPitch.Text
             Me.NumericUpDownCameraModulator.Text = c
@@ -405,7 +404,7 @@ Partial Public Class CameraSettings
     ''' e.g. 17893462 becomes 17890390. The replay and blur offsets are plus 6816 instead, e.g.
     ''' 4981727 becomes 4988543 and 15656811 becomes 15663627.
     ''' </summary>
-    Private Sub ToolStripOpen100Cracked_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripOpen100Cracked.Click
+    Private Sub ToolStripOpen100Cracked_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripOpen100Cracked.Click
         Dim ofd As New OpenFileDialog()
         ofd.Filter = "Bin-File (pes2012.exe)|*.exe"
         ofd.FileName = "pes2012.exe"

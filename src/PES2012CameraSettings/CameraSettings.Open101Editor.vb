@@ -593,7 +593,7 @@ Partial Public Class CameraSettings
     '****************************************************
     'PES2012 CameraSettings and NumericUpDown read in option code and save to NunericUpDown Inputbox. Insert the single Value to the Textbox
     '***************************************************
-    Private Sub ComboBoxCameraType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxCamera.SelectedIndexChanged
+    Private Sub ComboBoxCamera_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxCamera.SelectedIndexChanged
 
         'PES2012 Camera types e.g. Wide - Blimp etc
         If ComboBoxCamera.Text = "Camera Type: Wide" Then
@@ -688,7 +688,7 @@ Partial Public Class CameraSettings
     'PES2012 CameraSettings only read original value in option code when entered
     '***************************************************
 
-    Private Sub TextBoxNormalCloseHeight_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxNormalWideHeight.TextChanged
+    Private Sub TextBoxNormalWideHeight_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxNormalWideHeight.TextChanged
         'Camera Type Wide normal Mode
         If ComboBoxCamera.Text = "Camera Type: Wide" Then
             ' Reading a file fires this handler. The spin box follows the text box only while Wide
@@ -697,14 +697,14 @@ Partial Public Class CameraSettings
         End If
     End Sub
 
-    Private Sub TextBoxNormalCloseNear_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxNormalwideNear.TextChanged
+    Private Sub TextBoxNormalwideNear_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxNormalwideNear.TextChanged
         'Camera Type Wide normal Mode
         If ComboBoxCamera.Text = "Camera Type: Wide" Then
             ' Mirrors the near value only while Wide is the selected camera type.
             NumericUpDownNearSide.Text = TextBoxNormalwideNear.Text
         End If
     End Sub
-    Private Sub TextBoxNormalCloseFar_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxNormalWideFar.TextChanged
+    Private Sub TextBoxNormalWideFar_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxNormalWideFar.TextChanged
         'Camera Type Wide normal Mode
         If ComboBoxCamera.Text = "Camera Type: Wide" Then
             ' Mirrors the far value only while Wide is the selected camera type.

@@ -12,7 +12,7 @@ Partial Public Class CameraSettings
     ''' bytes apart: MidRange 17966646, Long 17966722, Wide 17966798, Pitch 17966874, Blimp
     ''' 17966950.
     ''' </summary>
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripOpen102Original.Click
+    Private Sub ToolStripOpen102Original_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripOpen102Original.Click
         Dim pes As New OpenFileDialog With {
             .Filter = "Bin-File (pes2012.exe)|*.exe",
             .FileName = "pes2012.exe",
@@ -212,10 +212,10 @@ Partial Public Class CameraSettings
 
     ''' <summary>
     ''' Writes every edited value back to the original-layout offsets used when loading. Each offset
-    ''' here must match its read in ToolStripMenuItem2_Click, or a value lands in another field.
+    ''' here must match its read in ToolStripOpen102Original_Click, or a value lands in another field.
     ''' FileMode.Open requires the file to exist and does not create it.
     ''' </summary>
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSave102Org.Click
+    Private Sub ToolStripSave102Org_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSave102Org.Click
             Dim bw As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
 

@@ -9,7 +9,7 @@ Partial Public Class CameraSettings
     ''' bytes: height, near, far, angle and modulator for each of eight cameras. It writes no replay
     ''' or blur values.
     ''' </summary>
-    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
+    Private Sub ToolStripSave106Cracked_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSave106Cracked.Click
    
         ' File.Open with only a mode opens the file for read and write with no sharing. The save
         ' throws if the path is empty, the file is missing, or another process holds the
@@ -217,7 +217,7 @@ Partial Public Class CameraSettings
     ''' Saves to the second layout, where every camera offset is the first layout's offset plus
     ''' 3072. It then writes three replay bytes. Offside and blur are not written here.
     ''' </summary>
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
+    Private Sub ToolStripSave106Org_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSave106Org.Click
 
         ' The same open rules apply as in the first save: read and write, no sharing, and the file
         ' must exist.
@@ -421,7 +421,7 @@ Partial Public Class CameraSettings
     ''' then switches the menus to the state for that layout, and may write the list box's bytes
     ''' back into the file.
     ''' </summary>
-    Private Sub ToolStripMenuItem3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
+    Private Sub ToolStripOpen106Cracked_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripOpen106Cracked.Click
 
         Dim openfiledialog1a As New OpenFileDialog
 

@@ -18,7 +18,7 @@ Partial Public Class CameraSettings
 
     ''' <summary>
     ''' Loads every camera value from the layout whose camera block starts 3088 bytes later than the
-    ''' layout read by ToolStripMenuItem2_Click_1. Each field is one byte at a fixed offset, so a
+    ''' layout read by ToolStripOpen106Original_Click. Each field is one byte at a fixed offset, so a
     ''' file of another layout is read without any error but gives meaningless numbers.
     ''' </summary>
     Private Sub ToolStripOpen103Cracked_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripOpen103Cracked.Click
@@ -430,7 +430,7 @@ Partial Public Class CameraSettings
     ''' Loads the same fields from the layout where every camera offset is 3088 bytes lower. For
     ''' example, NormalWide Height is at 17972398 instead of 17975486.
     ''' </summary>
-    Private Sub ToolStripMenuItem2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub ToolStripOpen106Original_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripOpen106Original.Click
         Dim openFile As New OpenFileDialog()
         openFile.Filter = "Bin-File (pes2012.exe)|*.exe"
         openFile.FileName = "pes2012.exe"

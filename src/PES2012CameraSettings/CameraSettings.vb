@@ -61,10 +61,10 @@ Partial Public Class CameraSettings
   Friend WithEvents ToolStripSave103Cracked As System.Windows.Forms.ToolStripMenuItem
   Friend WithEvents CheckBoxEXE130cracked As System.Windows.Forms.CheckBox
   Friend WithEvents CheckBoxEXE130org As System.Windows.Forms.CheckBox
-  Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-  Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
-  Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
-  Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents ToolStripOpen106Original As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents ToolStripSave106Org As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents ToolStripOpen106Cracked As System.Windows.Forms.ToolStripMenuItem
+  Friend WithEvents ToolStripSave106Cracked As System.Windows.Forms.ToolStripMenuItem
   Friend WithEvents CheckBoxEXE160cracked As System.Windows.Forms.CheckBox
   Friend WithEvents CheckBoxEXE160org As System.Windows.Forms.CheckBox
 

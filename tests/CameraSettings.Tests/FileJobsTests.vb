@@ -17,8 +17,8 @@ Public Class FileJobsTests
         ("1.02 cracked", Function(f) f.ToolStripOpen102Cracked, Function(f) f.ToolStripSave102Cracked, 17963726, Nothing, Nothing),
         ("1.03 original", Function(f) f.ToolStripOpen103Original, Function(f) f.ToolStripSave103Org, 17978558, {4986959, 4986903, 4986931, 5008509}, {4986959, 4986903, 4986931}),
         ("1.03 cracked", Function(f) f.ToolStripOpen103Cracked, Function(f) f.ToolStripSave103Cracked, 17975486, Nothing, Nothing),
-        ("1.06 original", Function(f) f.ToolStripMenuItem2, Function(f) f.ToolStripMenuItem4, 17972398, {4986959, 4986903, 4986931, 5008509}, {4986959, 4986903, 4986931}),
-        ("1.06 cracked", Function(f) f.ToolStripMenuItem3, Function(f) f.ToolStripMenuItem5, 17969326, Nothing, Nothing)}
+        ("1.06 original", Function(f) f.ToolStripOpen106Original, Function(f) f.ToolStripSave106Org, 17972398, {4986959, 4986903, 4986931, 5008509}, {4986959, 4986903, 4986931}),
+        ("1.06 cracked", Function(f) f.ToolStripOpen106Cracked, Function(f) f.ToolStripSave106Cracked, 17969326, Nothing, Nothing)}
 
     ' Each camera type in the combo's order: its block's distance from W and its five text boxes.
     Private Shared ReadOnly Types As (Name As String, Offset As Integer, Boxes As String())() = {

@@ -60,7 +60,7 @@ Friend Module Exe
         Dim m = u.Main, path = Make(), dvd = Choose(u, layout)
         m.RadioButtonManuell.Checked = True
         u.Expect(Ui.PickFile(path))
-        If dvd Then m.OpenEXEToolStripMenuItem1.PerformClick() Else m.OpenEXEToolStripMenuItemcracked.PerformClick()
+        If dvd Then m.OpenEXEToolStripMenuItemDVD.PerformClick() Else m.OpenEXEToolStripMenuItemcracked.PerformClick()
         Return path
     End Function
 
@@ -68,7 +68,7 @@ Friend Module Exe
     Function Choose(u As Ui, layout As String) As Boolean
         Dim dvd = layout.StartsWith("DVD")
         u.Expect(Ui.Tick("CheckBoxEXE1" & If(layout.EndsWith("1.0"), "0", "1") & If(dvd, "", "non")))
-        If dvd Then u.Main.CheckBoxEXE1.Checked = True Else u.Main.CheckBoxEXECrack.Checked = True
+        If dvd Then u.Main.CheckBoxEXEDVD.Checked = True Else u.Main.CheckBoxEXECrack.Checked = True
         Return dvd
     End Function
 
@@ -89,6 +89,6 @@ Friend Module Exe
     End Sub
 
     Sub Save(u As Ui)
-        If u.Main.CheckBoxEXE1.Checked Then u.Main.SaveEXEToolStripMenuItem1.PerformClick() Else u.Main.SaveEXEToolStripMenuItemcracked.PerformClick()
+        If u.Main.CheckBoxEXEDVD.Checked Then u.Main.SaveEXEToolStripMenuItemDVD.PerformClick() Else u.Main.SaveEXEToolStripMenuItemcracked.PerformClick()
     End Sub
 End Module

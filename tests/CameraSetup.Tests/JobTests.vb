@@ -11,7 +11,7 @@ Public Class JobTests
                    Dim m = u.Main
                    u.Expect(Ui.Tick("CheckBoxEXE10non"))
                    m.CheckBoxEXECrack.Checked = True
-                   Assert.True(m.CheckBoxEXEnon10Load.Checked And m.OpenEXEToolStripMenuItemcracked.Available And Not m.CheckBoxEXE1.Enabled)
+                   Assert.True(m.CheckBoxEXEnon10Load.Checked And m.OpenEXEToolStripMenuItemcracked.Available And Not m.CheckBoxEXEDVD.Enabled)
                    Assert.False(m.OpenEXEToolStripMenuItemcracked.Enabled)
                    m.RadioButtonManuell.Checked = True
                    Assert.True(m.OpenEXEToolStripMenuItemcracked.Enabled)
@@ -23,11 +23,11 @@ Public Class JobTests
         ' Under the test host, Application.StartupPath is the host's folder, which has no data folder.
         Ui.Run(Sub(u)
                    u.Expect(Ui.Tick("CheckBoxEXE10"))
-                   u.Main.CheckBoxEXE1.Checked = True
+                   u.Main.CheckBoxEXEDVD.Checked = True
                    u.Main.RadioButtonINI.Checked = True
                    Assert.Equal({"INI File in the data folder does not exist..."}, u.Messages)
                    Assert.True(u.Main.GroupBoxSelect.Enabled)
-                   Assert.False(u.Main.SaveEXEToolStripMenuItem1.Enabled)
+                   Assert.False(u.Main.SaveEXEToolStripMenuItemDVD.Enabled)
                End Sub)
     End Sub
 
@@ -39,7 +39,7 @@ Public Class JobTests
                    Assert.Equal(Rel.Select(Function(r) Known(Base(layout) + r).ToString()), Fields(m))
                    Assert.Equal(PenaltyAngle(layout).Select(Function(o) Known(o).ToString()), {m.TextBoxPenaltyManuallyFar.Text, m.TextBoxPenaltyManuallyNear.Text, m.TextBoxAngel1.Text})
                    Assert.True(m.ButtonAccept.Enabled And m.GroupBoxPenalty.Enabled And m.GroupBoxKickOffCinematics.Enabled And m.GroupBoxPES2010.Enabled And m.CheckBoxLoadEXE.Checked)
-                   Assert.True(If(layout.StartsWith("DVD"), m.SaveEXEToolStripMenuItem1, m.SaveEXEToolStripMenuItemcracked).Enabled)
+                   Assert.True(If(layout.StartsWith("DVD"), m.SaveEXEToolStripMenuItemDVD, m.SaveEXEToolStripMenuItemcracked).Enabled)
                    Assert.False(m.GroupBoxSelect.Enabled)
                    Assert.Empty(u.Messages)
                End Sub)
@@ -159,10 +159,10 @@ Public Class JobTests
         WithIni(Sub() Ui.Run(Sub(u)
                                  Dim m = u.Main
                                  u.Expect(Ui.Tick("CheckBoxEXE10"))
-                                 m.CheckBoxEXE1.Checked = True
+                                 m.CheckBoxEXEDVD.Checked = True
                                  m.RadioButtonINI.Checked = True
                                  Assert.Equal(Factory, Fields(m))
-                                 Assert.True(m.SaveEXEToolStripMenuItem1.Enabled And m.GroupBoxPenalty.Enabled And m.ComboBoxCameraType.Enabled)
+                                 Assert.True(m.SaveEXEToolStripMenuItemDVD.Enabled And m.GroupBoxPenalty.Enabled And m.ComboBoxCameraType.Enabled)
                                  Assert.False(m.GroupBoxSelect.Enabled)
                                  Assert.Empty(u.Messages)
                              End Sub))

@@ -8,12 +8,12 @@ Public Class StartTests
                    Assert.Equal("Normal Close", m.ComboBoxCameraType.Text)
                    Assert.False(m.ComboBoxCameraType.Enabled Or m.NumericUpDownHeight.Enabled Or m.NumericUpDownNearSide.Enabled Or m.NumericUpDownFarSide.Enabled Or m.ButtonAccept.Enabled)
                    Assert.False(m.RadioButtonINI.Enabled Or m.RadioButtonManuell.Enabled Or m.GroupBoxPenalty.Enabled)
-                   Assert.False(m.OpenEXEToolStripMenuItem1.Available Or m.SaveEXEToolStripMenuItem1.Available Or m.OpenEXEToolStripMenuItemcracked.Available Or m.SaveEXEToolStripMenuItemcracked.Available)
+                   Assert.False(m.OpenEXEToolStripMenuItemDVD.Available Or m.SaveEXEToolStripMenuItemDVD.Available Or m.OpenEXEToolStripMenuItemcracked.Available Or m.SaveEXEToolStripMenuItemcracked.Available)
                    u.Expect(Ui.Tick("CheckBoxEXE11"))
-                   m.CheckBoxEXE1.Checked = True
+                   m.CheckBoxEXEDVD.Checked = True
                    Assert.True(m.CheckBoxEXE11Load.Checked)
                    Assert.False(m.CheckBoxEXE10Load.Checked)
-                   Assert.True(m.RadioButtonINI.Enabled And m.RadioButtonManuell.Enabled And m.OpenEXEToolStripMenuItem1.Available)
+                   Assert.True(m.RadioButtonINI.Enabled And m.RadioButtonManuell.Enabled And m.OpenEXEToolStripMenuItemDVD.Available)
                    Assert.False(m.CheckBoxEXECrack.Enabled)
                    Assert.Empty(u.Messages)
                End Sub)
