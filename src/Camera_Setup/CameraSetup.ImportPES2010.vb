@@ -10,8 +10,7 @@ Partial Public Class CameraSetup
     ''' for the link opens it.
     ''' </summary>
     Private Sub PescornernetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PescornernetToolStripMenuItem.Click
-        Dim PC As Process
-        PC = Process.Start("http://www.camera-community.example")
+        Process.Start("http://www.camera-community.example")
     End Sub
 
     ''' <summary>

@@ -15,14 +15,13 @@ Partial Public Class CameraSetup
         openFileDialog1.FileName = "pes2011.exe"
         openFileDialog1.Title = "Datei Öffnen"
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            Dim pesexe As String = openFileDialog1.FileName
-            TextBoxPfad.Text = pesexe
+            TextBoxPfad.Text = openFileDialog1.FileName
             If CheckBoxEXECrack.Checked = True And CheckBoxEXEnon10Load.Checked = True Then
 
                 ' OpenFile returns a read-only stream on the chosen file. The encoding argument
                 ' has no effect on ReadByte. Every position below must lie inside the file, or
                 ' ReadByte throws EndOfStreamException.
-                Dim br = New BinaryReader(openFileDialog1.OpenFile(), System.Text.Encoding.[Default])
+                Dim br = New BinaryReader(openFileDialog1.OpenFile(), System.Text.Encoding.Default)
                 Try
 
                     ' Each value is one unsigned byte. The implicit Byte to String conversion puts 0
@@ -102,7 +101,7 @@ Partial Public Class CameraSetup
             End If
             If CheckBoxEXECrack.Checked = True And CheckBoxEXEnon11Load.Checked = True Then
 
-                Dim br11 = New BinaryReader(openFileDialog1.OpenFile(), System.Text.Encoding.[Default])
+                Dim br11 = New BinaryReader(openFileDialog1.OpenFile(), System.Text.Encoding.Default)
                 Try
 
                     ' The same pattern holds here: Near at Height + 8, Far at Height + 13, and cameras

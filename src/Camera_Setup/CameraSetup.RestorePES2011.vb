@@ -7,7 +7,7 @@ Namespace Camera_Setup
 Partial Public Class CameraSetup
     Inherits System.Windows.Forms.Form
 
-#Region " 10 - Menu - Restore PES 2011 Camera "
+#Region " Menu - Restore PES 2011 Camera "
     ''' <summary>
     ''' Writes each list item as one byte into the file at TextBoxPfad, then reads the camera,
     ''' penalty and angle bytes back into the text boxes. The four If blocks are independent, so

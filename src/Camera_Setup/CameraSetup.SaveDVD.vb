@@ -220,7 +220,7 @@ Partial Public Class CameraSetup
                         ' Selecting item i makes ListBoxAngel1.Text return that item. The "* 1" gives
                         ' one byte per item, so item i lands at 10655889 + i. An empty list writes
                         ' nothing.
-                        Writer.BaseStream.Position = 10655889 + (CLng(i1) * 1)
+                        Writer.BaseStream.Position = 10655889 + i1 * 1
                         Dim ListBoxAngel1Value As Byte = CByte(ListBoxAngel1.Text)
                         Writer.Write(ListBoxAngel1Value)
                     Next
@@ -228,7 +228,7 @@ Partial Public Class CameraSetup
                     ' Item i of ListBoxAngel2 lands at 10656072 + i, one byte per item.
                     For i2 As Integer = 0 To ListBoxAngel2.Items.Count - 1
                         ListBoxAngel2.SetSelected(i2, True)
-                        Writer.BaseStream.Position = 10656072 + (CLng(i2) * 1)
+                        Writer.BaseStream.Position = 10656072 + i2 * 1
                         Dim ListBoxAngel2Value As Byte = CByte(ListBoxAngel2.Text)
                         Writer.Write(ListBoxAngel2Value)
                     Next
@@ -246,7 +246,7 @@ Partial Public Class CameraSetup
                         ListBoxMWCinematic.SetSelected(MWCineWrite, True)
                         ' Item n goes to 19000944 + n. The disable option below writes the same table
                         ' from the same offset, so whichever runs last decides those bytes.
-                        Writer.BaseStream.Position = 19000944 + (CLng(MWCineWrite) * 1)
+                        Writer.BaseStream.Position = 19000944 + MWCineWrite * 1
                         Dim ListBoxMWCinematicValue As Byte = CByte(ListBoxMWCinematic.Text)
                         Writer.Write(ListBoxMWCinematicValue)
                     Next
@@ -258,7 +258,7 @@ Partial Public Class CameraSetup
                         ListBoxDisableKickOffCine.SetSelected(DCKOCWrite, True)
                         ' This is the same table as the intro option at 19000944. If both options are
                         ' checked, these values win because they are written later.
-                        Writer.BaseStream.Position = 19000944 + (CLng(DCKOCWrite) * 1)
+                        Writer.BaseStream.Position = 19000944 + DCKOCWrite * 1
                         Dim ListBoxDisableCinematicsValue As Byte = CByte(ListBoxDisableKickOffCine.Text)
                         Writer.Write(ListBoxDisableCinematicsValue)
                     Next
@@ -456,14 +456,14 @@ Partial Public Class CameraSetup
                 If CheckBoxSetAngel.Checked Then
                     For i1 As Integer = 0 To ListBoxAngel1.Items.Count - 1
                         ListBoxAngel1.SetSelected(i1, True)
-                        Writer.BaseStream.Position = 10655889 + (CLng(i1) * 1)
+                        Writer.BaseStream.Position = 10655889 + i1 * 1
                         Dim ListBoxAngel1Value As Byte = CByte(ListBoxAngel1.Text)
                         Writer.Write(ListBoxAngel1Value)
                     Next
 
                     For i2 As Integer = 0 To ListBoxAngel2.Items.Count - 1
                         ListBoxAngel2.SetSelected(i2, True)
-                        Writer.BaseStream.Position = 10656072 + (CLng(i2) * 1)
+                        Writer.BaseStream.Position = 10656072 + i2 * 1
                         Dim ListBoxAngel2Value As Byte = CByte(ListBoxAngel2.Text)
                         Writer.Write(ListBoxAngel2Value)
                     Next
@@ -477,7 +477,7 @@ Partial Public Class CameraSetup
                 If RadioButtonIntroModdingway.Checked Then
                     For MWCineWrite As Integer = 0 To ListBoxMWCinematic.Items.Count - 1
                         ListBoxMWCinematic.SetSelected(MWCineWrite, True)
-                        Writer.BaseStream.Position = 19000944 + (CLng(MWCineWrite) * 1)
+                        Writer.BaseStream.Position = 19000944 + MWCineWrite * 1
                         Dim ListBoxMWCinematicValue As Byte = CByte(ListBoxMWCinematic.Text)
                         Writer.Write(ListBoxMWCinematicValue)
                     Next
@@ -487,7 +487,7 @@ Partial Public Class CameraSetup
                 If RadioButtonDisableCinematics.Checked Then
                     For DCKOCWrite As Integer = 0 To ListBoxDisableKickOffCine.Items.Count - 1
                         ListBoxDisableKickOffCine.SetSelected(DCKOCWrite, True)
-                        Writer.BaseStream.Position = 19000944 + (CLng(DCKOCWrite) * 1)
+                        Writer.BaseStream.Position = 19000944 + DCKOCWrite * 1
                         Dim ListBoxDisableCinematicsValue As Byte = CByte(ListBoxDisableKickOffCine.Text)
                         Writer.Write(ListBoxDisableCinematicsValue)
                     Next
@@ -511,8 +511,7 @@ Partial Public Class CameraSetup
             Datei.Title = "Datei Öffnen"
             ' If the dialog is cancelled, nothing is opened or written.
             If Datei.ShowDialog() = DialogResult.OK Then
-                Dim pes2011 As String = Datei.FileName
-                TextBoxPfad.Text = pes2011
+                TextBoxPfad.Text = Datei.FileName
                 Dim Writer As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
                 Try
                     ' The other version's cameras lie 2464 bytes further on, as in the second branch.
@@ -691,14 +690,14 @@ Partial Public Class CameraSetup
                     If CheckBoxSetAngel.Checked Then
                         For i1 As Integer = 0 To ListBoxAngel1.Items.Count - 1
                             ListBoxAngel1.SetSelected(i1, True)
-                            Writer.BaseStream.Position = 10655889 + (CLng(i1) * 1)
+                            Writer.BaseStream.Position = 10655889 + i1 * 1
                             Dim ListBoxAngel1Value As Byte = CByte(ListBoxAngel1.Text)
                             Writer.Write(ListBoxAngel1Value)
                         Next
 
                         For i2 As Integer = 0 To ListBoxAngel2.Items.Count - 1
                             ListBoxAngel2.SetSelected(i2, True)
-                            Writer.BaseStream.Position = 10656072 + (CLng(i2) * 1)
+                            Writer.BaseStream.Position = 10656072 + i2 * 1
                             Dim ListBoxAngel2Value As Byte = CByte(ListBoxAngel2.Text)
                             Writer.Write(ListBoxAngel2Value)
                         Next
@@ -711,7 +710,7 @@ Partial Public Class CameraSetup
                     If RadioButtonIntroModdingway.Checked Then
                         For MWCineWrite As Integer = 0 To ListBoxMWCinematic.Items.Count - 1
                             ListBoxMWCinematic.SetSelected(MWCineWrite, True)
-                            Writer.BaseStream.Position = 19000944 + (CLng(MWCineWrite) * 1)
+                            Writer.BaseStream.Position = 19000944 + MWCineWrite * 1
                             Dim ListBoxMWCinematicValue As Byte = CByte(ListBoxMWCinematic.Text)
                             Writer.Write(ListBoxMWCinematicValue)
                         Next
@@ -721,7 +720,7 @@ Partial Public Class CameraSetup
                     If RadioButtonDisableCinematics.Checked Then
                         For DCKOCWrite As Integer = 0 To ListBoxDisableKickOffCine.Items.Count - 1
                             ListBoxDisableKickOffCine.SetSelected(DCKOCWrite, True)
-                            Writer.BaseStream.Position = 19000944 + (CLng(DCKOCWrite) * 1)
+                            Writer.BaseStream.Position = 19000944 + DCKOCWrite * 1
                             Dim ListBoxDisableCinematicsValue As Byte = CByte(ListBoxDisableKickOffCine.Text)
                             Writer.Write(ListBoxDisableCinematicsValue)
                         Next

@@ -599,9 +599,8 @@ Partial Public Class CameraSetup
             ' On Cancel nothing is opened or written. The message at the end still appears.
             If XBrowse.ShowDialog() = DialogResult.OK Then
 
-                Dim filename As String = XBrowse.FileName
                 ' The chosen path is kept in TextBoxPfad and replaces the one shown before.
-                TextBoxPfad.Text = filename
+                TextBoxPfad.Text = XBrowse.FileName
 
                 'exe öffnen
                 Dim EXENON11 As BinaryWriter

@@ -208,7 +208,7 @@ Partial Public Class CameraSetup
                     ' Item i is written to byte offset 19025576 + i, so the list maps onto a run of
                     ' consecutive bytes: item 0 goes to 19025576 and item 3 to 19025579. List order
                     ' must match byte order.
-                    bw.BaseStream.Position = (19025576 + ((i) * 1))
+                    bw.BaseStream.Position = 19025576 + i * 1
                     Dim b As Byte = CByte(ListBoxOriginalCinematic.Text)
                     bw.Write(b)
                 Next
@@ -278,8 +278,7 @@ Partial Public Class CameraSetup
 
         If OpenDialog.ShowDialog = DialogResult.OK Then
 
-            Dim Pfad As String = OpenDialog.FileName
-            TextBoxPfad.Text = Pfad
+            TextBoxPfad.Text = OpenDialog.FileName
             ' The two version checks are separate Ifs. If both CheckBoxEXE10Load and
             ' CheckBoxEXE11Load are checked, both blocks run and the second one's values replace
             ' the first one's.

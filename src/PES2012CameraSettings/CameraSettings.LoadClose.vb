@@ -37,7 +37,6 @@ Partial Public Class CameraSettings
         ' the form first loads.
         RestorePES2012CameraToolStripMenuItem.Enabled = False
         BackupPES2012exeToolStripMenuItem.Enabled = False
-        Dim col As Color
     End Sub
 End Class
 End Namespace

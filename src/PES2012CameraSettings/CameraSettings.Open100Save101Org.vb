@@ -10,8 +10,7 @@ Partial Public Class CameraSettings
     ''' </summary>
     Private Sub TextBoxAnglePitch_TextChanged(sender As Object, e As EventArgs) Handles TextBoxAnglePitch.TextChanged
         If ComboBoxCamera.Text = "Camera Type: Pitch Side" Then
-            Dim c As String = TextBoxAnglePitch.Text
-            Me.NumericUpDownCameraAngel.Text = c
+            NumericUpDownCameraAngel.Text = TextBoxAnglePitch.Text
         End If
 
     End Sub
@@ -21,8 +20,7 @@ Partial Public Class CameraSettings
     ''' </summary>
     Private Sub TextBoxModulatorWide_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorWide.TextChanged
         If ComboBoxCamera.Text = "Camera Type: Wide" Then
-            Dim c As String = TextBoxModulatorWide.Text
-            Me.NumericUpDownCameraModulator.Text = c
+            NumericUpDownCameraModulator.Text = TextBoxModulatorWide.Text
         End If
     End Sub
 
@@ -31,8 +29,7 @@ Partial Public Class CameraSettings
     ''' </summary>
     Private Sub TextBoxModulatorBlimp_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorBlimp.TextChanged
         If ComboBoxCamera.Text = "Camera Type: Blimp" Then
-            Dim c As String = TextBoxModulatorBlimp.Text
-            Me.NumericUpDownCameraModulator.Text = c
+            NumericUpDownCameraModulator.Text = TextBoxModulatorBlimp.Text
         End If
     End Sub
 
@@ -42,8 +39,7 @@ Partial Public Class CameraSettings
     ''' </summary>
     Private Sub TextBoxModulatorPitch_TextChanged(sender As Object, e As EventArgs) Handles TextBoxModulatorPitch.TextChanged
         If ComboBoxCamera.Text = "Camera Type: Pitch Side" Then
-            Dim c As String = TextBoxModulatorPitch.Text
-            Me.NumericUpDownCameraModulator.Text = c
+            NumericUpDownCameraModulator.Text = TextBoxModulatorPitch.Text
         End If
     End Sub
 
@@ -230,11 +226,8 @@ Partial Public Class CameraSettings
         ofd.FileName = "pes2012.exe"
         ofd.Title = "Datei " & ChrW(214) & "ffnen"
 
-        Dim res As Boolean = ofd.ShowDialog() = DialogResult.OK
-
-        If (res) Then
-            Dim fname As String = ofd.FileName
-            TextBoxPfad.Text = fname
+        If ofd.ShowDialog() = DialogResult.OK Then
+            TextBoxPfad.Text = ofd.FileName
             ' The encoding only affects character and string reads. ReadByte and ReadInt32 ignore
             ' it.
             Dim Brr As BinaryReader = New BinaryReader(ofd.OpenFile(), System.Text.Encoding.Default)
@@ -410,11 +403,8 @@ Partial Public Class CameraSettings
         ofd.FileName = "pes2012.exe"
         ofd.Title = "Datei " & ChrW(214) & "ffnen"
 
-        Dim res As Boolean = ofd.ShowDialog() = DialogResult.OK
-
-        If (res) Then
-            Dim fname As String = ofd.FileName
-            TextBoxPfad.Text = fname
+        If ofd.ShowDialog() = DialogResult.OK Then
+            TextBoxPfad.Text = ofd.FileName
             Dim Brr As BinaryReader = New BinaryReader(ofd.OpenFile(), System.Text.Encoding.Default)
             Try
 

@@ -16,16 +16,13 @@ Partial Public Class CameraSettings
         Dim LoadEXE As New OpenFileDialog
         LoadEXE.Filter = "Bin-File (pes2012.exe)|*.exe"
         ' Suggests the expected file name, but the filter accepts any .exe.
-        LoadEXE.FileName = ("pes2012.exe")
+        LoadEXE.FileName = "pes2012.exe"
         LoadEXE.Title = "Datei Öffnen"
         '
         If LoadEXE.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Only this path is kept. The writer further down reopens the file by the text in
             ' TextBoxPfad, not through the dialog.
-            Dim sNameEXE = LoadEXE.FileName
-
-            'Text example
-            TextBoxPfad.Text = sNameEXE
+            TextBoxPfad.Text = LoadEXE.FileName
             'quelle weiter unten http://www.tecchannel.de/development/tutorials/1767366/index.html
             Dim EXE As New System.IO.BinaryReader(LoadEXE.OpenFile, System.Text.Encoding.Default)
             Try
@@ -299,14 +296,11 @@ Partial Public Class CameraSettings
         ' Same dialog as for the original file. Only the offsets used further down differ.
         Dim LoadEXE As New OpenFileDialog
         LoadEXE.Filter = "Bin-File (pes2012.exe)|*.exe"
-        LoadEXE.FileName = ("pes2012.exe")
+        LoadEXE.FileName = "pes2012.exe"
         LoadEXE.Title = "Datei Öffnen"
         '
         If LoadEXE.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim sNameEXE = LoadEXE.FileName
-
-            'Text example
-            TextBoxPfad.Text = sNameEXE
+            TextBoxPfad.Text = LoadEXE.FileName
             'quelle weiter unten http://www.tecchannel.de/development/tutorials/1767366/index.html
             Dim EXE As New System.IO.BinaryReader(LoadEXE.OpenFile, System.Text.Encoding.Default)
             Try
@@ -557,22 +551,16 @@ Partial Public Class CameraSettings
 
 
     Private Sub PesonlinedeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PesonlinedeToolStripMenuItem.Click
-        Dim link002 As String
-        link002 = "http://www.pes-online.de"
         ' Starting a URL goes through the shell, which opens it in the default browser.
-        Process.Start(link002)
+        Process.Start("http://www.pes-online.de")
     End Sub
 
     Private Sub PescornernetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PescornernetToolStripMenuItem.Click
-        Dim link003 As String
-        link003 = "http://pescorner.net"
-        Process.Start(link003)
+        Process.Start("http://pescorner.net")
     End Sub
 
     Private Sub ModdingwaycomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModdingwaycomToolStripMenuItem.Click
-        Dim link001 As String
-        link001 = "http://moddingway.com"
-        Process.Start(link001)
+        Process.Start("http://moddingway.com")
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click

@@ -21,8 +21,7 @@ Partial Public Class CameraSettings
 
         ' Check if user clicked OK to select the file.
         If pes.ShowDialog() = DialogResult.OK Then
-            Dim rootPath As String = pes.FileName
-            TextBoxPfad.Text = rootPath
+            TextBoxPfad.Text = pes.FileName
 
             ' Each value is one unsigned byte shown as decimal text, 0 to 255. A file shorter than
             ' an offset makes the read throw EndOfStreamException. The encoding only matters for
@@ -175,8 +174,6 @@ Partial Public Class CameraSettings
         If CheckBoxEXE120org.Checked = True Then
             Dim byteindex As Integer
             Dim bywert As Byte
-            Dim adendex As Integer
-            Dim startindex As Integer
             Dim i As Integer
             'Open pes2012.exe file
 
@@ -190,11 +187,9 @@ Partial Public Class CameraSettings
                     ' The next lines reach the item through the selection, since SelectedIndex and
                     ' Text both read from it.
                     ListBoxPES12OriginalCameras.SetSelected(i, True)
-                    startindex = ListBoxPES12OriginalCameras.SelectedIndex
-                    adendex = ListBoxPES12OriginalCameras.SelectedIndex
 
-                    ' startindex and adendex hold the same index, so this body runs once per item.
-                    For byteindex = startindex To adendex
+                    ' Both bounds are the same index, so this body runs once per item.
+                    For byteindex = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
                         bw.BaseStream.Position = 17966562 + (byteindex * 1)
                         ' Item text converts to Byte by VB rules. Non-numeric text throws
                         ' InvalidCastException, and values outside 0 to 255 throw OverflowException.
@@ -481,8 +476,7 @@ Partial Public Class CameraSettings
         ' Check if user clicked OK to select the file.
         If pescracked.ShowDialog() = DialogResult.OK Then
 
-            Dim rootPath As String = pescracked.FileName
-            TextBoxPfad.Text = rootPath
+            TextBoxPfad.Text = pescracked.FileName
             ' A file shorter than an offset makes the read throw EndOfStreamException. Each byte
             ' is shown as decimal text, 0 to 255.
             Dim brLoad As New BinaryReader(pescracked.OpenFile, Encoding.Default)
@@ -624,8 +618,6 @@ Partial Public Class CameraSettings
         If CheckBoxEXE120cracked.Checked = True Then
             Dim byteindex As Integer
             Dim bywert As Byte
-            Dim adendex As Integer
-            Dim startindex As Integer
             Dim i As Integer
             'Open pes2012.exe file
             Dim bw As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
@@ -635,10 +627,8 @@ Partial Public Class CameraSettings
                 ' selected first so SelectedIndex and Text read it.
                 For i = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
                     ListBoxPES12OriginalCameras.SetSelected(i, True)
-                    startindex = ListBoxPES12OriginalCameras.SelectedIndex
-                    adendex = ListBoxPES12OriginalCameras.SelectedIndex
 
-                    For byteindex = startindex To adendex
+                    For byteindex = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
                         ' Item i lands at 17963490 + i, so item 0 goes to 17963490 and item 3 to
                         ' 17963493.
                         bw.BaseStream.Position = 17963490 + (byteindex * 1)

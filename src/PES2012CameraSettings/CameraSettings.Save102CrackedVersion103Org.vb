@@ -233,20 +233,14 @@ Partial Public Class CameraSettings
         openfile.Title = "Datei Öffnen"
 
         If openfile.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-            Dim myStream As Stream
-            Dim sFilePath As String
-
-            sFilePath = openfile.FileName
-            TextBoxPfad.Text = sFilePath
-            ' The dialog's stream is read-only. Writing happens later through a separate
-            ' File.Open.
-            myStream = openfile.OpenFile()
+            TextBoxPfad.Text = openfile.FileName
 
             'Lese PES12 Kameraeinstellungen
             Dim binaryReader As BinaryReader
-            ' The encoding only affects character reads. Everything read here is single bytes and
-            ' one Int32.
-            binaryReader = New BinaryReader(myStream, System.Text.Encoding.Default)
+            ' The dialog's stream is read-only. Writing happens later through a separate
+            ' File.Open. The encoding only affects character reads. Everything read here is single
+            ' bytes and one Int32.
+            binaryReader = New BinaryReader(openfile.OpenFile(), System.Text.Encoding.Default)
             Try
 
 #Region " Kamera Einstellungen Auslesen "
@@ -432,7 +426,7 @@ Partial Public Class CameraSettings
                         ' ListBox.Text is the text of the selected item. It must convert to 0 to 255,
                         ' or CType throws partway through the list, leaving earlier items already
                         ' written.
-                        zelle = CType(ListBoxPES12OriginalCameras.Text, Byte)
+                        zelle = ListBoxPES12OriginalCameras.Text
 
                         binaryWriter.Write(zelle)
                     Next j

@@ -434,11 +434,8 @@ Partial Public Class CameraSettings
         'Doing different things f the code daches that checks to see if the openfiledialog1.showdialog is OK
         If openfiledialog1a.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
-            'Meanwhile lets declare which file we are talking about by creating a string with the name of the file 
-            Dim fileopened As String = openfiledialog1a.FileName
-
             'Text box will display the file name selected
-            TextBoxPfad.Text = fileopened
+            TextBoxPfad.Text = openfiledialog1a.FileName
 
             'Now we creaat a binaryreader using the fileopenf.openfile as the file to be read using the default encoding 
             Dim pes_camera_bin_data As BinaryReader = New BinaryReader(openfiledialog1a.OpenFile(), _

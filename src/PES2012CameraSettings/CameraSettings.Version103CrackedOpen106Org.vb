@@ -6,14 +6,6 @@ Namespace PES2012CameraSettings
 Partial Public Class CameraSettings
     Inherits Form
 
-#Region "Public Variables"
-#End Region
-
-#Region "Main Menu"
-
-
-#End Region
-
 #Region "Game Files"
 
     ''' <summary>
@@ -31,8 +23,7 @@ Partial Public Class CameraSettings
 
         If openFile.ShowDialog() = DialogResult.OK Then
 
-            Dim filePath As String = openFile.FileName
-            TextBoxPfad.Text = filePath
+            TextBoxPfad.Text = openFile.FileName
 
             ' OpenFile opens the chosen file for reading only. Encoding.Default has no effect
             ' here, because every value is read as raw bytes or as an Int32.
@@ -423,7 +414,7 @@ Partial Public Class CameraSettings
 
 #End Region
 
-#Region "pes 2012 cracked"
+#Region "pes 2012 original"
 
 
     ''' <summary>
@@ -440,8 +431,7 @@ Partial Public Class CameraSettings
 
         If openFile.ShowDialog() = DialogResult.OK Then
 
-            Dim filePath As String = openFile.FileName
-            TextBoxPfad.Text = filePath
+            TextBoxPfad.Text = openFile.FileName
 
             binReader = New BinaryReader(openFile.OpenFile(), Encoding.Default)
             Try
