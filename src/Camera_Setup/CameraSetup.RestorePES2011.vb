@@ -19,25 +19,25 @@ Partial Public Class CameraSetup
         Dim bw As BinaryWriter
         Dim i As Integer
         Dim Camzahlen As Byte
-        Dim int18 As Integer
+        Dim itemIndex As Integer
         '----
         Dim br1 As BinaryReader
         Dim bw1 As BinaryWriter
         Dim i1 As Integer
         Dim Camzahlen1 As Byte
-        Dim int18_1 As Integer
+        Dim itemIndex1 As Integer
         '----
         Dim br2 As BinaryReader
         Dim bw2 As BinaryWriter
         Dim i2 As Integer
         Dim Camzahlen2 As Byte
-        Dim int18_2 As Integer
+        Dim itemIndex2 As Integer
         '----
         Dim br3 As BinaryReader
         Dim bw3 As BinaryWriter
         Dim i3 As Integer
         Dim Camzahlen3 As Byte
-        Dim int18_3 As Integer
+        Dim itemIndex3 As Integer
 
 
         ' Item i of ListBoxPES2011Camera is written to offset base + i, one byte per item. In this
@@ -53,10 +53,10 @@ Partial Public Class CameraSetup
                     ListBoxPES2011Camera.SetSelected(i, True)
                     ' Start and end are the same index, so this inner loop runs exactly once for each
                     ' item.
-                    For int18 = ListBoxPES2011Camera.SelectedIndex To ListBoxPES2011Camera.SelectedIndex
+                    For itemIndex = ListBoxPES2011Camera.SelectedIndex To ListBoxPES2011Camera.SelectedIndex
                         ' Example: item 10 goes to 16437784 + 10 = 16437794. That is the offset read
                         ' back below as NormalCloseHeight.
-                        bw.BaseStream.Position = 16437784 + int18 * 1
+                        bw.BaseStream.Position = 16437784 + itemIndex * 1
                         ' The item text is converted to Byte. Text that is not a number from 0 to 255
                         ' throws, and bytes already written stay in the file.
                         Camzahlen = ListBoxPES2011Camera.Text
@@ -169,8 +169,8 @@ Partial Public Class CameraSetup
             Try
                 For i1 = 0 To ListBoxPES2011Camera.Items.Count - 1
                     ListBoxPES2011Camera.SetSelected(i1, True)
-                    For int18_1 = ListBoxPES2011Camera.SelectedIndex To ListBoxPES2011Camera.SelectedIndex
-                        bw1.BaseStream.Position = 16440248 + int18_1 * 1
+                    For itemIndex1 = ListBoxPES2011Camera.SelectedIndex To ListBoxPES2011Camera.SelectedIndex
+                        bw1.BaseStream.Position = 16440248 + itemIndex1 * 1
                         Camzahlen1 = ListBoxPES2011Camera.Text
                         bw1.Write(Camzahlen1)
                     Next
@@ -267,8 +267,8 @@ Partial Public Class CameraSetup
             Try
                 For i2 = 0 To ListBoxPES2011Camera.Items.Count - 1
                     ListBoxPES2011Camera.SetSelected(i2, True)
-                    For int18_2 = ListBoxPES2011Camera.SelectedIndex To ListBoxPES2011Camera.SelectedIndex
-                        bw2.BaseStream.Position = 16439832 + int18_2 * 1
+                    For itemIndex2 = ListBoxPES2011Camera.SelectedIndex To ListBoxPES2011Camera.SelectedIndex
+                        bw2.BaseStream.Position = 16439832 + itemIndex2 * 1
                         Camzahlen2 = ListBoxPES2011Camera.Text
                         bw2.Write(Camzahlen2)
                     Next
@@ -366,8 +366,8 @@ Partial Public Class CameraSetup
             Try
                 For i3 = 0 To ListBoxPES2011Camera.Items.Count - 1
                     ListBoxPES2011Camera.SetSelected(i3, True)
-                    For int18_3 = ListBoxPES2011Camera.SelectedIndex To ListBoxPES2011Camera.SelectedIndex
-                        bw3.BaseStream.Position = 16437176 + int18_3 * 1
+                    For itemIndex3 = ListBoxPES2011Camera.SelectedIndex To ListBoxPES2011Camera.SelectedIndex
+                        bw3.BaseStream.Position = 16437176 + itemIndex3 * 1
                         Camzahlen3 = ListBoxPES2011Camera.Text
                         bw3.Write(Camzahlen3)
                     Next

@@ -140,22 +140,22 @@ Partial Public Class CameraSetup
                 If ComboBoxCameraType.Text = "Vertical Wide" Then
                     '16440283 --> Vertical Wide
                     EXENON10.BaseStream.Position = 16440283
-                    Dim CameraDummy_16440283ArrayNC As Byte = CByte(TextBoxDummy.Text)
-                    EXENON10.Write(CameraDummy_16440283ArrayNC)
+                    Dim TextBoxDummy_Value As Byte = CByte(TextBoxDummy.Text)
+                    EXENON10.Write(TextBoxDummy_Value)
                 End If
 
                 If ComboBoxCameraType.Text = "Normal Close" Then
                     '16439851 --> Normal Close
                     EXENON10.BaseStream.Position = 16439851
-                    Dim CameraDummy_16439851ArrayNC As Byte = CByte(TextBoxDummy.Text)
-                    EXENON10.Write(CameraDummy_16439851ArrayNC)
+                    Dim TextBoxDummy_Value As Byte = CByte(TextBoxDummy.Text)
+                    EXENON10.Write(TextBoxDummy_Value)
                 End If
 
                 If ComboBoxCameraType.Text = "Player" Then
                     ' 16440319 is Player Near (16440318) plus one.
                     EXENON10.BaseStream.Position = 16440319
-                    Dim CameraDummy_StadiumArrayNC As Byte = CByte(TextBoxDummy.Text)
-                    EXENON10.Write(CameraDummy_StadiumArrayNC)
+                    Dim TextBoxDummy_Value As Byte = CByte(TextBoxDummy.Text)
+                    EXENON10.Write(TextBoxDummy_Value)
                 End If
 
 
@@ -433,22 +433,22 @@ Partial Public Class CameraSetup
                 If ComboBoxCameraType.Text = "Vertical Wide" Then
                     '16437627 --> Vertical Wide
                     EXENON11.BaseStream.Position = 16437627
-                    Dim CameraDummy_16440283ArrayNC As Byte = CByte(TextBoxDummy.Text)
-                    EXENON11.Write(CameraDummy_16440283ArrayNC)
+                    Dim TextBoxDummy_Value As Byte = CByte(TextBoxDummy.Text)
+                    EXENON11.Write(TextBoxDummy_Value)
                 End If
 
                 If ComboBoxCameraType.Text = "Normal Close" Then
                     '16437195 --> Normal Close 
                     EXENON11.BaseStream.Position = 16437195
-                    Dim CameraDummy_16439851ArrayNC As Byte = CByte(TextBoxDummy.Text)
-                    EXENON11.Write(CameraDummy_16439851ArrayNC)
+                    Dim TextBoxDummy_Value As Byte = CByte(TextBoxDummy.Text)
+                    EXENON11.Write(TextBoxDummy_Value)
                 End If
 
                 If ComboBoxCameraType.Text = "Player" Then
                     '16437663 --> Player
                     EXENON11.BaseStream.Position = 16437663
-                    Dim CameraDummy_StadiumArrayNC As Byte = CByte(TextBoxDummy.Text)
-                    EXENON11.Write(CameraDummy_StadiumArrayNC)
+                    Dim TextBoxDummy_Value As Byte = CByte(TextBoxDummy.Text)
+                    EXENON11.Write(TextBoxDummy_Value)
                 End If
 
                 ' These are the same offsets and the same double write from five text boxes as in the
@@ -726,21 +726,21 @@ Partial Public Class CameraSetup
                     If ComboBoxCameraType.Text = "Vertical Wide" Then
                         '16440283 --> Vertical Wide
                         EXENON11.BaseStream.Position = 16440283 + VersionShift
-                        Dim CameraDummy_16440283ArrayNC As Byte = CByte(TextBoxDummy.Text)
-                        EXENON11.Write(CameraDummy_16440283ArrayNC)
+                        Dim TextBoxDummy_Value As Byte = CByte(TextBoxDummy.Text)
+                        EXENON11.Write(TextBoxDummy_Value)
                     End If
 
                     If ComboBoxCameraType.Text = "Normal Close" Then
                         '16439851 --> Normal Close
                         EXENON11.BaseStream.Position = 16439851 + VersionShift
-                        Dim CameraDummy_16439851ArrayNC As Byte = CByte(TextBoxDummy.Text)
-                        EXENON11.Write(CameraDummy_16439851ArrayNC)
+                        Dim TextBoxDummy_Value As Byte = CByte(TextBoxDummy.Text)
+                        EXENON11.Write(TextBoxDummy_Value)
                     End If
 
                     If ComboBoxCameraType.Text = "Player" Then
                         EXENON11.BaseStream.Position = 16440319 + VersionShift
-                        Dim CameraDummy_StadiumArrayNC As Byte = CByte(TextBoxDummy.Text)
-                        EXENON11.Write(CameraDummy_StadiumArrayNC)
+                        Dim TextBoxDummy_Value As Byte = CByte(TextBoxDummy.Text)
+                        EXENON11.Write(TextBoxDummy_Value)
                     End If
 
                     ' The penalty, angle and cinematic writes below repeat the first block exactly,

@@ -266,37 +266,35 @@ Partial Public Class CameraSettings
         ' FileMode.Open requires the file at TextBoxPfad to exist already. Each write below puts
         ' one byte at a fixed absolute offset, so the file keeps its length and only those bytes
         ' change.
-        Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+        Dim writerStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
         Try
  
-            Dim A1 As Byte
-            Dim A2 As Byte
-            Dim A3 As Byte
-            Dim A4 As Byte
-            Dim A6 As Byte
-            Dim A7 As Byte
-            Dim A8 As Byte
-            Dim A9 As Byte
-            Dim A16 As Byte
-            Dim A17 As Byte
-            Dim A19 As Byte
-            Dim A20 As Byte
-            Dim A21 As Byte
+            Dim LongHeight As Byte
+            Dim LongNear As Byte
+            Dim LongFar As Byte
+            Dim AngleWide As Byte
+            Dim AnglePitch As Byte
+            Dim AngleLong As Byte
+            Dim AngleVertiWide As Byte
+            Dim AnglePlayer As Byte
+            Dim PitchHeight As Byte
+            Dim PitchNear As Byte
+            Dim PitchFar As Byte
+            Dim VertWideHeight As Byte
+            Dim VertWideNear As Byte
     
     
-            Dim B1 As Byte
-            Dim B2 As Byte
-            Dim B3 As Byte
-            Dim B4 As Byte
-            Dim B6 As Byte
-            Dim B7 As Byte
-            Dim B8 As Byte
-            Dim B9 As Byte
-            Dim B16 As Byte
-            Dim B17 As Byte
-            Dim B19 As Byte
-            Dim B20 As Byte
-            Dim B21 As Byte
+            Dim NormalBlimpHeight As Byte
+            Dim NormalBlimpNear As Byte
+            Dim NormalBlimpFar As Byte
+            Dim AngleBlimp As Byte
+            Dim AngleLiveBroad As Byte
+            Dim AngleMidRange As Byte
+            Dim LiveBroadHeight As Byte
+            Dim LiveBroadNear As Byte
+            Dim LiveBroadFar As Byte
+            Dim MidRangeHeight As Byte
+            Dim MidRangeNear As Byte
         
         
             ' Each camera block starts 76 bytes after the previous one: Long at 17890314, Wide at
@@ -304,219 +302,219 @@ Partial Public Class CameraSettings
             ' Broadcasting at 17890770, Vertical Wide at 17891150 and Player at 17891226, where the
             ' loader of this layout reads them. Within a block, height is at the start, near at +8
             ' and far at +13.
-            leserStream.BaseStream.Position = 17890390
+            writerStream.BaseStream.Position = 17890390
             ' Assigning text to a Byte converts it, so every value box must hold a number from 0 to
             ' 255. Anything else throws partway through, after earlier bytes may already be written.
-            Dim P1 As Byte = TextBoxNormalWideHeight.Text
-            leserStream.Write(P1)
+            Dim NormalWideHeight As Byte = TextBoxNormalWideHeight.Text
+            writerStream.Write(NormalWideHeight)
      
-            leserStream.BaseStream.Position = 17890398
+            writerStream.BaseStream.Position = 17890398
           
-            Dim P2 As Byte = TextBoxNormalwideNear.Text
-            leserStream.Write(P2)
+            Dim NormalWideNear As Byte = TextBoxNormalwideNear.Text
+            writerStream.Write(NormalWideNear)
      
-            leserStream.BaseStream.Position = 17890403
+            writerStream.BaseStream.Position = 17890403
         
-            Dim P3 As Byte = TextBoxNormalWideFar.Text
-            leserStream.Write(P3)
+            Dim NormalWideFar As Byte = TextBoxNormalWideFar.Text
+            writerStream.Write(NormalWideFar)
         
           
-            leserStream.BaseStream.Position = 17890542
+            writerStream.BaseStream.Position = 17890542
       
-            B1 = TextBoxNormalBlimpHeight.Text
-            leserStream.Write(B1)
+            NormalBlimpHeight = TextBoxNormalBlimpHeight.Text
+            writerStream.Write(NormalBlimpHeight)
      
-            leserStream.BaseStream.Position = 17890550
+            writerStream.BaseStream.Position = 17890550
           
-            B2 = TextBoxNormalBlimpNear.Text
-            leserStream.Write(B2)
+            NormalBlimpNear = TextBoxNormalBlimpNear.Text
+            writerStream.Write(NormalBlimpNear)
      
-            leserStream.BaseStream.Position = 17890555
+            writerStream.BaseStream.Position = 17890555
           
-            B3 = TextBoxNormalBlimpFar.Text
-            leserStream.Write(B3)
+            NormalBlimpFar = TextBoxNormalBlimpFar.Text
+            writerStream.Write(NormalBlimpFar)
       
         
-            leserStream.BaseStream.Position = 17890466
+            writerStream.BaseStream.Position = 17890466
   
-            A16 = TextBoxPitchHeight.Text
-            leserStream.Write(A16)
+            PitchHeight = TextBoxPitchHeight.Text
+            writerStream.Write(PitchHeight)
      
-            leserStream.BaseStream.Position = 17890474
+            writerStream.BaseStream.Position = 17890474
           
-            A17 = TextBoxPitchNear.Text
-            leserStream.Write(A17)
+            PitchNear = TextBoxPitchNear.Text
+            writerStream.Write(PitchNear)
      
-            leserStream.BaseStream.Position = 17890479
+            writerStream.BaseStream.Position = 17890479
           
-            A19 = TextBoxPitchFar.Text
-            leserStream.Write(A19)
+            PitchFar = TextBoxPitchFar.Text
+            writerStream.Write(PitchFar)
       
         
-            leserStream.BaseStream.Position = 17891150
+            writerStream.BaseStream.Position = 17891150
  
-            A20 = TextBoxVertWideHeight.Text
-            leserStream.Write(A20)
+            VertWideHeight = TextBoxVertWideHeight.Text
+            writerStream.Write(VertWideHeight)
      
-            leserStream.BaseStream.Position = 17891158
+            writerStream.BaseStream.Position = 17891158
           
-            A21 = TextBoxVertWideNear.Text
-            leserStream.Write(A21)
+            VertWideNear = TextBoxVertWideNear.Text
+            writerStream.Write(VertWideNear)
      
-            leserStream.BaseStream.Position = 17891163
+            writerStream.BaseStream.Position = 17891163
           
-            Dim P21 As Byte = TextBoxVertWideFar.Text
-            leserStream.Write(P21)
+            Dim VertWideFar As Byte = TextBoxVertWideFar.Text
+            writerStream.Write(VertWideFar)
         
      
-            leserStream.BaseStream.Position = 17890770
+            writerStream.BaseStream.Position = 17890770
      
-            B16 = TextBoxLiveBroadHeight.Text
-            leserStream.Write(B16)
+            LiveBroadHeight = TextBoxLiveBroadHeight.Text
+            writerStream.Write(LiveBroadHeight)
      
-            leserStream.BaseStream.Position = 17890778
+            writerStream.BaseStream.Position = 17890778
           
-            B17 = TextBoxLiveBroadNear.Text
-            leserStream.Write(B17)
+            LiveBroadNear = TextBoxLiveBroadNear.Text
+            writerStream.Write(LiveBroadNear)
      
-            leserStream.BaseStream.Position = 17890783
+            writerStream.BaseStream.Position = 17890783
           
-            B19 = TextBoxLiveBroadFar.Text
-            leserStream.Write(B19)
+            LiveBroadFar = TextBoxLiveBroadFar.Text
+            writerStream.Write(LiveBroadFar)
          
        
-            leserStream.BaseStream.Position = 17890238
+            writerStream.BaseStream.Position = 17890238
       
-            B20 = TextBoxMidRangeHeight.Text
-            leserStream.Write(B20)
+            MidRangeHeight = TextBoxMidRangeHeight.Text
+            writerStream.Write(MidRangeHeight)
      
-            leserStream.BaseStream.Position = 17890246
+            writerStream.BaseStream.Position = 17890246
           
-            B21 = TextBoxMidRangeNear.Text
-            leserStream.Write(B21)
+            MidRangeNear = TextBoxMidRangeNear.Text
+            writerStream.Write(MidRangeNear)
      
-            leserStream.BaseStream.Position = 17890251
+            writerStream.BaseStream.Position = 17890251
           
-            Dim P22 As Byte = TextBoxMidRangeFar.Text
-            leserStream.Write(P22)
+            Dim MidRangeFar As Byte = TextBoxMidRangeFar.Text
+            writerStream.Write(MidRangeFar)
 
 
-            leserStream.BaseStream.Position = 17891226
+            writerStream.BaseStream.Position = 17891226
 
-            Dim P23 As Byte = TextBoxPlayHeight.Text
-            leserStream.Write(P23)
+            Dim PlayHeight As Byte = TextBoxPlayHeight.Text
+            writerStream.Write(PlayHeight)
 
-            leserStream.BaseStream.Position = 17891234
+            writerStream.BaseStream.Position = 17891234
 
-            Dim P24 As Byte = TextBoxPlayNear.Text
-            leserStream.Write(P24)
+            Dim PlayNear As Byte = TextBoxPlayNear.Text
+            writerStream.Write(PlayNear)
 
-            leserStream.BaseStream.Position = 17891239
+            writerStream.BaseStream.Position = 17891239
 
-            Dim P25 As Byte = TextBoxPlayFar.Text
-            leserStream.Write(P25)
+            Dim PlayFar As Byte = TextBoxPlayFar.Text
+            writerStream.Write(PlayFar)
        
     
-            leserStream.BaseStream.Position = 17890314
+            writerStream.BaseStream.Position = 17890314
    
-            A1 = TextBoxLongHeight.Text
-            leserStream.Write(A1)
+            LongHeight = TextBoxLongHeight.Text
+            writerStream.Write(LongHeight)
      
-            leserStream.BaseStream.Position = 17890322
+            writerStream.BaseStream.Position = 17890322
           
-            A2 = TextBoxLongNear.Text
-            leserStream.Write(A2)
+            LongNear = TextBoxLongNear.Text
+            writerStream.Write(LongNear)
      
-            leserStream.BaseStream.Position = 17890327
+            writerStream.BaseStream.Position = 17890327
           
-            A3 = TextBoxLongFar.Text
-            leserStream.Write(A3)
+            LongFar = TextBoxLongFar.Text
+            writerStream.Write(LongFar)
       
             ' Angles are written at +24 of each block, for example Wide 17890390 + 24 = 17890414.
             ' Each angle is written twice, both times to that byte.
-            leserStream.BaseStream.Position = 17890414
+            writerStream.BaseStream.Position = 17890414
         
-            A4 = TextBoxAngleWide.Text
-            leserStream.Write(A4)
+            AngleWide = TextBoxAngleWide.Text
+            writerStream.Write(AngleWide)
     
-            leserStream.BaseStream.Position = 17890566
+            writerStream.BaseStream.Position = 17890566
        
-            B4 = TextBoxAngleBlimp.Text
-            leserStream.Write(B4)
+            AngleBlimp = TextBoxAngleBlimp.Text
+            writerStream.Write(AngleBlimp)
     
-            leserStream.BaseStream.Position = 17890490
+            writerStream.BaseStream.Position = 17890490
        
-            A6 = TextBoxAnglePitch.Text
-            leserStream.Write(A6)
+            AnglePitch = TextBoxAnglePitch.Text
+            writerStream.Write(AnglePitch)
         
-            leserStream.BaseStream.Position = 17890338
+            writerStream.BaseStream.Position = 17890338
      
-            A7 = TextBoxAnglelLong.Text
-            leserStream.Write(A7)
+            AngleLong = TextBoxAnglelLong.Text
+            writerStream.Write(AngleLong)
         
-            leserStream.BaseStream.Position = 17891174
+            writerStream.BaseStream.Position = 17891174
      
-            A8 = TextBoxAngleVertiWide.Text
-            leserStream.Write(A8)
+            AngleVertiWide = TextBoxAngleVertiWide.Text
+            writerStream.Write(AngleVertiWide)
         
-            leserStream.BaseStream.Position = 17891250
+            writerStream.BaseStream.Position = 17891250
      
-            A9 = TextBoxAnglePlayer.Text
-            leserStream.Write(A9)
+            AnglePlayer = TextBoxAnglePlayer.Text
+            writerStream.Write(AnglePlayer)
         
-            leserStream.BaseStream.Position = 17890794
+            writerStream.BaseStream.Position = 17890794
      
-            B6 = TextBoxAngleLiveBroad.Text
-            leserStream.Write(B6)
+            AngleLiveBroad = TextBoxAngleLiveBroad.Text
+            writerStream.Write(AngleLiveBroad)
         
-            leserStream.BaseStream.Position = 17890262
+            writerStream.BaseStream.Position = 17890262
      
-            B7 = TextBoxAngleMidRange.Text
-            leserStream.Write(B7)
+            AngleMidRange = TextBoxAngleMidRange.Text
+            writerStream.Write(AngleMidRange)
         
-            leserStream.BaseStream.Position = 17890414
+            writerStream.BaseStream.Position = 17890414
   
-            B8 = TextBoxAngleWide.Text
-            leserStream.Write(B8)
+            AngleWide = TextBoxAngleWide.Text
+            writerStream.Write(AngleWide)
     
-            leserStream.BaseStream.Position = 17890566
+            writerStream.BaseStream.Position = 17890566
        
-            B9 = TextBoxAngleBlimp.Text
-            leserStream.Write(B9)
+            AngleBlimp = TextBoxAngleBlimp.Text
+            writerStream.Write(AngleBlimp)
     
-            leserStream.BaseStream.Position = 17890490
+            writerStream.BaseStream.Position = 17890490
        
-            A16 = TextBoxAnglePitch.Text
-            leserStream.Write(A16)
+            AnglePitch = TextBoxAnglePitch.Text
+            writerStream.Write(AnglePitch)
         
-            leserStream.BaseStream.Position = 17890338
+            writerStream.BaseStream.Position = 17890338
      
-            A17 = TextBoxAnglelLong.Text
-            leserStream.Write(A17)
+            AngleLong = TextBoxAnglelLong.Text
+            writerStream.Write(AngleLong)
         
-            leserStream.BaseStream.Position = 17891174
+            writerStream.BaseStream.Position = 17891174
      
-            A19 = TextBoxAngleVertiWide.Text
-            leserStream.Write(A19)
+            AngleVertiWide = TextBoxAngleVertiWide.Text
+            writerStream.Write(AngleVertiWide)
         
-            leserStream.BaseStream.Position = 17891250
+            writerStream.BaseStream.Position = 17891250
      
-            A20 = TextBoxAnglePlayer.Text
-            leserStream.Write(A20)
+            AnglePlayer = TextBoxAnglePlayer.Text
+            writerStream.Write(AnglePlayer)
         
-            leserStream.BaseStream.Position = 17890794
+            writerStream.BaseStream.Position = 17890794
      
-            A21 = TextBoxAngleLiveBroad.Text
-            leserStream.Write(A21)
+            AngleLiveBroad = TextBoxAngleLiveBroad.Text
+            writerStream.Write(AngleLiveBroad)
         
-            leserStream.BaseStream.Position = 17890262
+            writerStream.BaseStream.Position = 17890262
      
-            Dim P35 As Byte = TextBoxAngleMidRange.Text
-            leserStream.Write(P35)
+            AngleMidRange = TextBoxAngleMidRange.Text
+            writerStream.Write(AngleMidRange)
            
         Finally
             ' Closing of stream
-            leserStream.Close()
+            writerStream.Close()
         End Try
         
         MessageBox.Show("Settings saved...", "Done...", MessageBoxButtons.OK)
@@ -582,7 +580,7 @@ Partial Public Class CameraSettings
         ' same list at each of their base offsets, each through its own stream.
         If CheckBoxEXE100org.Checked Then
         
-            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim writerStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
@@ -594,17 +592,17 @@ Partial Public Class CameraSettings
 
                         ' Item k goes to base + k. For example, item 5 lands at 17893226 + 5 =
                         ' 17893231, so the list is written as one contiguous run of bytes.
-                        leserStream.BaseStream.Position = 17893226 + k * 1
+                        writerStream.BaseStream.Position = 17893226 + k * 1
                     ' Each list item's text becomes one byte and must be a whole number in 0 to 255.
-                    Dim H2 As Byte = ListBoxPES12OriginalCameras.Text
-                    leserStream.Write(H2)
+                    Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                    writerStream.Write(cameraByte)
              
                    
                     Next
       
                 Next
             Finally
-                leserStream.Close()
+                writerStream.Close()
             End Try
         End If
         
@@ -612,7 +610,7 @@ Partial Public Class CameraSettings
              
          If CheckBoxEXE110org.Checked Then
         
-            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim writerStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
@@ -620,22 +618,22 @@ Partial Public Class CameraSettings
                      
                     For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                        leserStream.BaseStream.Position = 17958834 + k * 1
-                    Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
-                    leserStream.Write(H1)
+                        writerStream.BaseStream.Position = 17958834 + k * 1
+                    Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                    writerStream.Write(cameraByte)
              
                    
                     Next
       
                 Next
             Finally
-                leserStream.Close()
+                writerStream.Close()
             End Try
         End If
         
          If CheckBoxEXE120org.Checked Then
         
-            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim writerStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
@@ -643,22 +641,22 @@ Partial Public Class CameraSettings
                      
                     For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                        leserStream.BaseStream.Position = 17966562 + k * 1
-                    Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
-                    leserStream.Write(H1)
+                        writerStream.BaseStream.Position = 17966562 + k * 1
+                    Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                    writerStream.Write(cameraByte)
              
                    
                     Next
       
                 Next
             Finally
-                leserStream.Close()
+                writerStream.Close()
             End Try
         End If
         
          If CheckBoxEXE130org.Checked Then
         
-            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim writerStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
@@ -666,22 +664,22 @@ Partial Public Class CameraSettings
                      
                     For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                        leserStream.BaseStream.Position = 17978322 + k * 1
-                    Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
-                    leserStream.Write(H1)
+                        writerStream.BaseStream.Position = 17978322 + k * 1
+                    Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                    writerStream.Write(cameraByte)
              
                    
                     Next
       
                 Next
             Finally
-                leserStream.Close()
+                writerStream.Close()
             End Try
         End If
         
          If CheckBoxEXE160org.Checked Then
         
-            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim writerStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
@@ -689,22 +687,22 @@ Partial Public Class CameraSettings
                      
                     For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                        leserStream.BaseStream.Position = 17972162 + k * 1
-                    Dim H1 As Byte = ListBoxPES12OriginalCameras.Text
-                    leserStream.Write(H1)
+                        writerStream.BaseStream.Position = 17972162 + k * 1
+                    Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                    writerStream.Write(cameraByte)
              
                    
                     Next
       
                 Next
             Finally
-                leserStream.Close()
+                writerStream.Close()
             End Try
         End If
           
         If CheckBoxEXE100cracked.Checked Then
         
-            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim writerStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
@@ -712,22 +710,22 @@ Partial Public Class CameraSettings
                      
                     For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                        leserStream.BaseStream.Position = 17890154 + k * 1
-                    Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
-                    leserStream.Write(P1)
+                        writerStream.BaseStream.Position = 17890154 + k * 1
+                    Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                    writerStream.Write(cameraByte)
               
                    
                     Next
       
                 Next
             Finally
-                leserStream.Close()
+                writerStream.Close()
             End Try
         End If
         
         If CheckBoxEXE110cracked.Checked Then
         
-            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim writerStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
@@ -735,22 +733,22 @@ Partial Public Class CameraSettings
                      
                     For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                        leserStream.BaseStream.Position = 17955762 + k * 1
-                    Dim P21 As Byte = ListBoxPES12OriginalCameras.Text
-                    leserStream.Write(P21)
+                        writerStream.BaseStream.Position = 17955762 + k * 1
+                    Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                    writerStream.Write(cameraByte)
               
                    
                     Next
       
                 Next
             Finally
-                leserStream.Close()
+                writerStream.Close()
             End Try
         End If
         
         If CheckBoxEXE120cracked.Checked Then
         
-            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim writerStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
@@ -758,22 +756,22 @@ Partial Public Class CameraSettings
                      
                     For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                        leserStream.BaseStream.Position = 17963490 + k * 1
-                    Dim P17 As Byte = ListBoxPES12OriginalCameras.Text
-                    leserStream.Write(P17)
+                        writerStream.BaseStream.Position = 17963490 + k * 1
+                    Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                    writerStream.Write(cameraByte)
               
                    
                     Next
       
                 Next
             Finally
-                leserStream.Close()
+                writerStream.Close()
             End Try
         End If
         
         If CheckBoxEXE130cracked.Checked Then
         
-            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim writerStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
@@ -781,22 +779,22 @@ Partial Public Class CameraSettings
                      
                     For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                        leserStream.BaseStream.Position = 17975250 + k * 1
-                    Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
-                    leserStream.Write(P1)
+                        writerStream.BaseStream.Position = 17975250 + k * 1
+                    Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                    writerStream.Write(cameraByte)
               
                    
                     Next
       
                 Next
             Finally
-                leserStream.Close()
+                writerStream.Close()
             End Try
         End If
         
         If CheckBoxEXE160cracked.Checked Then
         
-            Dim leserStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim writerStream As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
                 For i As Integer = 0 To ListBoxPES12OriginalCameras.Items.Count - 1
   
@@ -804,16 +802,16 @@ Partial Public Class CameraSettings
                      
                     For k As Integer = ListBoxPES12OriginalCameras.SelectedIndex To ListBoxPES12OriginalCameras.SelectedIndex
 
-                        leserStream.BaseStream.Position = 17969090 + k * 1
-                    Dim P1 As Byte = ListBoxPES12OriginalCameras.Text
-                    leserStream.Write(P1)
+                        writerStream.BaseStream.Position = 17969090 + k * 1
+                    Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                    writerStream.Write(cameraByte)
               
                    
                     Next
       
                 Next
             Finally
-                leserStream.Close()
+                writerStream.Close()
             End Try
         End If
         

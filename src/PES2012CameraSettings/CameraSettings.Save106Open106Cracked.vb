@@ -636,7 +636,7 @@ Partial Public Class CameraSettings
 
             ' The file is reopened for read and write with no sharing. The reader above is already
             ' closed by this point.
-            Dim binaryWriterHandleEXE130 As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim binaryWriterHandleEXE160 As BinaryWriter = New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             Try
 
                 ' Writes one byte per list item into a run of consecutive bytes starting at AddresHC.
@@ -651,19 +651,19 @@ Partial Public Class CameraSettings
 
                         Const AddresHC = 17969090
                         ' One byte per item, for example item 3 goes to 17969090 + 3 = 17969093.
-                        binaryWriterHandleEXE130.BaseStream.Position = AddresHC + (x * 1)
+                        binaryWriterHandleEXE160.BaseStream.Position = AddresHC + (x * 1)
 
                         ' ListBox.Text is the selected item's text. It must be a whole number from 0
                         ' to 255, or CByte throws.
                         Dim CodeListPES12EXE As Byte = CByte(ListBoxPES12OriginalCameras.Text)
-                        binaryWriterHandleEXE130.Write(CodeListPES12EXE)
+                        binaryWriterHandleEXE160.Write(CodeListPES12EXE)
 
                     Next
 
                 Next
 
             Finally
-                binaryWriterHandleEXE130.Close()
+                binaryWriterHandleEXE160.Close()
             End Try
 
         End If
