@@ -57,157 +57,157 @@ Partial Public Class CameraSettings
             bW.BaseStream.Position = 17959070
             ' Implicit String to Byte conversion. The text must be a whole number 0 to 255, otherwise
             ' it throws and none of the later fields are written.
-            Dim writebyte As Byte = TextBoxNormalWideHeight.Text
-            bW.Write(writebyte)
+            Dim NormalWideHeight As Byte = TextBoxNormalWideHeight.Text
+            bW.Write(NormalWideHeight)
             bW.BaseStream.Position = 17959078
-            Dim writebyte2 As Byte = TextBoxNormalwideNear.Text
-            bW.Write(writebyte2)
+            Dim NormalWideNear As Byte = TextBoxNormalwideNear.Text
+            bW.Write(NormalWideNear)
             bW.BaseStream.Position = 17959083
-            Dim writebyte3 As Byte = TextBoxNormalWideFar.Text
-            bW.Write(writebyte3)
+            Dim NormalWideFar As Byte = TextBoxNormalWideFar.Text
+            bW.Write(NormalWideFar)
 
             bW.BaseStream.Position = 17959222
-            Dim writebyte10 As Byte = TextBoxNormalBlimpHeight.Text
-            bW.Write(writebyte10)
+            Dim NormalBlimpHeight As Byte = TextBoxNormalBlimpHeight.Text
+            bW.Write(NormalBlimpHeight)
             bW.BaseStream.Position = 17959230
-            Dim writebyte11 As Byte = TextBoxNormalBlimpNear.Text
-            bW.Write(writebyte11)
+            Dim NormalBlimpNear As Byte = TextBoxNormalBlimpNear.Text
+            bW.Write(NormalBlimpNear)
             bW.BaseStream.Position = 17959235
-            Dim writebyte12 As Byte = TextBoxNormalBlimpFar.Text
-            bW.Write(writebyte12)
+            Dim NormalBlimpFar As Byte = TextBoxNormalBlimpFar.Text
+            bW.Write(NormalBlimpFar)
 
             ' Camera blocks are 76 bytes apart: MidRange 17958918, Long 17958994, Wide 17959070, Pitch
             ' 17959146, Blimp 17959222.
             bW.BaseStream.Position = 17959146
-            Dim writebyte23 As Byte = TextBoxPitchHeight.Text
-            bW.Write(writebyte23)
+            Dim PitchHeight As Byte = TextBoxPitchHeight.Text
+            bW.Write(PitchHeight)
             bW.BaseStream.Position = 17959154
-            Dim writebyte24 As Byte = TextBoxPitchNear.Text
-            bW.Write(writebyte24)
+            Dim PitchNear As Byte = TextBoxPitchNear.Text
+            bW.Write(PitchNear)
             bW.BaseStream.Position = 17959159
-            Dim writebyte25 As Byte = TextBoxPitchFar.Text
-            bW.Write(writebyte25)
+            Dim PitchFar As Byte = TextBoxPitchFar.Text
+            bW.Write(PitchFar)
 
             bW.BaseStream.Position = 17959830
-            Dim writebyte30 As Byte = TextBoxVertWideHeight.Text
-            bW.Write(writebyte30)
+            Dim VertWideHeight As Byte = TextBoxVertWideHeight.Text
+            bW.Write(VertWideHeight)
             bW.BaseStream.Position = 17959838
-            Dim writebyte31 As Byte = TextBoxVertWideNear.Text
-            bW.Write(writebyte31)
+            Dim VertWideNear As Byte = TextBoxVertWideNear.Text
+            bW.Write(VertWideNear)
             bW.BaseStream.Position = 17959843
-            Dim writebyte32 As Byte = TextBoxVertWideFar.Text
-            bW.Write(writebyte32)
+            Dim VertWideFar As Byte = TextBoxVertWideFar.Text
+            bW.Write(VertWideFar)
 
             bW.BaseStream.Position = 17959906
-            Dim writebyte35 As Byte = TextBoxPlayHeight.Text
-            bW.Write(writebyte35)
+            Dim PlayHeight As Byte = TextBoxPlayHeight.Text
+            bW.Write(PlayHeight)
             bW.BaseStream.Position = 17959914
-            Dim writebyte36 As Byte = TextBoxPlayNear.Text
-            bW.Write(writebyte36)
+            Dim PlayNear As Byte = TextBoxPlayNear.Text
+            bW.Write(PlayNear)
             bW.BaseStream.Position = 17959919
-            Dim writebyte37 As Byte = TextBoxPlayFar.Text
-            bW.Write(writebyte37)
+            Dim PlayFar As Byte = TextBoxPlayFar.Text
+            bW.Write(PlayFar)
 
             bW.BaseStream.Position = 17959450
-            Dim writebyte18 As Byte = TextBoxLiveBroadHeight.Text
-            bW.Write(writebyte18)
+            Dim LiveBroadHeight As Byte = TextBoxLiveBroadHeight.Text
+            bW.Write(LiveBroadHeight)
             bW.BaseStream.Position = 17959458
-            Dim writebyte19 As Byte = TextBoxLiveBroadNear.Text
-            bW.Write(writebyte19)
+            Dim LiveBroadNear As Byte = TextBoxLiveBroadNear.Text
+            bW.Write(LiveBroadNear)
             bW.BaseStream.Position = 17959463
-            Dim writebyte20 As Byte = TextBoxLiveBroadFar.Text
-            bW.Write(writebyte20)
+            Dim LiveBroadFar As Byte = TextBoxLiveBroadFar.Text
+            bW.Write(LiveBroadFar)
 
             bW.BaseStream.Position = 17958918
-            Dim writebyte13 As Byte = TextBoxMidRangeHeight.Text
-            bW.Write(writebyte13)
+            Dim MidRangeHeight As Byte = TextBoxMidRangeHeight.Text
+            bW.Write(MidRangeHeight)
             bW.BaseStream.Position = 17958926
-            Dim writebyte14 As Byte = TextBoxMidRangeNear.Text
-            bW.Write(writebyte14)
+            Dim MidRangeNear As Byte = TextBoxMidRangeNear.Text
+            bW.Write(MidRangeNear)
             bW.BaseStream.Position = 17958931
-            Dim writebyte15 As Byte = TextBoxMidRangeFar.Text
-            bW.Write(writebyte15)
+            Dim MidRangeFar As Byte = TextBoxMidRangeFar.Text
+            bW.Write(MidRangeFar)
 
             bW.BaseStream.Position = 17958994
-            Dim writebyte9 As Byte = TextBoxLongHeight.Text
-            bW.Write(writebyte9)
+            Dim LongHeight As Byte = TextBoxLongHeight.Text
+            bW.Write(LongHeight)
             bW.BaseStream.Position = 17959002
-            Dim writebyte8 As Byte = TextBoxLongNear.Text
-            bW.Write(writebyte8)
+            Dim LongNear As Byte = TextBoxLongNear.Text
+            bW.Write(LongNear)
             bW.BaseStream.Position = 17959007
-            Dim writebyte7 As Byte = TextBoxLongFar.Text
-            bW.Write(writebyte7)
+            Dim LongFar As Byte = TextBoxLongFar.Text
+            bW.Write(LongFar)
 
             ' Angle and modulator are adjacent bytes at base + 24 and base + 25, so moving a block
             ' means moving both.
             bW.BaseStream.Position = 17959170
-            Dim writebyte26 As Byte = TextBoxAnglePitch.Text
-            bW.Write(writebyte26)
+            Dim AnglePitch As Byte = TextBoxAnglePitch.Text
+            bW.Write(AnglePitch)
             bW.BaseStream.Position = 17959094
-            Dim writebyte27 As Byte = TextBoxAngleWide.Text
-            bW.Write(writebyte27)
+            Dim AngleWide As Byte = TextBoxAngleWide.Text
+            bW.Write(AngleWide)
             bW.BaseStream.Position = 17959018
-            Dim writebyte28 As Byte = TextBoxAnglelLong.Text
-            bW.Write(writebyte28)
+            Dim AngleLong As Byte = TextBoxAnglelLong.Text
+            bW.Write(AngleLong)
             bW.BaseStream.Position = 17958942
-            Dim writebyte29 As Byte = TextBoxAngleMidRange.Text
-            bW.Write(writebyte29)
+            Dim AngleMidRange As Byte = TextBoxAngleMidRange.Text
+            bW.Write(AngleMidRange)
 
             bW.BaseStream.Position = 17959474
-            Dim writebyte21 As Byte = TextBoxAngleLiveBroad.Text
-            bW.Write(writebyte21)
+            Dim AngleLiveBroad As Byte = TextBoxAngleLiveBroad.Text
+            bW.Write(AngleLiveBroad)
             bW.BaseStream.Position = 17959246
-            Dim writebyte13A As Byte = TextBoxAngleBlimp.Text
-            bW.Write(writebyte13A)
+            Dim AngleBlimp As Byte = TextBoxAngleBlimp.Text
+            bW.Write(AngleBlimp)
 
             bW.BaseStream.Position = 17959854
-            Dim writebyte33 As Byte = TextBoxAngleVertiWide.Text
-            bW.Write(writebyte33)
+            Dim AngleVertiWide As Byte = TextBoxAngleVertiWide.Text
+            bW.Write(AngleVertiWide)
             bW.BaseStream.Position = 17959930
-            Dim writebyte34 As Byte = TextBoxAnglePlayer.Text
-            bW.Write(writebyte34)
+            Dim AnglePlayer As Byte = TextBoxAnglePlayer.Text
+            bW.Write(AnglePlayer)
 
             bW.BaseStream.Position = 17959171
-            Dim writebyte3h As Byte = TextBoxModulatorPitch.Text
-            bW.Write(writebyte3h)
+            Dim ModulatorPitch As Byte = TextBoxModulatorPitch.Text
+            bW.Write(ModulatorPitch)
             bW.BaseStream.Position = 17959095
-            Dim writebyte4h As Byte = TextBoxModulatorWide.Text
-            bW.Write(writebyte4h)
+            Dim ModulatorWide As Byte = TextBoxModulatorWide.Text
+            bW.Write(ModulatorWide)
             bW.BaseStream.Position = 17959019
-            Dim writebyte5h As Byte = TextBoxModulatorLong.Text
-            bW.Write(writebyte5h)
+            Dim ModulatorLong As Byte = TextBoxModulatorLong.Text
+            bW.Write(ModulatorLong)
             bW.BaseStream.Position = 17958943
-            Dim writebyte6h As Byte = TextBoxModulatorMidRange.Text
-            bW.Write(writebyte6h)
+            Dim ModulatorMidRange As Byte = TextBoxModulatorMidRange.Text
+            bW.Write(ModulatorMidRange)
 
             bW.BaseStream.Position = 17959475
-            Dim writebyte1h As Byte = TextBoxModulatorLiveBroad.Text
-            bW.Write(writebyte1h)
+            Dim ModulatorLiveBroad As Byte = TextBoxModulatorLiveBroad.Text
+            bW.Write(ModulatorLiveBroad)
             bW.BaseStream.Position = 17959247
-            Dim writebyte13i As Byte = TextBoxModulatorBlimp.Text
-            bW.Write(writebyte13i)
+            Dim ModulatorBlimp As Byte = TextBoxModulatorBlimp.Text
+            bW.Write(ModulatorBlimp)
 
             bW.BaseStream.Position = 17959855
-            Dim writebyte3i As Byte = TextBoxModulatorVertiWide.Text
-            bW.Write(writebyte3i)
+            Dim ModulatorVertiWide As Byte = TextBoxModulatorVertiWide.Text
+            bW.Write(ModulatorVertiWide)
             bW.BaseStream.Position = 17959931
-            Dim writebyte3y As Byte = TextBoxModulatorPlayer.Text
-            bW.Write(writebyte3y)
+            Dim ModulatorPlayer As Byte = TextBoxModulatorPlayer.Text
+            bW.Write(ModulatorPlayer)
 
             ' The replay values are single independent bytes well away from the camera table.
             bW.BaseStream.Position = 4988543
-            Dim replbytex As Byte = TextBoxReplayShot.Text
-            bW.Write(replbytex)
+            Dim ReplayShot As Byte = TextBoxReplayShot.Text
+            bW.Write(ReplayShot)
             bW.BaseStream.Position = 4988487
-            Dim replbytey As Byte = TextBoxReplayGoal.Text
-            bW.Write(replbytey)
+            Dim ReplayGoal As Byte = TextBoxReplayGoal.Text
+            bW.Write(ReplayGoal)
             bW.BaseStream.Position = 4988515
-            Dim replbytez As Byte = TextBoxReplayFoul.Text
-            bW.Write(replbytez)
+            Dim ReplayFoul As Byte = TextBoxReplayFoul.Text
+            bW.Write(ReplayFoul)
             bW.BaseStream.Position = 4989021
 
-            Dim replbytei As Byte = TextBoxReplayOffside.Text
-            bW.Write(replbytei)
+            Dim ReplayOffside As Byte = TextBoxReplayOffside.Text
+            bW.Write(ReplayOffside)
 
         Finally
             ' Releases the file, also when a conversion above throws. The message below is reached
@@ -381,8 +381,8 @@ Partial Public Class CameraSettings
                         ' Item i lands at base + i, e.g. item 3 at 17893229. Each item's text must
                         ' convert to a whole number 0 to 255.
                         bW.BaseStream.Position = 17893226 + j * 1
-                        Dim writebyte1 As Byte = ListBoxPES12OriginalCameras.Text
-                        bW.Write(writebyte1)
+                        Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                        bW.Write(cameraByte)
                     Next
                 Next
             Finally
@@ -541,8 +541,8 @@ Partial Public Class CameraSettings
                         ' 17890154 is 17893226 minus 3072, the same shift as the camera fields in this
                         ' layout.
                         bW.BaseStream.Position = 17890154 + j * 1
-                        Dim writebyte1 As Byte = ListBoxPES12OriginalCameras.Text
-                        bW.Write(writebyte1)
+                        Dim cameraByte As Byte = ListBoxPES12OriginalCameras.Text
+                        bW.Write(cameraByte)
                     Next
                 Next
             Finally
